@@ -1,0 +1,55 @@
+Partial Class FrmCos12
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents pnlMsg As System.Windows.Forms.Panel
+    Friend WithEvents PicMsg As System.Windows.Forms.PictureBox
+    Friend WithEvents LblInfo As System.Windows.Forms.Label
+    Friend WithEvents pnlMenu As System.Windows.Forms.Panel
+    Friend WithEvents tsMenu As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsbGenerar As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsbSalir As System.Windows.Forms.ToolStripButton
+    Private WithEvents grb01 As GroupBox
+    Friend WithEvents cmbMes As ComboBox
+    Friend WithEvents Label7 As Label
+    Friend WithEvents dgvValorClasif As DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn46 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn47 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn48 As DataGridViewTextBoxColumn
+    Friend WithEvents cIdValorClas As DataGridViewImageColumn
+    Friend WithEvents idSelec As DataGridViewTextBoxColumn
+    Friend WithEvents idVal As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn1 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As DataGridViewTextBoxColumn
+    Friend WithEvents pcbProceso As PictureBox
+    Friend WithEvents pnlMP As Panel
+    Friend WithEvents Panel29 As Panel
+    Friend WithEvents Label31 As Label
+    Friend WithEvents ToolStrip10 As ToolStrip
+    Friend WithEvents tsbAceptarSerieDev As ToolStripButton
+    Friend WithEvents tsbCancelarSerieDev As ToolStripButton
+    Friend WithEvents tsbAgregarSerie As ToolStripButton
+    Friend WithEvents ToolStripSeparator7 As ToolStripSeparator
+    Friend WithEvents GroupBox7 As GroupBox
+    Friend WithEvents dgvMp As DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn7 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn9 As DataGridViewTextBoxColumn
+    Friend WithEvents GroupBox1 As GroupBox
+    Friend WithEvents pnlTransac As Panel
+    Friend WithEvents prbProceso As ProgressBar
+    Friend WithEvents Label2 As Label
+    Friend WithEvents Timer1 As Timer
+    Friend WithEvents DataGridViewTextBoxColumn10 As DataGridViewTextBoxColumn
+    Friend WithEvents Label1 As Label
+    Friend WithEvents nudAnio As NumericUpDown
+    Friend WithEvents bgwProgress As System.ComponentModel.BackgroundWorker
+    Friend WithEvents prbDetalle As System.Windows.Forms.ProgressBar
+    Friend WithEvents pnlDistri As Panel
+    Friend WithEvents Panel2 As Panel
+    Friend WithEvents Label3 As Label
+    Friend WithEvents ToolStrip1 As ToolStrip
+End Class

@@ -1,0 +1,49 @@
+Partial Class FrmCos12
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripSeparator1 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents dgvProrrateo As System.Windows.Forms.DataGridView
+    Friend WithEvents cMP01 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cMP02 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cMP03 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cCostoTotal As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cMP04 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cMP05 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cMP06 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cIdMovi As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents idDocumento As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cFolio As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents DataGridViewTextBoxColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn15 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn16 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn17 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn18 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn19 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn20 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn21 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn22 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn23 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn24 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn25 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn45 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cSelec As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cIdProd As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cIdValorClasif As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents lblClasif As System.Windows.Forms.Label
+    Friend WithEvents chkLisClasif As System.Windows.Forms.CheckedListBox
+    Friend WithEvents dgvServicios As System.Windows.Forms.DataGridView
+    Friend WithEvents DataGridViewTextBoxColumn31 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cExist As System.Windows.Forms.DataGridViewImageColumn
+    Friend WithEvents DataGridViewTextBoxColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cSelecion As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CImporte As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents rdbInventario As System.Windows.Forms.RadioButton
+    Friend WithEvents rdbKardex As RadioButton
+End Class

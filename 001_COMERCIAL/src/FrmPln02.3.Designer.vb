@@ -1,0 +1,56 @@
+Partial Class FrmPln02
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents rbtAceptado As System.Windows.Forms.RadioButton
+    Friend WithEvents rbtAsignar As System.Windows.Forms.RadioButton
+    Friend WithEvents pnlfechas As System.Windows.Forms.Panel
+    Friend WithEvents Panel10 As System.Windows.Forms.Panel
+    Friend WithEvents txtCantidadP As System.Windows.Forms.TextBox
+    Friend WithEvents Panel3 As System.Windows.Forms.Panel
+    Friend WithEvents Panel23 As System.Windows.Forms.Panel
+    Friend WithEvents txtTurnoI As System.Windows.Forms.TextBox
+    Friend WithEvents txtProducir As System.Windows.Forms.TextBox
+    Friend WithEvents Panel24 As System.Windows.Forms.Panel
+    Friend WithEvents Panel22 As System.Windows.Forms.Panel
+    Friend WithEvents lblProducir As System.Windows.Forms.Label
+    Friend WithEvents txtReservados As System.Windows.Forms.TextBox
+    Friend WithEvents lblTProducir As System.Windows.Forms.Label
+    Friend WithEvents txtTurnoF As System.Windows.Forms.TextBox
+    Friend WithEvents Panel18 As System.Windows.Forms.Panel
+    Friend WithEvents Panel21 As System.Windows.Forms.Panel
+    Friend WithEvents dtpFechaF As System.Windows.Forms.DateTimePicker
+    Friend WithEvents TxtTotal As System.Windows.Forms.TextBox
+    Friend WithEvents dtpFechaI As System.Windows.Forms.DateTimePicker
+    Friend WithEvents lblTurnoF As System.Windows.Forms.Label
+    Friend WithEvents Panel20 As System.Windows.Forms.Panel
+    Friend WithEvents lblTurnoI As System.Windows.Forms.Label
+    Friend WithEvents lblReservados As System.Windows.Forms.Label
+    Friend WithEvents lblFechaF As System.Windows.Forms.Label
+    Friend WithEvents lblTOrden As System.Windows.Forms.Label
+    Friend WithEvents lblFechaI As System.Windows.Forms.Label
+    Friend WithEvents chkTCambioM As System.Windows.Forms.CheckBox
+    Friend WithEvents CheckBox2 As System.Windows.Forms.CheckBox
+    Friend WithEvents tabprincipal As System.Windows.Forms.TabControl
+    Friend WithEvents tstGrafico As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tstMapa As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tstDocumentos As System.Windows.Forms.ToolStripSplitButton
+    Friend WithEvents TsmPorProducto As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TsmAgrupado As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn8 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn10 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn11 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn13 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn14 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn15 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn16 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents DataGridViewTextBoxColumn17 As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class
