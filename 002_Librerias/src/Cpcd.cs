@@ -1,0 +1,6 @@
+namespace Librerias
+{
+	public class Cpcd
+	{
+	}
+}
