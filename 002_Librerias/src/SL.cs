@@ -402,7 +402,7 @@ namespace Librerias
 		{
 			// dushtam is set to 1 only once a key is accepted, so closing the dialog before that
 			// ends the whole application.
-			if (this.dushtam == 0)
+			if (this.dushtam == 0 && e.CloseReason != CloseReason.ApplicationExitCall)
 			{
 				Application.Exit();
 			}

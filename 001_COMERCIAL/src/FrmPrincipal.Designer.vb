@@ -1,0 +1,87 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FrmPrincipal
+    Inherits System.Windows.Forms.Form
+
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.mnuPrincipal = New System.Windows.Forms.MenuStrip()
+        Me.mnuArchivo = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuSalir = New System.Windows.Forms.ToolStripMenuItem()
+        Me.stsPrincipal = New System.Windows.Forms.StatusStrip()
+        Me.lblEmpresa = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.lblUsuario = New System.Windows.Forms.ToolStripStatusLabel()
+        Me.mnuPrincipal.SuspendLayout()
+        Me.stsPrincipal.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'mnuPrincipal
+        '
+        Me.mnuPrincipal.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuArchivo})
+        Me.mnuPrincipal.Location = New System.Drawing.Point(0, 0)
+        Me.mnuPrincipal.Name = "mnuPrincipal"
+        Me.mnuPrincipal.Size = New System.Drawing.Size(800, 24)
+        '
+        'mnuArchivo
+        '
+        Me.mnuArchivo.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuSalir})
+        Me.mnuArchivo.Name = "mnuArchivo"
+        Me.mnuArchivo.Text = "Archivo"
+        '
+        'mnuSalir
+        '
+        Me.mnuSalir.Name = "mnuSalir"
+        Me.mnuSalir.Text = "Salir"
+        '
+        'stsPrincipal
+        '
+        Me.stsPrincipal.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.lblEmpresa, Me.lblUsuario})
+        Me.stsPrincipal.Name = "stsPrincipal"
+        '
+        'lblEmpresa
+        '
+        Me.lblEmpresa.Name = "lblEmpresa"
+        '
+        'lblUsuario
+        '
+        Me.lblUsuario.Name = "lblUsuario"
+        '
+        'FrmPrincipal
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(800, 500)
+        Me.Controls.Add(Me.stsPrincipal)
+        Me.Controls.Add(Me.mnuPrincipal)
+        Me.MainMenuStrip = Me.mnuPrincipal
+        Me.Name = "FrmPrincipal"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Principal"
+        Me.mnuPrincipal.ResumeLayout(False)
+        Me.mnuPrincipal.PerformLayout()
+        Me.stsPrincipal.ResumeLayout(False)
+        Me.stsPrincipal.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+
+    Friend WithEvents mnuPrincipal As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuArchivo As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSalir As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents stsPrincipal As System.Windows.Forms.StatusStrip
+    Friend WithEvents lblEmpresa As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents lblUsuario As System.Windows.Forms.ToolStripStatusLabel
+End Class

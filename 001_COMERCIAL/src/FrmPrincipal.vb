@@ -1,0 +1,24 @@
+Public Class FrmPrincipal
+
+    Public PNomEmpresa As String = My.Settings.Empresa
+    Public PRutaEmpresa As String = My.Settings.RutaEmpresa
+    Public Usuario As String = My.Settings.Usuario
+
+    Public ReadOnly Property Susuario As String
+        Get
+            Return Usuario
+        End Get
+    End Property
+
+    Private Sub FrmPrincipal_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        OdbConnection.sTipoSistema = My.Settings.TipoSistema
+        OdbConnection.CreaConnection(PRutaEmpresa, OdbConnection.sTipoSistema)
+        lblEmpresa.Text = PNomEmpresa
+        lblUsuario.Text = "Usuario: " & Usuario
+    End Sub
+
+    Private Sub mnuSalir_Click(sender As Object, e As EventArgs) Handles mnuSalir.Click
+        Close()
+    End Sub
+
+End Class
