@@ -7,11 +7,11 @@ Partial Public Class FrmUti02
     Dim ICLSdevuelveDts As New CLSdevuelveDts
     Dim iClsManttoTablas As New ClsManttoTablas
     Dim iRegistroAdminPaq As New RegistroAdminPaq
-    Dim ODBConnectionAdm As New System.Data.OleDb.OleDbConnection
+    Dim ODBConnectionAdm As System.Data.OleDb.OleDbConnection
     ''' <summary>
-    ''' VB gives the upper bound, so this holds 16 entries, 0 to 15.
+    ''' VB gives the upper bound, so this holds 30 entries, 0 to 29, one per row of sTablas.
     ''' </summary>
-    Dim bOpcChk(15) As Byte
+    Dim bOpcChk(29) As Byte
     ''' <summary>
     ''' Each row pairs a table name (column 0) with the start of its INSERT statement (column 1), 30
     ''' rows indexed 0 to 29. Every prefix ends at the opening parenthesis of VALUES, so a row's

@@ -8,7 +8,7 @@ Partial Public Class FrmUti02
     ''' For each catalogue row, counts the records in its source table and turns on the matching
     ''' checkbox only when there is something to migrate.
     ''' </summary>
-    Private Sub FrmUti02_Load(sender As Object, e As EventArgs)
+    Private Sub FrmUti02_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ICLSConfiguraControl.InicializaForm(Me, "Migración de catálogos")
         ' Length counts every cell of the 2-D array, so halving it gives the row count: 28 rows x
         ' 2 columns = 56 cells, giving iT = 0 to 27.
@@ -271,7 +271,7 @@ Partial Public Class FrmUti02
         End If
         ' An empty data location is handled the same way, by closing the form before connecting.
         sServidor = iRegistroAdminPaq.get_information_winpaq(2, "AdminPAQ")
-        If sServidor = "" Then
+        If sServidor = "" OrElse Not IO.Directory.Exists(sServidor) Then
             MessageBox.Show("No se encuentra la ruta de datos del AdminPaq", "Atención")
             Me.Close()
             Exit Sub

@@ -34,10 +34,10 @@ Partial Public Class FrmUti02
                     sRuta = sRuta.Substring(0, sRuta.Length - 1)
                 End If
                 For i = 0 To Matriz_Aux - 1
-                    ' Column 2 holds the target table name. tbl00001tk is read by the name in
-                    ' column 0 from the parent folder; every other table is read by the name in
-                    ' column 1 from the chosen folder.
-                    If sTablas(i, 2) = "tbl00001tk" Then
+                    ' Column 0 holds the table name, the same for the source file and the target
+                    ' table. tbl00001tk is read from the parent folder; every other table from the
+                    ' chosen folder.
+                    If sTablas(i, 0) = "tbl00001tk" Then
                         ' Mid is 1-based and LastIndexOf is 0-based, so this keeps the text before
                         ' the last backslash, which is the parent folder. For "C:\E\X",
                         ' LastIndexOf is 3 and the result is "C:\E". It relies on the trailing
@@ -53,7 +53,7 @@ Partial Public Class FrmUti02
                         If CStr(sRuta.Last) = "\" Then
                             sRuta = sRuta.Substring(0, sRuta.Length - 1)
                         End If
-                        sSql = "Select * from " + sTablas(i, 1)
+                        sSql = "Select * from " + sTablas(i, 0)
                         ODBConnectionAdm = OdbConnection.CreaConnection(sRuta, "AdminPAQ")
                     End If
                     ODBConnectionAdm.Open()
@@ -65,15 +65,15 @@ Partial Public Class FrmUti02
                     pgbTablas.Maximum = 100
                     pgbTablas.Minimum = 0
                     ' The label shows the target table name while its rows are processed.
-                    Label1.Text = sTablas(i, 2)
+                    Label1.Text = sTablas(i, 0)
                     ' Only tables whose bOpcChk entry is greater than zero get rows inserted.
                     If bOpcChk(i) > 0 Then ' verifica si se va insertar la tabla al vector bOpcChk
                         Dim con_sql As String
                         Dim Indice As Integer
                         For Indice = 0 To dtTablas.Rows.Count - 1
                             'declara un select na contra la tabla a insertar
-                            con_sql = sTablas(i, 3)
-                            Dim NombreTabla = sTablas(i, 2)
+                            con_sql = sTablas(i, 1)
+                            Dim NombreTabla = sTablas(i, 0)
 
 
                             ' A target name that matches no case inserts nothing, but the
@@ -310,6 +310,16 @@ Partial Public Class FrmUti02
             ' being processed when the error occurred. Nothing here undoes rows already inserted.
             MessageBox.Show(ex.Message & sTablas(i, 0))
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' Quita de la importación las tablas marcadas cuyo archivo no está en la carpeta de la empresa.
+    ''' </summary>
+    Private Sub LEER_ARCHIVOS_FALTANTES_EN_LISTA_ACTIVOS()
+        If txtRuta.Text = "" Then Exit Sub
+        For i As Integer = 0 To CInt(sTablas.Length / 2) - 1
+            If Not IO.File.Exists(IO.Path.Combine(txtRuta.Text, sTablas(i, 0) & ".dbf")) Then bOpcChk(i) = 0
+        Next
     End Sub
 
     ' Devuelve el valor como texto para una literal de cadena SQL, duplicando las comillas simples

@@ -25,6 +25,19 @@ Partial Public Class FrmUti02
         Return Regreso
     End Function
 
+    ''' <summary>
+    ''' 1 menú habilitado, 2 búsqueda de empresa habilitada, 3 panel de configuración visible.
+    ''' </summary>
+    Dim opc() As Boolean = {False, True, True, False}
+
+    Private Sub opcDerechosDisabled()
+        opc = {False, False, False, True}
+    End Sub
+
+    Private Sub EnComunEnabled()
+        opc = {False, True, True, False}
+    End Sub
+
     Private Sub ToolStripButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton1.Click
         opcDerechosDisabled()
 
@@ -59,6 +72,7 @@ Partial Public Class FrmUti02
             ' vaciarOpc catches its own errors and shows them, so this Catch never sees them and
             ' the panel lines below still run.
             vaciarOpc()
+            EnComunEnabled()
 
             pnlMenu.Enabled = opc(1)
             pnlBuscaProd.Enabled = opc(2)
