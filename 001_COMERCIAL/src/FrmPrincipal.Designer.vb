@@ -20,6 +20,12 @@ Partial Class FrmPrincipal
         Me.mnuPrincipal = New System.Windows.Forms.MenuStrip()
         Me.mnuArchivo = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuSalir = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuUtilerias = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuAcercaDe = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuNovedades = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuSaldoCero = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuValidacionPedidos = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuMigracionCatalogos = New System.Windows.Forms.ToolStripMenuItem()
         Me.stsPrincipal = New System.Windows.Forms.StatusStrip()
         Me.lblEmpresa = New System.Windows.Forms.ToolStripStatusLabel()
         Me.lblUsuario = New System.Windows.Forms.ToolStripStatusLabel()
@@ -29,7 +35,7 @@ Partial Class FrmPrincipal
         '
         'mnuPrincipal
         '
-        Me.mnuPrincipal.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuArchivo})
+        Me.mnuPrincipal.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuArchivo, Me.mnuUtilerias})
         Me.mnuPrincipal.Location = New System.Drawing.Point(0, 0)
         Me.mnuPrincipal.Name = "mnuPrincipal"
         Me.mnuPrincipal.Size = New System.Drawing.Size(800, 24)
@@ -44,6 +50,37 @@ Partial Class FrmPrincipal
         '
         Me.mnuSalir.Name = "mnuSalir"
         Me.mnuSalir.Text = "Salir"
+        '
+        'mnuUtilerias
+        '
+        Me.mnuUtilerias.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuAcercaDe, Me.mnuNovedades, Me.mnuSaldoCero, Me.mnuValidacionPedidos, Me.mnuMigracionCatalogos})
+        Me.mnuUtilerias.Name = "mnuUtilerias"
+        Me.mnuUtilerias.Text = "Utilerías"
+        '
+        'mnuAcercaDe
+        '
+        Me.mnuAcercaDe.Name = "mnuAcercaDe"
+        Me.mnuAcercaDe.Text = "Acerca de"
+        '
+        'mnuNovedades
+        '
+        Me.mnuNovedades.Name = "mnuNovedades"
+        Me.mnuNovedades.Text = "Novedades de la versión"
+        '
+        'mnuSaldoCero
+        '
+        Me.mnuSaldoCero.Name = "mnuSaldoCero"
+        Me.mnuSaldoCero.Text = "Saldo Cero"
+        '
+        'mnuValidacionPedidos
+        '
+        Me.mnuValidacionPedidos.Name = "mnuValidacionPedidos"
+        Me.mnuValidacionPedidos.Text = "Validación de pedidos"
+        '
+        'mnuMigracionCatalogos
+        '
+        Me.mnuMigracionCatalogos.Name = "mnuMigracionCatalogos"
+        Me.mnuMigracionCatalogos.Text = "Migración de catálogos"
         '
         'stsPrincipal
         '
@@ -81,6 +118,12 @@ Partial Class FrmPrincipal
     Friend WithEvents mnuPrincipal As System.Windows.Forms.MenuStrip
     Friend WithEvents mnuArchivo As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSalir As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuUtilerias As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAcercaDe As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNovedades As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSaldoCero As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuValidacionPedidos As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMigracionCatalogos As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents stsPrincipal As System.Windows.Forms.StatusStrip
     Friend WithEvents lblEmpresa As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents lblUsuario As System.Windows.Forms.ToolStripStatusLabel

@@ -21,4 +21,24 @@ Public Class FrmPrincipal
         Close()
     End Sub
 
+    Private Sub mnuAcercaDe_Click(sender As Object, e As EventArgs) Handles mnuAcercaDe.Click
+        FrmGen12.ShowDialog()
+    End Sub
+
+    Private Sub mnuNovedades_Click(sender As Object, e As EventArgs) Handles mnuNovedades.Click
+        FrmGen30.ShowDialog()
+    End Sub
+
+    Private Sub mnuSaldoCero_Click(sender As Object, e As EventArgs) Handles mnuSaldoCero.Click
+        FrmGen23.ShowDialog()
+    End Sub
+
+    Private Sub mnuValidacionPedidos_Click(sender As Object, e As EventArgs) Handles mnuValidacionPedidos.Click
+        FrmUti03.ShowDialog()
+    End Sub
+
+    Private Sub mnuMigracionCatalogos_Click(sender As Object, e As EventArgs) Handles mnuMigracionCatalogos.Click
+        FrmUti02.ShowDialog()
+    End Sub
+
 End Class
