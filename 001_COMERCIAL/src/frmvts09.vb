@@ -344,23 +344,23 @@ Public Class Frmvts09
                 Dim cmpIn, cmpFin, iAlm As Integer
 
                 For I As Integer = 0 To OdbConnection.lstCaracteristicas.Count - 1
-                    ' Entries in lstCaracteristicas are read here as dash-separated text: the
+                    ' Entries in lstCaracteristicas are read here as comma-separated text: the
                     ' product code first, then a value, then a quantity or further values.
-                    Dim sepCaract() As String = OdbConnection.lstCaracteristicas(I).Split("-")
+                    Dim sepCaract() As String = OdbConnection.lstCaracteristicas(I).Split(",")
 
                     If sepCaract(0) = OdbConnection.GCampo1 Then
-                        If I = 0 Then
+                        If DgvValores.RowCount = 0 Then
                             DgvValores.Rows.Add()
                         End If
-                        ' Only headers from column 1 through the fifth from last are searched. A
-                        ' match goes into row 0, and the running sum goes into the column three
-                        ' from the end.
-                        For J As Integer = 1 To DgvValores.Columns.Count - 5
+                        ' Headers from column 1 up to the one before the total are searched. A
+                        ' match goes into row 0, and the running sum goes into the total, the
+                        ' last column.
+                        For J As Integer = 1 To DgvValores.Columns.Count - 2
                             If DgvValores.Columns(J).HeaderText = sepCaract(1) Then
                                 DgvValores.Item(J, 0).Value = sepCaract(2)
                                 ' An empty cell adds as zero. A cell holding "2.00" plus an entry
                                 ' of 3 gives 5.00 at two decimals.
-                                DgvValores.Item(DgvValores.Columns.Count - 3, 0).Value = FormatNumber(DgvValores.Item(DgvValores.Columns.Count - 3, 0).Value + CDbl(sepCaract(2)), OdbConnection.iDecimalesUnidades)
+                                DgvValores.Item(DgvValores.Columns.Count - 1, 0).Value = FormatNumber(DgvValores.Item(DgvValores.Columns.Count - 1, 0).Value + CDbl(sepCaract(2)), OdbConnection.iDecimalesUnidades)
                                 Exit For
                             End If
                         Next
@@ -537,7 +537,7 @@ Public Class Frmvts09
 
     Private Sub DgvValores_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles DgvValores.CellEndEdit
         If banderaG = 1 Then
-            If e.ColumnIndex = DgvValores.Columns.Count - 3 Then
+            If e.ColumnIndex = DgvValores.Columns.Count - 1 Then
                 ' When configuration entry 47 for document type 102 is on, the suggested quantity
                 ' must equal the required one in the column four from the end. A different value
                 ' is replaced by the required amount.
@@ -569,7 +569,7 @@ Public Class Frmvts09
                     Dim lsCb As Boolean = IClsDevuelveDts.DevuelveValor(IIf(OdbConnection.sTipoSistema = "AdminPAQ", "CBANOBLI01", "CBANOBLIGATORIOEXISTENCIA"), IIf(OdbConnection.sTipoSistema = "AdminPAQ", "mgw10000", "admParametros"), "", "I")
 
                     If lsCb = True Then
-                        If DgvValores.Columns(5).Visible = True Then
+                        If DgvValores.Columns(DgvValores.Columns.Count - 2).Visible = True Then
                             If CDbl(DgvValores.Item(DgvValores.Columns.Count - 2, e.RowIndex).Value) < CDbl(DgvValores.Item(e.ColumnIndex, e.RowIndex).Value) Then
                                 MsgBox("No hay suficientes existencias para realizar esta operación")
                                 DgvValores.Item(e.ColumnIndex, e.RowIndex).Value = FormatNumber(0, OdbConnection.iDecimalesUnidades)
@@ -587,7 +587,7 @@ Public Class Frmvts09
             ' The total is rewritten after every column, so it holds the full sum when the loop
             ' ends. Empty cells are skipped. Row 0 with values 2 and 3 gives "5.00" at two
             ' decimals.
-            For col As Integer = 4 To DgvValores.Columns.Count - 2
+            For col As Integer = 1 To DgvValores.Columns.Count - 2
                 If DgvValores.Item(col, 0).Value <> "" Then
                     sumaTotal += CDbl(DgvValores.Item(col, 0).Value)
                 End If
@@ -652,7 +652,7 @@ Public Class Frmvts09
                                         If J < DgvValores.Columns.Count - 1 Then
                                             cadena &= DgvValores.Columns.Item(J).HeaderText & ","
                                             cadena = sCodProd & "," & cadena & DgvValores.Item(J, I).Value & ","
-                                            cadena = cadena.Substring(1, cadena.Length - 2)
+                                            cadena = cadena.Substring(0, cadena.Length - 1)
                                             If buscaCaracteristica(cadena) = False Then
 
                                                 ' The removal runs here only when lblElimina is
@@ -689,7 +689,7 @@ Public Class Frmvts09
                                     OdbConnection.lstCaracteristicas.RemoveAll(Function(lstProd As String) lstProd.Substring(0, lstProd.LastIndexOf(",")) = cadena.Substring(0, cadena.LastIndexOf(",")))
                                 End If
 
-                                Dim separador() As String = cadena.Split("-")
+                                Dim separador() As String = cadena.Split(",")
                                 If separador(2) <> "0" Then
                                     OdbConnection.lstCaracteristicas.Add(cadena)
                                 End If
@@ -700,9 +700,9 @@ Public Class Frmvts09
                 End If
             Next
             If banderaG <> 1 Then
-                ' Outside mode 1, the total comes from row 0, column three from the end. This
-                ' replaces whatever the loop added up.
-                total = DgvValores.Item(DgvValores.Columns.Count - 3, 0).Value
+                ' Outside mode 1, the total comes from row 0, the last column. This replaces
+                ' whatever the loop added up.
+                total = DgvValores.Item(DgvValores.Columns.Count - 1, 0).Value
             End If
 
             ' The bill-of-materials check applies only when dCantReq is positive. Zero skips it.
