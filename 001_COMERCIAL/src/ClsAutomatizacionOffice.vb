@@ -461,6 +461,11 @@ Partial Public Class ClsAutomatizacionOffice
         Dim sClipBoard As String = ""
         'Carga informacion de grid a  "datos en  clipboard"
         For i = 0 To filas - 1
+            For k = 0 To flag - 1
+                For j = 0 To columnas - 1
+                    If dataGrid.Columns(j).HeaderText = Trim(arr(k)) Then sClipBoard &= dataGrid.Rows(i).Cells(j).Value & vbTab
+                Next
+            Next
             For j = 0 To columnas - 1
                 If dataGrid.Columns(j).Visible = True Then '24/09/2022 para sacar las columnas ocultas       
                     ' Main and hidden columns are left out of the pasted text. Nulls become two
@@ -815,7 +820,7 @@ Partial Public Class ClsAutomatizacionOffice
                     ' Keeps the text before the last backslash. "C:\Datos\Emp1" has it at index 8,
                     ' so Mid returns "C:\Datos". A path with no backslash passes length -1, and
                     ' Mid throws.
-                    Dim rutaDirectorioDatos As String = Mid(datosPrincipal, 1, datosPrincipal.LastIndexOf("\"))
+                    Dim rutaDirectorioDatos As String = If(OdbConnection.sTipoSistema = "AdminPAQ", Mid(datosPrincipal, 1, datosPrincipal.LastIndexOf("\")), "CompacWAdmin")
                     ' The user table is read through the directory connection, which is switched
                     ' back to the company path before later queries. A throw between the two calls
                     ' leaves the directory connection active.
@@ -941,7 +946,7 @@ Partial Public Class ClsAutomatizacionOffice
             Dim dtsDatosCorreo As DataTable = ICLSDevuelveDts.DevuelveDTS("TK2.*, MSN.asunto, MSN.cuerpo, MSN.firma", "tbl00002tk TK2 LEFT JOIN tbl00003tk MSN ON TK2.operacion = MSN.operacion AND TK2.subopera = MSN.subopera", "WHERE TK2.ident = " & idMensaje, 0).Tables(0)
             'Obtener emails...
             Dim datosPrincipal As String = FrmPrincipal.PRutaEmpresa
-            Dim rutaDirectorioDatos As String = Mid(datosPrincipal, 1, datosPrincipal.LastIndexOf("\"))
+            Dim rutaDirectorioDatos As String = If(OdbConnection.sTipoSistema = "AdminPAQ", Mid(datosPrincipal, 1, datosPrincipal.LastIndexOf("\")), "CompacWAdmin")
             Dim dtsUsuarios As DataTable
 
             OdbConnection.CreaConnection(rutaDirectorioDatos, OdbConnection.sTipoSistema)
@@ -960,7 +965,7 @@ Partial Public Class ClsAutomatizacionOffice
             End If
 
             objMessageDeje = New System.Net.Mail.MailMessage()
-            objEmailDeje = New System.Net.Mail.SmtpClient()
+            objEmailDeje = New System.Net.Mail.SmtpClient(srv_SMTP)
 
             von = ICLSDevuelveDts.DevuelveValor("Valida", "tblconceptostk", "WHERE ctipodoc = 5000", "S")
 

@@ -1,0 +1,39 @@
+Imports System.Data.SqlClient
+
+Public Class PruebasDatos
+
+    Public Sub New()
+        IniciarDetrasDeLicencia()
+    End Sub
+
+    <Fact>
+    Public Sub LeeYEscribeRenglonesPorLaConexionSQL()
+        Dim mantto As New ClsManttoTablas
+        Dim consulta As New CLSdevuelveDts
+        mantto.operacion("DELETE FROM tblconceptostk WHERE ctipodoc=9001")
+        Assert.Equal(2, mantto.operacion("INSERT INTO tblconceptostk (ident, clave, descrip, ctipodoc) VALUES (1, 'A', 'Uno', 9001), (2, 'B', NULL, 9001)"))
+
+        Dim dts As DataSet = consulta.DevuelveDTS("clave, descrip", "tblconceptostk TC", "WHERE ctipodoc=9001 ORDER BY ident")
+        Assert.Equal("TBL1", dts.Tables(0).TableName)
+        Assert.Equal("tblconceptostk", consulta.DevuelveDTS("clave", "tblconceptostk TC", "WHERE ctipodoc=9001", 0).Tables(0).TableName)
+        Assert.Equal({"A", "B"}, dts.Tables(0).AsEnumerable().Select(Function(r) r("clave").ToString.Trim))
+
+        Assert.Equal("Uno", consulta.DevuelveValor("descrip", "tblconceptostk", "WHERE ctipodoc=9001 AND ident=1", "S").Trim)
+        Assert.Equal("NULL", consulta.DevuelveValor("descrip", "tblconceptostk", "WHERE ctipodoc=9001 AND ident=2", "S"))
+        Assert.Equal("", consulta.DevuelveValor("descrip", "tblconceptostk", "WHERE ctipodoc=9001 AND ident=3", "S"))
+        Assert.Equal("0", consulta.DevuelveValor("SUM(ident)", "tblconceptostk", "WHERE ctipodoc=9002", "I"))
+        Assert.Equal(1, consulta.DevuelveBand("ident", "tblconceptostk", "WHERE ctipodoc=9001 AND clave='B'"))
+        Assert.Equal(0, consulta.DevuelveBand("ident", "tblconceptostk", "WHERE ctipodoc=9001 AND clave='C'"))
+
+        mantto.operacion("UPDATE tblconceptostk SET descrip='Dos' WHERE ctipodoc=9001 AND ident=2")
+        Assert.Equal("Dos", consulta.DevuelveValor("descrip", "tblconceptostk", "WHERE ctipodoc=9001 AND ident=2", "S").Trim)
+    End Sub
+
+    <Fact>
+    Public Sub UnErrorDeSQLLlegaComoSqlException()
+        Dim ex = Assert.Throws(Of SqlException)(Sub() New ClsManttoTablas().operacion("UPDATE tablainexistente SET x=1"))
+        Assert.Contains("tablainexistente", ex.Message)
+        Assert.Throws(Of SqlException)(Sub() New CLSdevuelveDts().DevuelveDTS("x", "tblconceptostk", "WHERE"))
+    End Sub
+
+End Class
