@@ -26,7 +26,7 @@ CREATE TABLE estruc_producto (padre VARCHAR(30), codigo VARCHAR(30), producto VA
 CREATE TABLE tiempome (ident INT IDENTITY(1,1) PRIMARY KEY, identpp INT, tipo INT, fecha DATETIME, horas DECIMAL(18,4), identtc INT);
 CREATE TABLE dias_no_laborales (fecha DATETIME, turno INT, concepto VARCHAR(100), maquina VARCHAR(20), idtblconce INT, idtblturno INT);
 CREATE TABLE tblcostoclasif (idcostocla INT, idvalorcla INT, idproducto INT, anioperiod INT, costoper1 DECIMAL(18,4), costoper2 DECIMAL(18,4), costoper3 DECIMAL(18,4), costoper4 DECIMAL(18,4), costoper5 DECIMAL(18,4), costoper6 DECIMAL(18,4), costoper7 DECIMAL(18,4), costoper8 DECIMAL(18,4), costoper9 DECIMAL(18,4), costoper10 DECIMAL(18,4), costoper11 DECIMAL(18,4), costoper12 DECIMAL(18,4));
-CREATE TABLE tblDistribucion (folio INT, fecha DATETIME, ordenpro VARCHAR(60), idprodu01 INT, idservic INT, cantidad DECIMAL(18,4), costouni DECIMAL(18,4), costoord DECIMAL(18,4), factor DECIMAL(18,4), resultad DECIMAL(18,4), composic DECIMAL(18,4), distribu DECIMAL(18,4), costonue DECIMAL(18,4));
+CREATE TABLE tblDistribucion (folio INT, fecha DATETIME, Ordenpro VARCHAR(60), idprodu01 INT, idservic INT, cantidad DECIMAL(18,4), costouni DECIMAL(18,4), costoord DECIMAL(18,4), factor DECIMAL(18,4), resultad DECIMAL(18,4), composic DECIMAL(18,4), distribu DECIMAL(18,4), costonue DECIMAL(18,4));
 CREATE TABLE tblfactorServ (idfactor INT, idservicio INT, idprodu01 INT, factor DECIMAL(18,4));
 CREATE TABLE cat_sustitutos (cidprodu01 INT, cidprodu02 INT, cidprodu03 INT, factor DECIMAL(18,4));
 CREATE TABLE unidad_conversion (ident INT, cidprodu01 INT, codigop VARCHAR(30), nombrep VARCHAR(100), uenom VARCHAR(30), uanom VARCHAR(30), factconv DECIMAL(18,4), uidestruc INT, uidadmin INT);
