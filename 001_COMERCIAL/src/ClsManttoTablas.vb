@@ -14,11 +14,11 @@ Public Class ClsManttoTablas
     ''' <summary>
     ''' Deja el pedido (folio, tipo, serie, partida) en el estado dado y lo anota en la bitácora.
     ''' </summary>
-    Public Sub mtoSeguimientoLog(folio As Object, estado As Integer, usuario As Object, motivo As Object, comentario As String, bandera1 As String, bandera2 As String, tipodoc As Object, serie As Object, partida As Object)
+    Public Sub mtoSeguimientoLog(folio As Object, estado As Integer, valor As Object, motivo As Object, texto As String, bandera1 As String, bandera2 As String, tipodoc As Object, serie As Object, partida As Object)
         Ejecuta("UPDATE seguimiento SET estado=@estado WHERE cfolio=@folio AND tipodoc=@tipodoc AND serie=@serie AND partida=@partida",
                 estado, folio, tipodoc, serie, partida)
-        Ejecuta("INSERT INTO seguimientolog (cfolio, estado, usuario, motivo, comentario, tipodoc, serie, partida, fecha) VALUES (@folio, @estado, @usuario, @motivo, @comentario, @tipodoc, @serie, @partida, @fecha)",
-                folio, estado, usuario, motivo, comentario, tipodoc, serie, partida, Now)
+        Ejecuta("INSERT INTO seguimientolog (cfolio, estado, valor, motivo, texto, tipodoc, serie, partida, fecha) VALUES (@folio, @estado, @valor, @motivo, @texto, @tipodoc, @serie, @partida, @fecha)",
+                folio, estado, valor, motivo, texto, tipodoc, serie, partida, Now)
     End Sub
 
     Public Sub mtoLog_Reprograma(usuario As String, lote As String, idprodu01 As Object, motivo As Object, opcion As Object, tmuerto As Double, loteref As String)

@@ -21,7 +21,7 @@ Public Module FuncionesGlobales
     End Enum
 
     ''' <summary>
-    ''' The permission level of the signed-in user when the key is theirs; 0 for a wrong key. The
+    ''' The permission level (acceso) of the signed-in user when the key is theirs; 0 for a wrong key. The
     ''' users table is read where FrmGen23 reads it, and the company connection is put back.
     ''' </summary>
     Public Function ValidaUsuario(ByRef sClave As String) As Byte
@@ -33,13 +33,13 @@ Public Module FuncionesGlobales
             OdbConnection.CreaConnection("CompacWAdmin", OdbConnection.sTipoSistema)
         End If
         Try
-            dtUsuarios = New CLSdevuelveDts().DevuelveDTS("iduser, clave, nivel", "tbl00001tk").Tables(0)
+            dtUsuarios = New CLSdevuelveDts().DevuelveDTS("iduser, clave, acceso", "tbl00001tk").Tables(0)
         Finally
             OdbConnection.CreaConnection(sRuta, OdbConnection.sTipoSistema)
         End Try
         For Each renglon As DataRow In dtUsuarios.Rows
             If renglon("iduser").ToString.Trim = FrmPrincipal.Usuario AndAlso sClave <> "" AndAlso renglon("clave").ToString.Trim = sClave Then
-                Return CByte(renglon("nivel"))
+                Return CByte(renglon("acceso"))
             End If
         Next
         Return 0
