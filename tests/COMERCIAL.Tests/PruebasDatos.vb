@@ -31,9 +31,9 @@ Public Class PruebasDatos
 
     <Fact>
     Public Sub UnErrorDeSQLLlegaComoSqlException()
-        Dim ex = Assert.Throws(Of SqlException)(Sub() New ClsManttoTablas().operacion("UPDATE tablainexistente SET x=1"))
+        Dim ex = Assert.Throws(Of SqlException)(Sub() Call New ClsManttoTablas().operacion("UPDATE tablainexistente SET x=1"))
         Assert.Contains("tablainexistente", ex.Message)
-        Assert.Throws(Of SqlException)(Sub() New CLSdevuelveDts().DevuelveDTS("x", "tblconceptostk", "WHERE"))
+        Assert.Throws(Of SqlException)(Sub() Call New CLSdevuelveDts().DevuelveDTS("x", "tblconceptostk", "WHERE"))
     End Sub
 
 End Class
