@@ -212,7 +212,7 @@ Partial Class FrmApt01
         Me.CFECHAFABRICACION.Name = "CFECHAFABRICACION"
         Me.CFECHAFABRICACION.Resizable = System.Windows.Forms.DataGridViewTriState.[False]
         Me.CFECHAFABRICACION.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
-        Me.CFECHAFABRICACION.Width = 130
+        Me.CFECHAFABRICACION.Width = 150
         '
         'CFECHACADUCIDAD
         '
@@ -224,7 +224,7 @@ Partial Class FrmApt01
         Me.CFECHACADUCIDAD.Name = "CFECHACADUCIDAD"
         Me.CFECHACADUCIDAD.Resizable = System.Windows.Forms.DataGridViewTriState.[True]
         Me.CFECHACADUCIDAD.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
-        Me.CFECHACADUCIDAD.Width = 115
+        Me.CFECHACADUCIDAD.Width = 150
         '
         'CEXISTENCIA
         '

@@ -386,7 +386,7 @@ Partial Class FrmGen08
         Me.Aident.Name = "Aident"
         Me.Aident.ReadOnly = True
         Me.Aident.Visible = False
-        Me.Aident.Width = 150
+        Me.Aident.Width = 225
         '
         'dgvCatAConcep
         '

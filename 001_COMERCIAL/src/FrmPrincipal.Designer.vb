@@ -20,6 +20,10 @@ Partial Class FrmPrincipal
         Me.mnuPrincipal = New System.Windows.Forms.MenuStrip()
         Me.mnuArchivo = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuSalir = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuProduccion = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuEntradas = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuConfiguracion = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuConfiguracionGeneral = New System.Windows.Forms.ToolStripMenuItem()
         Me.stsPrincipal = New System.Windows.Forms.StatusStrip()
         Me.lblEmpresa = New System.Windows.Forms.ToolStripStatusLabel()
         Me.lblUsuario = New System.Windows.Forms.ToolStripStatusLabel()
@@ -29,7 +33,7 @@ Partial Class FrmPrincipal
         '
         'mnuPrincipal
         '
-        Me.mnuPrincipal.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuArchivo})
+        Me.mnuPrincipal.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuArchivo, Me.mnuProduccion, Me.mnuConfiguracion})
         Me.mnuPrincipal.Location = New System.Drawing.Point(0, 0)
         Me.mnuPrincipal.Name = "mnuPrincipal"
         Me.mnuPrincipal.Size = New System.Drawing.Size(800, 24)
@@ -44,6 +48,28 @@ Partial Class FrmPrincipal
         '
         Me.mnuSalir.Name = "mnuSalir"
         Me.mnuSalir.Text = "Salir"
+        '
+        'mnuProduccion
+        '
+        Me.mnuProduccion.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuEntradas})
+        Me.mnuProduccion.Name = "mnuProduccion"
+        Me.mnuProduccion.Text = "Producción"
+        '
+        'mnuEntradas
+        '
+        Me.mnuEntradas.Name = "mnuEntradas"
+        Me.mnuEntradas.Text = "Entradas"
+        '
+        'mnuConfiguracion
+        '
+        Me.mnuConfiguracion.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuConfiguracionGeneral})
+        Me.mnuConfiguracion.Name = "mnuConfiguracion"
+        Me.mnuConfiguracion.Text = "Configuración"
+        '
+        'mnuConfiguracionGeneral
+        '
+        Me.mnuConfiguracionGeneral.Name = "mnuConfiguracionGeneral"
+        Me.mnuConfiguracionGeneral.Text = "Configuración General"
         '
         'stsPrincipal
         '
@@ -81,6 +107,10 @@ Partial Class FrmPrincipal
     Friend WithEvents mnuPrincipal As System.Windows.Forms.MenuStrip
     Friend WithEvents mnuArchivo As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSalir As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuProduccion As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEntradas As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuConfiguracion As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuConfiguracionGeneral As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents stsPrincipal As System.Windows.Forms.StatusStrip
     Friend WithEvents lblEmpresa As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents lblUsuario As System.Windows.Forms.ToolStripStatusLabel

@@ -21,4 +21,14 @@ Public Class FrmPrincipal
         Close()
     End Sub
 
+    Private Sub mnuEntradas_Click(sender As Object, e As EventArgs) Handles mnuEntradas.Click
+        bDevolucion = 0
+        tipoMovimiento = "Entrada"
+        FrmApt01.ShowDialog()
+    End Sub
+
+    Private Sub mnuConfiguracionGeneral_Click(sender As Object, e As EventArgs) Handles mnuConfiguracionGeneral.Click
+        FrmGen08.ShowDialog()
+    End Sub
+
 End Class
