@@ -2,6 +2,7 @@ Partial Public Class FrmGen08
     Inherits System.Windows.Forms.Form
 
     Public Sub New()
+        'InitializeComponent y las partes 3 y 6 (FrmGen08.Designer.vb, .3, .5) quedan fuera del build y la parte 5 no existe (ver README.md): los controles se crean en sus declaraciones
         InitializeComponentPart2()
         InitializeComponentPart4()
         InitializeComponentPart7()
