@@ -20,6 +20,10 @@ Partial Class FrmPrincipal
         Me.mnuPrincipal = New System.Windows.Forms.MenuStrip()
         Me.mnuArchivo = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuSalir = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuProduccion = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuEntradas = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuConfiguracion = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuConfiguracionGeneral = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuUtilerias = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuAcercaDe = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuNovedades = New System.Windows.Forms.ToolStripMenuItem()
@@ -35,7 +39,7 @@ Partial Class FrmPrincipal
         '
         'mnuPrincipal
         '
-        Me.mnuPrincipal.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuArchivo, Me.mnuUtilerias})
+        Me.mnuPrincipal.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuArchivo, Me.mnuProduccion, Me.mnuConfiguracion, Me.mnuUtilerias})
         Me.mnuPrincipal.Location = New System.Drawing.Point(0, 0)
         Me.mnuPrincipal.Name = "mnuPrincipal"
         Me.mnuPrincipal.Size = New System.Drawing.Size(800, 24)
@@ -51,36 +55,27 @@ Partial Class FrmPrincipal
         Me.mnuSalir.Name = "mnuSalir"
         Me.mnuSalir.Text = "Salir"
         '
-        'mnuUtilerias
+        'mnuProduccion
         '
-        Me.mnuUtilerias.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuAcercaDe, Me.mnuNovedades, Me.mnuSaldoCero, Me.mnuValidacionPedidos, Me.mnuMigracionCatalogos})
-        Me.mnuUtilerias.Name = "mnuUtilerias"
-        Me.mnuUtilerias.Text = "Utilerías"
+        Me.mnuProduccion.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuEntradas})
+        Me.mnuProduccion.Name = "mnuProduccion"
+        Me.mnuProduccion.Text = "Producción"
         '
-        'mnuAcercaDe
+        'mnuEntradas
         '
-        Me.mnuAcercaDe.Name = "mnuAcercaDe"
-        Me.mnuAcercaDe.Text = "Acerca de"
+        Me.mnuEntradas.Name = "mnuEntradas"
+        Me.mnuEntradas.Text = "Entradas"
         '
-        'mnuNovedades
+        'mnuConfiguracion
         '
-        Me.mnuNovedades.Name = "mnuNovedades"
-        Me.mnuNovedades.Text = "Novedades de la versión"
+        Me.mnuConfiguracion.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuConfiguracionGeneral})
+        Me.mnuConfiguracion.Name = "mnuConfiguracion"
+        Me.mnuConfiguracion.Text = "Configuración"
         '
-        'mnuSaldoCero
+        'mnuConfiguracionGeneral
         '
-        Me.mnuSaldoCero.Name = "mnuSaldoCero"
-        Me.mnuSaldoCero.Text = "Saldo Cero"
-        '
-        'mnuValidacionPedidos
-        '
-        Me.mnuValidacionPedidos.Name = "mnuValidacionPedidos"
-        Me.mnuValidacionPedidos.Text = "Validación de pedidos"
-        '
-        'mnuMigracionCatalogos
-        '
-        Me.mnuMigracionCatalogos.Name = "mnuMigracionCatalogos"
-        Me.mnuMigracionCatalogos.Text = "Migración de catálogos"
+        Me.mnuConfiguracionGeneral.Name = "mnuConfiguracionGeneral"
+        Me.mnuConfiguracionGeneral.Text = "Configuración General"
         '
         'stsPrincipal
         '
@@ -118,6 +113,10 @@ Partial Class FrmPrincipal
     Friend WithEvents mnuPrincipal As System.Windows.Forms.MenuStrip
     Friend WithEvents mnuArchivo As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSalir As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuProduccion As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEntradas As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuConfiguracion As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuConfiguracionGeneral As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuUtilerias As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuAcercaDe As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuNovedades As System.Windows.Forms.ToolStripMenuItem
