@@ -167,7 +167,7 @@ Public Class FrmGen23
     End Function
 
     Private Sub FrmGen23_HandleDestroyed(sender As Object, e As EventArgs) Handles MyBase.HandleDestroyed
-        Me.Dispose()
+        If Not Disposing Then Me.Dispose()
     End Sub
 
     Private Sub tstConsulta_Click(sender As Object, e As EventArgs) Handles tstConsulta.Click

@@ -157,7 +157,7 @@ Public Class FrmUti03
             For Cont = 0 To dtConsolidada.Rows.Count - 1
                 ' Only the first grid column, the folio with its suffix, is visible. Order
                 ' identity is carried by that text alone.
-                dgvFuente.Rows.Add(dtConsolidada(Cont)("cfolio").ToString.Trim, dtConsolidada(Cont)("crazonso01").ToString.Trim, dtConsolidada(Cont)("ctextoex01").ToString.Trim, dtConsolidada(Cont)("cunidade01").ToString.Trim, dtConsolidada(Cont)("ccodigoc01").ToString.Trim, dtConsolidada(Cont)("ciddocum01").ToString.Trim, dtConsolidada(Cont)("cserieDO01").ToString.Trim)
+                dgvFuente.Rows.Add(dtConsolidada(Cont)("cfolio").ToString.Trim, dtConsolidada(Cont)("crazonso01").ToString.Trim, dtConsolidada(Cont)("ctextoex01").ToString.Trim, dtConsolidada(Cont)("cunidade01").ToString.Trim)
             Next
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -325,6 +325,6 @@ Public Class FrmUti03
     End Sub
 
     Private Sub FrmUti03_HandleDestroyed(sender As Object, e As EventArgs) Handles MyBase.HandleDestroyed
-        MyBase.Dispose()
+        If Not Disposing Then MyBase.Dispose()
     End Sub
 End Class

@@ -97,6 +97,7 @@ Partial Class Frmvts09
         DataGridViewCellStyle4.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.DgvValores.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle4
         Me.DgvValores.ColumnHeadersHeight = 30
+        Me.Citems.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.DgvValores.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Citems})
         DataGridViewCellStyle5.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle5.BackColor = System.Drawing.SystemColors.Window

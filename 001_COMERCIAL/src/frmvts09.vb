@@ -882,7 +882,7 @@ Public Class Frmvts09
     Private Sub Frmvts09_HandleDestroyed(sender As Object, e As EventArgs) Handles MyBase.HandleDestroyed
         ' The form is disposed as soon as its window handle is gone, so it cannot be shown again
         ' after closing.
-        Me.Dispose()
+        If Not Disposing Then Me.Dispose()
     End Sub
 
     Private Function sqlTexto(ByVal valor As String) As String
