@@ -97,7 +97,6 @@ Partial Class Frmvts09
         DataGridViewCellStyle4.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.DgvValores.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle4
         Me.DgvValores.ColumnHeadersHeight = 30
-        Me.Citems.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.DgvValores.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Citems})
         DataGridViewCellStyle5.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle5.BackColor = System.Drawing.SystemColors.Window
@@ -119,7 +118,7 @@ Partial Class Frmvts09
         Me.DgvValores.RowHeadersDefaultCellStyle = DataGridViewCellStyle6
         Me.DgvValores.RowHeadersVisible = False
         Me.DgvValores.RowHeadersWidth = 51
-        Me.DgvValores.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullColumnSelect
+        Me.DgvValores.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
         Me.DgvValores.Size = New System.Drawing.Size(695, 126)
         Me.DgvValores.TabIndex = 23
         '
