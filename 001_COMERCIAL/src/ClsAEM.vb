@@ -13,7 +13,7 @@ Public Class ClsAEM
     Dim iClsManttoTablas As New ClsManttoTablas()
     Dim dtsEnlaza As DataSet
     Dim dgv_menu As New DataGridView
-    Dim ConexionOle As New OleDb.OleDbConnection
+    Dim ConexionOle As OleDb.OleDbConnection
     ''' <summary>
     ''' Up to 1000 entries. Columns 0-3 are copied from the helper grid as idmenu, nombrem, edom and
     ''' image; column 4 is written only by PasaDatoIzquierda. A query with more than 1000 rows would
@@ -87,8 +87,8 @@ Public Class ClsAEM
     Public Sub ItemSeleccD(dgv_dispo As DataGridView, ByRef nombrea As String, ByRef idtema As String)
         If dgv_dispo.RowCount > 0 Then
             If dgv_dispo.SelectedRows.Count > 0 Then
-                nombrea = dgv_dispo.Item(2, dgv_dispo.CurrentRow.Index).Value.ToString()
-                idtema = dgv_dispo.Item(3, dgv_dispo.CurrentRow.Index).Value.ToString()
+                nombrea = dgv_dispo.Item(1, dgv_dispo.CurrentRow.Index).Value.ToString()
+                idtema = dgv_dispo.Item(2, dgv_dispo.CurrentRow.Index).Value.ToString()
             End If
         End If
     End Sub
@@ -100,8 +100,8 @@ Public Class ClsAEM
     Public Sub ItemSeleccU(dgv_usados As DataGridView, ByRef nombreq As String, ByRef idtemq As String)
         If dgv_usados.RowCount > 0 Then
             If dgv_usados.SelectedRows.Count > 0 Then
-                nombreq = dgv_usados.Item(2, dgv_usados.CurrentRow.Index).Value.ToString()
-                idtemq = dgv_usados.Item(3, dgv_usados.CurrentRow.Index).Value.ToString()
+                nombreq = dgv_usados.Item(1, dgv_usados.CurrentRow.Index).Value.ToString()
+                idtemq = dgv_usados.Item(2, dgv_usados.CurrentRow.Index).Value.ToString()
             End If
         End If
     End Sub
@@ -130,7 +130,7 @@ Public Class ClsAEM
             dgv_usados.Rows.Insert(0, image, nombrea, idtema)
             dgv_dispo.Rows.Remove(dgv_dispo.CurrentRow)
             ' Only rows 0-15 of valores are scanned when flagging the entry as in use.
-            For i As Integer = 0 To 15
+            For i As Integer = 0 To 999
                 If valores(i, 0) = idtema Then
                     valores(i, 2) = "1"
                 End If
@@ -150,7 +150,7 @@ Public Class ClsAEM
             ai.AsignarIconos(nombre, image)
             dgv_dispo.Rows.Insert(0, image, nombreq, idtemq)
             dgv_usados.Rows.Remove(dgv_usados.CurrentRow)
-            For i As Integer = 0 To 15
+            For i As Integer = 0 To 999
                 If valores(i, 0) = idtemq Then
                     valores(i, 4) = "0"
                 End If
@@ -193,7 +193,7 @@ Public Class ClsAEM
                 ' idu is an Integer, so the cell text is converted on assignment. Non-numeric text
                 ' throws an exception, which the Catch below handles.
                 idu = dgv_usados(2, i).Value.ToString()
-                For j As Integer = 0 To 15
+                For j As Integer = 0 To 999
                     If valores(j, 0) = idu Then
                         ' + binds tighter than &, so the slot number written is i + 1.
                         iClsManttoTablas.operacion("UPDATE tksmenu SET idc=" & i + 1 & "where idmenu=" & idu)
@@ -203,7 +203,7 @@ Public Class ClsAEM
             Next
             For i As Integer = 0 To num7 - 1
                 idd = dgv_dispo(2, i).Value.ToString()
-                For j As Integer = 0 To 15
+                For j As Integer = 0 To 999
                     If valores(j, 0) = idd Then
                         ActualizaDatos(" tksmenu ", " edom ", valores(j, 4), "idmenu=" & idd)
                     End If
@@ -249,7 +249,7 @@ Public Class ClsAEM
             Return t
         Finally
             ' Runs on both branches, whether or not the query succeeded.
-            ConexionOle.Close()
+            ConexionOle?.Close()
         End Try
     End Function
 
@@ -268,7 +268,7 @@ Public Class ClsAEM
         ' Relies on at most eight rows having edom=1, which PasaDatoDerecha enforces. A ninth row
         ' would exceed bot's bounds.
         If reg > 0 Then
-            For i As Integer = 0 To 6
+            For i As Integer = 0 To 7
                 bot(i, 0) = ""
                 bot(i, 1) = ""
                 bole(i, 0) = "False"
@@ -339,7 +339,7 @@ Public Class ClsAEM
                 End Select
             Next
         Else
-            For i As Integer = 0 To 6
+            For i As Integer = 0 To 7
                 bole(i, 0) = "False"
                 bole(i, 1) = ""
             Next
@@ -534,7 +534,7 @@ Public Class ClsAEM
 
     Public Sub cierraconex()
         ' Anything other than Closed (0) is treated as open.
-        If ConexionOle.State > 0 Then
+        If ConexionOle?.State > 0 Then
             ConexionOle.Close()
         End If
     End Sub
@@ -546,7 +546,7 @@ Public Class ClsAEM
     ''' </summary>
     Private Sub OptenerNombreImagen(id As String, ByRef nombreimagen As String)
         Dim ids As Integer = CInt(id)
-        For i As Integer = 0 To 16
+        For i As Integer = 0 To 999
             ' In VB, a string compared with Nothing is treated as "", so both tests skip the same
             ' empty rows.
             If valores(i, 0) <> Nothing Or valores(i, 0) <> "" Then
@@ -564,7 +564,7 @@ Public Class ClsAEM
     ''' has no access rows, bole is left as it is and button states are not touched.
     ''' </summary>
     Public Sub HabilitaBoton(tst1 As ToolStripButton, tst2 As ToolStripButton, tst3 As ToolStripButton, tst4 As ToolStripButton, tst5 As ToolStripButton, tst6 As ToolStripButton, tst7 As ToolStripButton, tst8 As ToolStripButton, IDuser As Integer, bole(,) As String)
-        dts = consulta.DevuelveDTS(" nomm ", " tksmenu ", " WHERE edom=1 and estado=1", 0)
+        dts = consulta.DevuelveDTS(" nomm ", " tksmenu ", " WHERE edom=1 and estado=1 order by idc", 0)
         Dim dtx As DataTable = dts.Tables(0)
         If dtx.Rows.Count > 0 Then
             Dim dts0 As DataTable = consulta.DevuelveDTS(" idacceso, edoitem ", " tblaccesostks ", " WHERE iduser=" & IDuser, 0).Tables(0)
@@ -602,7 +602,7 @@ Public Class ClsAEM
         For i As Integer = 0 To 7
             Select Case i
                 Case 0
-                    If bole(i, 2) = "True" Then
+                    If bole(i, 1) = "True" Then
                         tst1.Enabled = CBool(1)
                     Else
                         tst1.Enabled = CBool(0)
@@ -614,19 +614,19 @@ Public Class ClsAEM
                         tst2.Enabled = CBool(0)
                     End If
                 Case 2
-                    If bole(i, 2) = "True" Then
+                    If bole(i, 1) = "True" Then
                         tst3.Enabled = CBool(1)
                     Else
                         tst3.Enabled = CBool(0)
                     End If
                 Case 3
-                    If bole(i, 2) = "True" Then
+                    If bole(i, 1) = "True" Then
                         tst4.Enabled = CBool(1)
                     Else
                         tst4.Enabled = CBool(0)
                     End If
                 Case 4
-                    If bole(i, 0) = "True" Then
+                    If bole(i, 1) = "True" Then
                         tst5.Enabled = CBool(1)
                     Else
                         tst5.Enabled = CBool(0)
@@ -635,16 +635,16 @@ Public Class ClsAEM
                     If bole(i, 1) = "True" Then
                         tst6.Enabled = CBool(1)
                     Else
-                        tst6.Visible = CBool(0)
+                        tst6.Enabled = CBool(0)
                     End If
                 Case 6
-                    If bole(i, 2) = "True" Then
+                    If bole(i, 1) = "True" Then
                         tst7.Enabled = CBool(1)
                     Else
                         tst7.Enabled = CBool(0)
                     End If
                 Case 7
-                    If bole(i, 2) = "True" Then
+                    If bole(i, 1) = "True" Then
                         tst8.Enabled = CBool(1)
                     Else
                         tst8.Enabled = CBool(0)

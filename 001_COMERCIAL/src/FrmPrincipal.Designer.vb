@@ -24,10 +24,21 @@ Partial Class FrmPrincipal
         Me.mnuEntradas = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuConfiguracion = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuConfiguracionGeneral = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuAccesosDirectos = New System.Windows.Forms.ToolStripMenuItem()
+        Me.tlsAccesos = New System.Windows.Forms.ToolStrip()
+        Me.tsb1 = New System.Windows.Forms.ToolStripButton()
+        Me.tsb2 = New System.Windows.Forms.ToolStripButton()
+        Me.tsb3 = New System.Windows.Forms.ToolStripButton()
+        Me.tsb4 = New System.Windows.Forms.ToolStripButton()
+        Me.tsb5 = New System.Windows.Forms.ToolStripButton()
+        Me.tsb6 = New System.Windows.Forms.ToolStripButton()
+        Me.tsb7 = New System.Windows.Forms.ToolStripButton()
+        Me.tsb8 = New System.Windows.Forms.ToolStripButton()
         Me.stsPrincipal = New System.Windows.Forms.StatusStrip()
         Me.lblEmpresa = New System.Windows.Forms.ToolStripStatusLabel()
         Me.lblUsuario = New System.Windows.Forms.ToolStripStatusLabel()
         Me.mnuPrincipal.SuspendLayout()
+        Me.tlsAccesos.SuspendLayout()
         Me.stsPrincipal.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -62,7 +73,7 @@ Partial Class FrmPrincipal
         '
         'mnuConfiguracion
         '
-        Me.mnuConfiguracion.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuConfiguracionGeneral})
+        Me.mnuConfiguracion.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuConfiguracionGeneral, Me.mnuAccesosDirectos})
         Me.mnuConfiguracion.Name = "mnuConfiguracion"
         Me.mnuConfiguracion.Text = "Configuración"
         '
@@ -70,6 +81,50 @@ Partial Class FrmPrincipal
         '
         Me.mnuConfiguracionGeneral.Name = "mnuConfiguracionGeneral"
         Me.mnuConfiguracionGeneral.Text = "Configuración General"
+        '
+        'mnuAccesosDirectos
+        '
+        Me.mnuAccesosDirectos.Name = "mnuAccesosDirectos"
+        Me.mnuAccesosDirectos.Text = "Accesos Directos"
+        '
+        'tlsAccesos
+        '
+        Me.tlsAccesos.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsb1, Me.tsb2, Me.tsb3, Me.tsb4, Me.tsb5, Me.tsb6, Me.tsb7, Me.tsb8})
+        Me.tlsAccesos.Location = New System.Drawing.Point(0, 24)
+        Me.tlsAccesos.Name = "tlsAccesos"
+        Me.tlsAccesos.Size = New System.Drawing.Size(800, 25)
+        '
+        'tsb1
+        '
+        Me.tsb1.Name = "tsb1"
+        '
+        'tsb2
+        '
+        Me.tsb2.Name = "tsb2"
+        '
+        'tsb3
+        '
+        Me.tsb3.Name = "tsb3"
+        '
+        'tsb4
+        '
+        Me.tsb4.Name = "tsb4"
+        '
+        'tsb5
+        '
+        Me.tsb5.Name = "tsb5"
+        '
+        'tsb6
+        '
+        Me.tsb6.Name = "tsb6"
+        '
+        'tsb7
+        '
+        Me.tsb7.Name = "tsb7"
+        '
+        'tsb8
+        '
+        Me.tsb8.Name = "tsb8"
         '
         'stsPrincipal
         '
@@ -89,6 +144,7 @@ Partial Class FrmPrincipal
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(800, 500)
+        Me.Controls.Add(Me.tlsAccesos)
         Me.Controls.Add(Me.stsPrincipal)
         Me.Controls.Add(Me.mnuPrincipal)
         Me.MainMenuStrip = Me.mnuPrincipal
@@ -97,6 +153,8 @@ Partial Class FrmPrincipal
         Me.Text = "Principal"
         Me.mnuPrincipal.ResumeLayout(False)
         Me.mnuPrincipal.PerformLayout()
+        Me.tlsAccesos.ResumeLayout(False)
+        Me.tlsAccesos.PerformLayout()
         Me.stsPrincipal.ResumeLayout(False)
         Me.stsPrincipal.PerformLayout()
         Me.ResumeLayout(False)
@@ -111,6 +169,16 @@ Partial Class FrmPrincipal
     Friend WithEvents mnuEntradas As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuConfiguracion As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuConfiguracionGeneral As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAccesosDirectos As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tlsAccesos As System.Windows.Forms.ToolStrip
+    Friend WithEvents tsb1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsb2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsb3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsb4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsb5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsb6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsb7 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents tsb8 As System.Windows.Forms.ToolStripButton
     Friend WithEvents stsPrincipal As System.Windows.Forms.StatusStrip
     Friend WithEvents lblEmpresa As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents lblUsuario As System.Windows.Forms.ToolStripStatusLabel

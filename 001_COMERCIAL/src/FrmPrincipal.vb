@@ -3,6 +3,8 @@ Public Class FrmPrincipal
     Public PNomEmpresa As String = My.Settings.Empresa
     Public PRutaEmpresa As String = My.Settings.RutaEmpresa
     Public Usuario As String = My.Settings.Usuario
+    Dim aem As New ClsAEM
+    Dim bole(7, 2) As String
 
     Public ReadOnly Property Susuario As String
         Get
@@ -15,6 +17,27 @@ Public Class FrmPrincipal
         OdbConnection.CreaConnection(PRutaEmpresa, OdbConnection.sTipoSistema)
         lblEmpresa.Text = PNomEmpresa
         lblUsuario.Text = "Usuario: " & Usuario
+        CargaAccesos()
+    End Sub
+
+    ''' <summary>
+    ''' The toolbar shows the used shortcuts in slot order, enabled per the user's accesses.
+    ''' </summary>
+    Private Sub CargaAccesos()
+        aem.PStrRutaDatos = PRutaEmpresa
+        aem.AgregaIconosBotones(tsb1, tsb2, tsb3, tsb4, tsb5, tsb6, tsb7, tsb8, bole)
+        aem.HabilitaBoton(tsb1, tsb2, tsb3, tsb4, tsb5, tsb6, tsb7, tsb8, Usuario, bole)
+        aem.BIconos(bole, tsb1, tsb2, tsb3, tsb4, tsb5, tsb6, tsb7, tsb8)
+    End Sub
+
+    Private Sub tsb_Click(sender As Object, e As EventArgs) Handles tsb1.Click, tsb2.Click, tsb3.Click, tsb4.Click, tsb5.Click, tsb6.Click, tsb7.Click, tsb8.Click
+        aem.ClicButtons(sender, bole)
+        CargaAccesos()
+    End Sub
+
+    Private Sub mnuAccesosDirectos_Click(sender As Object, e As EventArgs) Handles mnuAccesosDirectos.Click
+        MenuPrinovio.ShowDialog()
+        CargaAccesos()
     End Sub
 
     Private Sub mnuSalir_Click(sender As Object, e As EventArgs) Handles mnuSalir.Click
