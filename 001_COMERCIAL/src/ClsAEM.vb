@@ -171,8 +171,8 @@ Public Class ClsAEM
         ' The AdminPAQ filter uses the dBase/FoxPro literal .T. and has no ORDER BY. The SQL
         ' branch orders by idc, which is the slot number GuardarAccesos writes.
         dtsEnlaza = consulta.DevuelveDTS(" idmenu, nombrem, edom, image ", "tksmenu ", CStr(IIf(OdbConnection.sTipoSistema = "AdminPAQ", "where estado=.T.", "where estado=1 order by idc")), 0)
-        llena.llenarGrid(dgv_aux, bdsDatos)
         bdsDatos.DataSource = dtsEnlaza.Tables(0)
+        llena.llenarGrid(dgv_aux, bdsDatos)
         llena.TrimDataGridView(dgv_aux)
         llenaListBox(dgv_aux, dgv_dispo, dgv_usados, bol)
         ' Returns the same value it writes to bol.
