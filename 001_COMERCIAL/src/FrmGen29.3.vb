@@ -10,7 +10,7 @@ Partial Public Class FrmGen29
 
     End Sub
 
-    Private Sub FrmGen29_Load(sender As Object, e As EventArgs)
+    Private Sub FrmGen29_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ICLSConfiguraControl.InicializaForm(Me, "Visualizador gráfico")
         Dim cColo As System.Drawing.Color = System.Drawing.Color.FromKnownColor(CLSConfiguraControl.cCB)
         Me.BackColor = cColo

@@ -58,6 +58,11 @@ Partial Public Class FrmGen29
         End Try
     End Sub
 
+    Private Sub limpiaMemoria()
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
+    End Sub
+
     Private Sub btnInicio_Click(sender As Object, e As EventArgs) Handles btnOrdIni.Click
         Call limpiaMemoria()
         catOrden("inicio")

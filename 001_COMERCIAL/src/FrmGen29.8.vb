@@ -18,6 +18,11 @@ Partial Public Class FrmGen29
         estatus
     End Enum
 
+    Private Enum ColumnsProc
+        colo
+        proceso
+    End Enum
+
     ''' <summary>
     ''' dtGrafica is replaced by a new table from the query, so the caller's reference changes.
     ''' </summary>

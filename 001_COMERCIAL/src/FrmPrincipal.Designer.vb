@@ -24,6 +24,8 @@ Partial Class FrmPrincipal
         Me.mnuEntradas = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuConfiguracion = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuConfiguracionGeneral = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuGraficas = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuVisualizadorGrafico = New System.Windows.Forms.ToolStripMenuItem()
         Me.stsPrincipal = New System.Windows.Forms.StatusStrip()
         Me.lblEmpresa = New System.Windows.Forms.ToolStripStatusLabel()
         Me.lblUsuario = New System.Windows.Forms.ToolStripStatusLabel()
@@ -33,7 +35,7 @@ Partial Class FrmPrincipal
         '
         'mnuPrincipal
         '
-        Me.mnuPrincipal.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuArchivo, Me.mnuProduccion, Me.mnuConfiguracion})
+        Me.mnuPrincipal.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuArchivo, Me.mnuProduccion, Me.mnuConfiguracion, Me.mnuGraficas})
         Me.mnuPrincipal.Location = New System.Drawing.Point(0, 0)
         Me.mnuPrincipal.Name = "mnuPrincipal"
         Me.mnuPrincipal.Size = New System.Drawing.Size(800, 24)
@@ -70,6 +72,17 @@ Partial Class FrmPrincipal
         '
         Me.mnuConfiguracionGeneral.Name = "mnuConfiguracionGeneral"
         Me.mnuConfiguracionGeneral.Text = "Configuración General"
+        '
+        'mnuGraficas
+        '
+        Me.mnuGraficas.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuVisualizadorGrafico})
+        Me.mnuGraficas.Name = "mnuGraficas"
+        Me.mnuGraficas.Text = "Gráficas"
+        '
+        'mnuVisualizadorGrafico
+        '
+        Me.mnuVisualizadorGrafico.Name = "mnuVisualizadorGrafico"
+        Me.mnuVisualizadorGrafico.Text = "Visualizador gráfico"
         '
         'stsPrincipal
         '
@@ -111,6 +124,8 @@ Partial Class FrmPrincipal
     Friend WithEvents mnuEntradas As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuConfiguracion As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuConfiguracionGeneral As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGraficas As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuVisualizadorGrafico As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents stsPrincipal As System.Windows.Forms.StatusStrip
     Friend WithEvents lblEmpresa As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents lblUsuario As System.Windows.Forms.ToolStripStatusLabel

@@ -31,4 +31,8 @@ Public Class FrmPrincipal
         FrmGen08.ShowDialog()
     End Sub
 
+    Private Sub mnuVisualizadorGrafico_Click(sender As Object, e As EventArgs) Handles mnuVisualizadorGrafico.Click
+        FrmGen29.ShowDialog()
+    End Sub
+
 End Class
