@@ -23,7 +23,7 @@ Partial Public Class FrmGen29
 
 
             cmbMes.Visible = True
-            pnlGrafico.Visible = True
+            pnlGrafico.Visible = False
 
 
             If OdbConnection.sTipoSistema = "AdminPAQ" Then
@@ -57,14 +57,11 @@ Partial Public Class FrmGen29
                         End If
 
 
-                        bandera = i
-
-
                     Next
 
-                    If bandera <> 0 Then
+                    If bandera = 0 Then
 
-                        DtsMovimientoRe.Rows.Add(DtsMovimientosPr(bandera).Item(0), DtsMovimientosPr(bandera).Item(2), DtsMovimientosPr(bandera).Item(1))
+                        DtsMovimientoRe.Rows.Add(DtsMovimientosPr(i).Item(0), DtsMovimientosPr(i).Item(1), DtsMovimientosPr(i).Item(2))
 
                     End If
 
@@ -87,7 +84,7 @@ Partial Public Class FrmGen29
                             select clave nombre,count(ident) Total,MONTH( TD.FECHA) Mes 
                             from tblconceptostk CO inner join seguimiento SE on CO.ident=SE.estado inner join transacciodocto TD on (SE.cfolio=TD.FOLIO and SE.tipodoc='OP') 
                             where TD.concep='OP' and YEAR(TD.fecha)=" & nudAnio.Value & " group by clave,MONTH( TD.FECHA)) T1",
-                                                "group by nombre,Mes order by mes,nombre").Tables(1)
+                                                "group by nombre,Mes order by mes,nombre").Tables(0)
 
             End If
 
@@ -101,13 +98,13 @@ Partial Public Class FrmGen29
             ChartEstadisticas.Titles.Add(label1.Text)
 
 
-            ' Series.Add throws on a duplicate name, so each distinct value of the third column
+            ' Series.Add throws on a duplicate name, so each distinct value of the first column
             ' creates a series only once.
             For i = 0 To DtsMovimientoRe.Rows.Count - 1
 
 
-                If ChartEstadisticas.Series.IsUniqueName(DtsMovimientoRe(i).Item(2).ToString().Trim()) = True Then
-                    ChartEstadisticas.Series.Add(DtsMovimientoRe(i).Item(2).ToString().Trim())
+                If ChartEstadisticas.Series.IsUniqueName(DtsMovimientoRe(i).Item(0).ToString().Trim()) = True Then
+                    ChartEstadisticas.Series.Add(DtsMovimientoRe(i).Item(0).ToString().Trim())
 
                 End If
 
@@ -212,7 +209,7 @@ Partial Public Class FrmGen29
 
         ' Preselects the month before the current one. In April (4) this is index 2, the third
         ' entry.
-        cmbMes2.Text = cmbMes2.Items(Month(Now) - 2)
+        cmbMes2.Text = cmbMes2.Items((Month(Now) + 10) Mod 12)
         nudAnio2.Value = Now.Year
 
         pnlMenu.Enabled = True
@@ -241,7 +238,7 @@ Partial Public Class FrmGen29
 
             ' Colours are taken by process position, so arrColor needs at least as many entries as
             ' there are processes.
-            dgvProceso.Item(2, dgvProceso.Rows.Count - 1).Style.BackColor = arrColor(i)
+            dgvProceso.Item(0, dgvProceso.Rows.Count - 2).Style.BackColor = arrColor(i)
 
         Next
 

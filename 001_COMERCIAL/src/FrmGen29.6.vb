@@ -96,7 +96,7 @@ Partial Public Class FrmGen29
         btnProdIni.Enabled = vbFalse
         btnProdFin.Enabled = vbFalse
         btnProcIni.Enabled = vbFalse
-        btnProcFin.Enabled = vbTrue
+        btnProcFin.Enabled = vbFalse
     End Sub
 
     Private Sub rdbProd_Click(sender As Object, e As EventArgs) Handles rdbProd.Click
@@ -121,7 +121,7 @@ Partial Public Class FrmGen29
 
     Private Sub rdbProc_Click(sender As Object, e As EventArgs) Handles rdbProc.Click
         Call limpiaMemoria()
-        rdbOrdProd.Checked = vbTrue
+        rdbOrdProd.Checked = vbFalse
         rdbProd.Checked = vbFalse
         rdbProc.Checked = vbTrue
 
@@ -184,7 +184,7 @@ Partial Public Class FrmGen29
 
             pnlFiltro.Visible = vbFalse
             pnlGrafico.Location = New Point(3, 1)
-            pnlGrafico.Visible = vbFalse
+            pnlGrafico.Visible = vbTrue
             pnlMenu.Enabled = vbTrue
 
             ' The form's sTipo is compared case-sensitively. Any other value leaves dtsReporte as
@@ -210,10 +210,10 @@ Partial Public Class FrmGen29
                     ' 37.5, shown as "37.50". Double division by a zero cantidad gives Infinity or
                     ' NaN instead of an error. An empty or non-numeric field makes CDbl throw.
                     Dim dEntregas As Double = Math.Round(CDbl(dtsReporte(i)("entregas").ToString.Trim) * 100 / CDbl(dtsReporte(i)("cantidad").ToString.Trim), 2)
-                    Dim iOrden As String = dtsReporte(i)("identificador").ToString.Trim
+                    Dim iOrden As String = dtsReporte(i)(0).ToString.Trim
                     ' FormatNumber uses 2 decimals, a leading zero, no parentheses for negatives,
                     ' and digit grouping.
-                    DtsReportes.Data.AddDataRow(iOrden, dtsReporte(i)("nombre"), dtsReporte(i)("clave"), dtsReporte(i)("descripcion"), "", FormatNumber(dEntregas, 2, TriState.True, TriState.False, TriState.True), dtsReporte(i)("cantidad"), dtsReporte(i)("ejecucion"))
+                    DtsReportes.Data.AddDataRow(iOrden, dtsReporte(i)(1), dtsReporte(i)(2), dtsReporte(i)(3), "", FormatNumber(dEntregas, 2, TriState.True, TriState.False, TriState.True), dtsReporte(i)("cantidad"), "")
                 Next
 
                 dgvGrafico.Refresh()

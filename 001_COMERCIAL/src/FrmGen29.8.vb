@@ -39,11 +39,11 @@ Partial Public Class FrmGen29
         If OdbConnection.sTipoSistema = "AdminPAQ" Then
             ' The end day comes from DaysInMonth, so February 2024 runs from 20240201 to 20240229.
             ' This format takes {^...} date literals; the other branch uses quoted strings.
-            cantidad = iclsDevuelveDts.DevuelveValor("sum(CUNIDADES)", "MGW10005", "where CIDDOCUM02=33 and CTEXTOEX01<>'' and CFECHA between {^" & nudAnio2.Value & sMes & "01} and {^" & nudAnio2.Value & sMes & DateTime.DaysInMonth(nudAnio2.Value, cmbMes2.SelectedIndex + 1) & "}", "S")
+            cantidad = iclsDevuelveDts.DevuelveValor("sum(CUNIDADES)", "mgw10010", "where CIDDOCUM02=33 and CTEXTOEX01<>'' and CFECHA between {^" & nudAnio2.Value & "/" & sMes & "/01} and {^" & nudAnio2.Value & "/" & sMes & "/" & DateTime.DaysInMonth(nudAnio2.Value, cmbMes2.SelectedIndex + 1) & "}", "I")
 
-            dtGrafica = iclsDevuelveDts.DevuelveDTS("'',ccodigop01,CNOMBREP01,'',sum(CUNIDADES) cantidad," & cantidad & " entregas,'' orden",
+            dtGrafica = iclsDevuelveDts.DevuelveDTS("'',ccodigop01,CNOMBREP01,''," & cantidad & " cantidad,sum(CUNIDADES) entregas,'' orden",
              "mgw10010 M10 inner join MGW10005 M05 on M10.CIDPRODU01=M05.CIDPRODU01 inner join MGW10026 M26 on M10.CIDUNIDAD=M26.CIDUNIDAD",
-             "where CIDDOCUM02=33 and M10.CTEXTOEX01<>'' and CFECHA between {^" & nudAnio2.Value & sMes & "01} and {^" & nudAnio2.Value & sMes & DateTime.DaysInMonth(nudAnio2.Value, cmbMes2.SelectedIndex + 1) & "} group by CNOMBREP01,ccodigop01").Tables(0)
+             "where CIDDOCUM02=33 and M10.CTEXTOEX01<>'' and CFECHA between {^" & nudAnio2.Value & "/" & sMes & "/01} and {^" & nudAnio2.Value & "/" & sMes & "/" & DateTime.DaysInMonth(nudAnio2.Value, cmbMes2.SelectedIndex + 1) & "} group by CNOMBREP01,ccodigop01").Tables(0)
         Else
             cantidad = iclsDevuelveDts.DevuelveValor("sum(CUNIDADES)", "admMovimientos", "where CIDDOCUMENTODE=33 and CTEXTOEXTRA1<>'' and CFECHA between '" & nudAnio2.Value & sMes & "01' and '" & nudAnio2.Value & sMes & DateTime.DaysInMonth(nudAnio2.Value, cmbMes2.SelectedIndex + 1) & "'", "I")
 
@@ -86,7 +86,7 @@ Partial Public Class FrmGen29
 
     Private Sub dgvGrafico_CellPainting(sender As Object, e As System.Windows.Forms.DataGridViewCellPaintingEventArgs) Handles dgvGrafico.CellPainting
         ' Header cells have index -1 and keep default painting.
-        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then
+        If e.RowIndex < 0 OrElse e.ColumnIndex < 0 OrElse dgvGrafico.Rows(e.RowIndex).IsNewRow Then
             Exit Sub
         End If
         Dim drv As DtsReportes.DataRow
