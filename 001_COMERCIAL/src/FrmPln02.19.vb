@@ -89,7 +89,7 @@ Partial Public Class FrmPln02
             ' Column 17 is Q, outside the bordered A1:F14 block.
             xlWorkSheet.Cells(15, 17) = StringArr(3)
             With xlWorkSheet.Range("A1:F14")
-                .BorderAround2(, ColorIndex:=XlColorIndex.xlAutomatic)
+                .BorderAround2(, ColorIndex:=XlColorIndex.xlColorIndexAutomatic)
             End With
 
             ''configuracion de hoja
@@ -213,7 +213,7 @@ Partial Public Class FrmPln02
             xlWorkSheet.Cells(13, 1) = StringArr(1)
 
             With xlWorkSheet.Range("A1:F10")
-                .BorderAround2(, ColorIndex:=XlColorIndex.xlAutomatic)
+                .BorderAround2(, ColorIndex:=XlColorIndex.xlColorIndexAutomatic)
             End With
 
             ''configuracion de hoja

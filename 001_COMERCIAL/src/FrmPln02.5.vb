@@ -89,13 +89,13 @@ Partial Public Class FrmPln02
                 cboOrdenP.ValueMember = "ORDEN"
                 Dim sFolio As String = cboOrdenP.SelectedValue
                 sClave = ICLSDevuelveDts.DevuelveValor("clave", "tblconceptostk", "where ident=3 and ctipodoc=1000", "S").Trim
-                iFolio = CInt(sLote.Substring(sLote.IndexOf(sClave) + 1, 7))
+                iFolio = CInt(sLote.Substring(sLote.IndexOf(sClave) + 1, 2))
 
                 If sFolio Is Nothing = False Then
                     Dim cTipo As Char = Mid(sLote, Len(sLote) - 5, 1)
                     If cTipo <> "X" Then
                         sTipoOrden = sLote
-                        sTipoOrden = sTipoOrden.Substring(sTipoOrden.IndexOf(">") + 2)
+                        sTipoOrden = sTipoOrden.Substring(sTipoOrden.IndexOf(">") + 1)
                         Dim dtConcepto As DataTable
                         dtConcepto = ICLSDevuelveDts.DevuelveDTS("Clave, Ident", "tblconceptostk TC inner join seguimiento S on TC.ident=S.estado", " where S.cFolio=" & sFolio & " and ctipodoc=10 and S.tipodoc='" & sTipoOrden & "' and S.serie='" & txtSerieDoc.Text & "' and s.partida=" & iFolio).Tables("TBL1")
                         If dtConcepto.Rows.Count >= 1 Then
@@ -113,15 +113,15 @@ Partial Public Class FrmPln02
                                              On OrdenProd("IDPRODU01") Equals Productos("CIDPRODU01")
                                              Where OrdenProd("SERIEDOC").ToString.Trim = sSerieDoc And Val(Mid(OrdenProd("FOLIO").ToString, 2)) = iFolio
                                              Order By OrdenProd("ZSecuencia") Descending, OrdenProd("SUFIJO"), OrdenProd("SERIE")
-                                             Select CCODIGOP01 = Productos("CCODIGOP01"), CNOMBREP01 = Productos("CNOMBREP01"), ASIGNA_T = OrdenProd("ASIGNA_T"), FINICIAL = OrdenProd("FINICIAL"),
-                                                 TINICIAL = OrdenProd("TINICIAL"), FFINAL = OrdenProd("FFINAL"), TFINAL = OrdenProd("TFINAL"), SERIE = OrdenProd("SERIE"),
-                                                 IDPRODU01 = OrdenProd("IDPRODU01"), CANTIDAD = OrdenProd("CANTIDAD"), CANTIDAD_U = OrdenProd("CANTIDAD_U"), RESERVADO = OrdenProd("RESERVADO"), PRODUCIR = OrdenProd("PRODUCIR"),
-                                                 TOTALPROD = OrdenProd("TOTALPROD"), MOLDE = OrdenProd("MOLDE"), MAQUINA = OrdenProd("MAQUINA"), BTCAMBIOM = OrdenProd("BTCAMBIOM"), SUFIJO = OrdenProd("SUFIJO"),
-                                                 IDENT = OrdenProd("IDENT"), CODIGO = OrdenProd("CODIGO"), ORDEN = OrdenProd("ORDEN"), FOLIO = OrdenProd("FOLIO"), BMANTO = OrdenProd("BMANTO"),
-                                                 BNOLABORAL = OrdenProd("BNOLABORAL"), PXHORA = OrdenProd("PXHORA").ToString, PROCESO = OrdenProd("PROCESO"), SECCION = OrdenProd("SECCION"), UNIDAD = OrdenProd("UNIDAD"), PADRE = OrdenProd("PADRE"),
-                                                 RECHUMANO = OrdenProd("RECHUMANO"), MRP = OrdenProd("MRP"), CTEXTOEX01 = Productos("CTEXTOEX01"), CIMPORTE01 = Productos("CIMPORTE01"), CANCEL_VIR = OrdenProd("CANCEL_VIR"), IDPRODU01B = OrdenProd("IDPRODU01B"),
-                                                 PRODUCTO = OrdenProd("PRODUCTO"), CFECHAEX01 = OrdenProd("CFECHAEX01"), DURHORAS = OrdenProd("DURHORAS"), HORAS_EXT = OrdenProd("HORAS_EXT"), CIDVALOR04 = Productos("CIDVALOR04"), CIDMOVIM01 = OrdenProd("CIDMOVIM01"), DIAS = OrdenProd("DIAS"), TURNOS = OrdenProd("TURNOS"),
-                                                 TURNO_EX = OrdenProd("TURNO_EX"), SALIDA_ACT = OrdenProd("SALIDA_ACT"), GOP = OrdenProd("GOP"), ZSECUENCIA = OrdenProd("ZSecuencia"), MOVDESTINO = OrdenProd("MOVDESTINO"), TMUERTO = OrdenProd("TMUERTO"), TIPODOC = OrdenProd("TIPODOC")).ToArray()
+                                             Select New With {.CCODIGOP01 = Productos("CCODIGOP01"), .CNOMBREP01 = Productos("CNOMBREP01"), .ASIGNA_T = OrdenProd("ASIGNA_T"), .FINICIAL = OrdenProd("FINICIAL"),
+                                                 .TINICIAL = OrdenProd("TINICIAL"), .FFINAL = OrdenProd("FFINAL"), .TFINAL = OrdenProd("TFINAL"), .SERIE = OrdenProd("SERIE"),
+                                                 .IDPRODU01 = OrdenProd("IDPRODU01"), .CANTIDAD = OrdenProd("CANTIDAD"), .CANTIDAD_U = OrdenProd("CANTIDAD_U"), .RESERVADO = OrdenProd("RESERVADO"), .PRODUCIR = OrdenProd("PRODUCIR"),
+                                                 .TOTALPROD = OrdenProd("TOTALPROD"), .MOLDE = OrdenProd("MOLDE"), .MAQUINA = OrdenProd("MAQUINA"), .BTCAMBIOM = OrdenProd("BTCAMBIOM"), .SUFIJO = OrdenProd("SUFIJO"),
+                                                 .IDENT = OrdenProd("IDENT"), .CODIGO = OrdenProd("CODIGO"), .ORDEN = OrdenProd("ORDEN"), .FOLIO = OrdenProd("FOLIO"), .BMANTO = OrdenProd("BMANTO"),
+                                                 .BNOLABORAL = OrdenProd("BNOLABORAL"), .PXHORA = OrdenProd("PXHORA").ToString, .PROCESO = OrdenProd("PROCESO"), .SECCION = OrdenProd("SECCION"), .UNIDAD = OrdenProd("UNIDAD"), .PADRE = OrdenProd("PADRE"),
+                                                 .RECHUMANO = OrdenProd("RECHUMANO"), .MRP = OrdenProd("MRP"), .CTEXTOEX01 = Productos("CTEXTOEX01"), .CIMPORTE01 = Productos("CIMPORTE01"), .CANCEL_VIR = OrdenProd("CANCEL_VIR"), .IDPRODU01B = OrdenProd("IDPRODU01B"),
+                                                 .PRODUCTO = OrdenProd("PRODUCTO"), .CFECHAEX01 = OrdenProd("CFECHAEX01"), .DURHORAS = OrdenProd("DURHORAS"), .HORAS_EXT = OrdenProd("HORAS_EXT"), .CIDVALOR04 = Productos("CIDVALOR04"), .CIDMOVIM01 = OrdenProd("CIDMOVIM01"), .DIAS = OrdenProd("DIAS"), .TURNOS = OrdenProd("TURNOS"),
+                                                 .TURNO_EX = OrdenProd("TURNO_EX"), .SALIDA_ACT = OrdenProd("SALIDA_ACT"), .GOP = OrdenProd("GOP"), .ZSECUENCIA = OrdenProd("ZSecuencia"), .MOVDESTINO = OrdenProd("MOVDESTINO"), .TMUERTO = OrdenProd("TMUERTO"), .TIPODOC = OrdenProd("TIPODOC")}).ToArray()
 
                         Dim iIdProducc As Integer
                         Dim dTotalProducir As Double
