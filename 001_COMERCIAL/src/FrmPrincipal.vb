@@ -17,6 +17,10 @@ Public Class FrmPrincipal
         lblUsuario.Text = "Usuario: " & Usuario
     End Sub
 
+    Private Sub mnuAsignacionRecursos_Click(sender As Object, e As EventArgs) Handles mnuAsignacionRecursos.Click
+        FrmPln02.ShowDialog()
+    End Sub
+
     Private Sub mnuSalir_Click(sender As Object, e As EventArgs) Handles mnuSalir.Click
         Close()
     End Sub
