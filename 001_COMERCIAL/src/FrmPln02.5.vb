@@ -111,7 +111,7 @@ Partial Public Class FrmPln02
                         Dim queryCombined = (From OrdenProd In dttPlaneaProd.AsEnumerable
                                              Join Productos In dttProductos.AsEnumerable
                                              On OrdenProd("IDPRODU01") Equals Productos("CIDPRODU01")
-                                             Where OrdenProd("SERIEDOC").ToString.Trim = sSerieDoc And Val(Mid(OrdenProd("FOLIO").ToString, 2)) = iFolio
+                                             Where OrdenProd("ORDEN").ToString = sFolio And OrdenProd("SERIEDOC").ToString.Trim = sSerieDoc And Val(Mid(OrdenProd("FOLIO").ToString, 2)) = iFolio
                                              Order By OrdenProd("ZSecuencia") Descending, OrdenProd("SUFIJO"), OrdenProd("SERIE")
                                              Select New With {.CCODIGOP01 = Productos("CCODIGOP01"), .CNOMBREP01 = Productos("CNOMBREP01"), .ASIGNA_T = OrdenProd("ASIGNA_T"), .FINICIAL = OrdenProd("FINICIAL"),
                                                  .TINICIAL = OrdenProd("TINICIAL"), .FFINAL = OrdenProd("FFINAL"), .TFINAL = OrdenProd("TFINAL"), .SERIE = OrdenProd("SERIE"),

@@ -96,7 +96,7 @@ Partial Public Class FrmPln02
                         If grdPartidas.Rows(x).Cells("ASIGNA_T").Value = True Then
                             If grdPartidas.Rows(x).Cells("Movdestino").Value = 0 Then
                                 Dim FEstimada As String
-                                FEstimada = grdPartidas.Rows(x).Cells("FINICIAL").Value
+                                FEstimada = grdPartidas.Rows(x).Cells("FINICIAL").Value.ToString
                                 If FEstimada = "" Then
                                     ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "Falta planear el producto: " & Codigop)
                                     cboMolde.Text = ""
@@ -113,7 +113,7 @@ Partial Public Class FrmPln02
                                 dtpFechaF.Value = ICLSLlenaControl.FechaServer
                             Else
                                 Dim FFinal As String
-                                FFinal = grdPartidas.Rows(x).Cells("FFINAL").Value
+                                FFinal = grdPartidas.Rows(x).Cells("FFINAL").Value.ToString
                                 If FFinal <> "" Then
                                     dtpFechaI.Value = grdPartidas.Rows(x).Cells("FFINAL").Value
                                     dtpFechaF.Value = grdPartidas.Rows(x).Cells("FFINAL").Value

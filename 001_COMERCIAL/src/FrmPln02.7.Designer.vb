@@ -1458,7 +1458,7 @@ Partial Class FrmPln02
         Me.ResumeLayout(False)
         AddHandler Me.Load, AddressOf Me.FRMPLN02_Load
         AddHandler Me.Disposed, AddressOf Me.FrmPln02_Disposed
-        AddHandler Me.HandleDestroyed, Sub(s, e) If Not Me.RecreatingHandle Then FRMPLN02_HandleDestroyed(s, e)
+        AddHandler Me.HandleDestroyed, Sub(s, e) If Not (Me.RecreatingHandle OrElse Me.Disposing OrElse Me.IsDisposed) Then FRMPLN02_HandleDestroyed(s, e)
     End Sub
 
 End Class
