@@ -21,6 +21,7 @@ Partial Class FrmPrincipal
         Me.mnuArchivo = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuSalir = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuProduccion = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuAsignacionRecursos = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEntradas = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuConfiguracion = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuConfiguracionGeneral = New System.Windows.Forms.ToolStripMenuItem()
@@ -53,7 +54,7 @@ Partial Class FrmPrincipal
         '
         'mnuProduccion
         '
-        Me.mnuProduccion.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuEntradas})
+        Me.mnuProduccion.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuEntradas, Me.mnuAsignacionRecursos})
         Me.mnuProduccion.Name = "mnuProduccion"
         Me.mnuProduccion.Text = "Producción"
         '
@@ -83,6 +84,11 @@ Partial Class FrmPrincipal
         '
         Me.mnuVisualizadorGrafico.Name = "mnuVisualizadorGrafico"
         Me.mnuVisualizadorGrafico.Text = "Visualizador gráfico"
+        '
+        'mnuAsignacionRecursos
+        '
+        Me.mnuAsignacionRecursos.Name = "mnuAsignacionRecursos"
+        Me.mnuAsignacionRecursos.Text = "Asignación de Recursos"
         '
         'stsPrincipal
         '
@@ -121,6 +127,7 @@ Partial Class FrmPrincipal
     Friend WithEvents mnuArchivo As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSalir As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuProduccion As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAsignacionRecursos As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEntradas As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuConfiguracion As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuConfiguracionGeneral As System.Windows.Forms.ToolStripMenuItem
