@@ -29,7 +29,7 @@ Partial Public Class FrmPln02
         Dim ResFechas As Byte
         Try
             Dim Opc As Byte
-            If SelOrden() = False Then Exit Sub
+            If SelOrden() = True Then Exit Sub
             status = ValidaUsuario(Trim(mskAcceso.Text))
             If status = 1 Then
                 If cboMolde.Text = "" Or cboMaquina.Text = "" Or txtTurnoI.Text = 0 Or txtCantidadP.Text = "" Or txtCantidadP.Text = 0 Or txtdSemana.Text = 0 Or txtturnos.Text = 0 Or txtpxHora.Text = 0 Then
@@ -265,7 +265,7 @@ Partial Public Class FrmPln02
                                     MaqR = Trim(dtResultadoOp.Rows(cont)("Maquina"))
                                     Mol = Trim(dtResultadoOp.Rows(cont)("Molde"))
                                     FechaF = dtResultadoOp.Rows(cont)("Fecha_Fin")
-                                    TurnoF = dtResultadoOp.Rows(cont)("Turno_Ini")
+                                    TurnoF = dtResultadoOp.Rows(cont)("Turno_Fin")
                                     Cod = Trim(dtResultadoOp.Rows(cont)("Codigo"))
                                     Folio = Trim(dtResultadoOp.Rows(cont)("orden"))
                                     iIdProdu01F = dtResultadoOp.Rows(cont)("IdProdu01")
@@ -281,7 +281,7 @@ Partial Public Class FrmPln02
                                     End If
                                     iTurnoHoras = 1
                                     For y = 0 To dtRegACambiar.Rows.Count - 1
-                                        If dtRegACambiar.Rows(0)("RevisadoT") <> 1 Then
+                                        If dtRegACambiar.Rows(y)("RevisadoT") <> 1 Then
                                             ResFechas = IClsFuncionesTK.Act_Fechas(iTurnoHoras, dtRegACambiar)
                                         End If
                                     Next
@@ -405,10 +405,10 @@ Partial Public Class FrmPln02
                                 Dim DTValidatemp As DataTable
                                 DTValidatemp = ICLSDevuelveDts.DevuelveDTS("idprodu01", "MoldeIntegrador", "Where Id_molde=" & iIdMolde, 0).Tables(0)
                                 For t = 0 To DTValidatemp.Rows.Count - 1
-                                    If sphIdprodu01 <> DTValidatemp(t).Item(0) Then
+                                    If sphIdprodu01 <> DTValidatemp.Rows(t).Item(0) Then
                                         'Actualizamos este producto    
                                         Dim sGc As String
-                                        sGc = ICLSDevuelveDts.DevuelveValor("codigo", "planea_produccion", "WHERE orden=" & grdPartidas.CurrentRow.Cells("ORDEN").Value & " and Serie=" & txtSerie.Text & " and idprodu01=" & DTValidatemp(t).Item(0) & " and tipodoc='" & sloteEstado & "' and seriedoc='" & sLoteR & "'", "S").Trim
+                                        sGc = ICLSDevuelveDts.DevuelveValor("codigo", "planea_produccion", "WHERE orden=" & grdPartidas.CurrentRow.Cells("ORDEN").Value & " and Serie=" & txtSerie.Text & " and idprodu01=" & DTValidatemp.Rows(t).Item(0) & " and tipodoc='" & sloteEstado & "' and seriedoc='" & sLoteR & "'", "S").Trim
                                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
                                             IClsManttoTablas.operacion("UPDATE Planea_produccion SET DURHORAS=" & CDbl(txtHTotales.Text) & ",Tmuerto=" & txtTMuerto.Text & ",RECHUMANO=" & TxtRecursoHumano.Text & ",FINICIAL=" & FechaIni.ToString("{^yyyy/MM/dd HH:mm:ss}") & ",TINICIAL=" & TurnoIni & ",FFINAL=" & FechaFin.ToString("{^yyyy/MM/dd HH:mm:ss}") & ",TFINAL=" & TurnoFin & ",PRODUCIR=" & CDbl(txtCantidadP.Text) & ",PRODUCTO='" & grdPartidas.CurrentRow.Cells("PRODUCTO").Value & "',MAQUINA='" & Trim(cboMaquina.SelectedValue) & "',MOLDE='" & Trim(cboMolde.SelectedValue) & "',BTCAMBIOM=" & sCambioM & ",IDTURNO=" & txtIdGTurnos.Text & ",PXHORA=" & txtpxHora.Text & ",DIAS=" & txtdSemana.Text & ",TURNOS=" & txtturnos.Text & ",TURNO_EX=" & txtTurnoE.Text & ",BNOLABORAL=" & sNoLaboral & ",Horas_ext=" & txtextra.Text & " WHERE orden=" & grdPartidas.CurrentRow.Cells("ORDEN").Value & " and Serie=" & txtSerie.Text & " and padre='" & sGc & "' and tipodoc='" & sloteEstado & "' and seriedoc='" & sLoteR & "' and seccion<3")
                                         Else
@@ -428,7 +428,7 @@ Partial Public Class FrmPln02
                                 End If
 
                                 For ii = 0 To dtOrdSeg.Rows.Count - 1
-                                    IClsManttoTablas.mtoSeguimientoLog(dtOrdSeg(ii)(0), 4, 0, 0, "", ".F.", ".F.", dtOrdSeg(ii)(1), dtOrdSeg(ii)(2), dtOrdSeg(ii)(3))
+                                    IClsManttoTablas.mtoSeguimientoLog(dtOrdSeg.Rows(ii)(0), 4, 0, 0, "", ".F.", ".F.", dtOrdSeg.Rows(ii)(1), dtOrdSeg.Rows(ii)(2), dtOrdSeg.Rows(ii)(3))
                                 Next
                             End If
                         End If

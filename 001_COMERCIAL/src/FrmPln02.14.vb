@@ -24,14 +24,14 @@ Partial Public Class FrmPln02
         Dim sLoteSerie As String = sLote
         sLoteSerie = sLoteSerie.Substring(sLoteSerie.IndexOf(">") + 1)
         Dim dtD As DataTable = ICLSDevuelveDts.DevuelveDTS("ident, idprodu01, Seccion, Unidad, Cantidad, Cantidad_u, Cantidad_u*" & CDbl(txtCantidadP.Text) & " as TotalProd, Padre, Codigo, producto, mrp, " &
-                                                           "salida_act, Bautor, idprodu01b, Movdestino", "planea_produccion", "WHERE Orden=" & Mid$(sOrdenB, 24, Len(sOrdenB) - 23) & " and Folio='" & Microsoft.VisualBasic.Right(sOrdenB, 14) &
+                                                           "salida_act, Bautor, idprodu01b, Movdestino", "planea_produccion", "WHERE Orden=" & Mid$(sOrdenB, 1, Len(sOrdenB) - 3) & " and Folio='" & Microsoft.VisualBasic.Right(sOrdenB, 3) &
                                                            "' and padre='" & sBusca_Codigo & "' and tipodoc='" & sLoteSerie & "' and serie=1", 0).Tables(0)
-        Dim iManual As Integer = ICLSDevuelveDts.DevuelveValor("IDENT", "Planea_produccion", "WHERE Orden=" & Mid(sOrdenB, 24, Len(sOrdenB) - 23) & " and Folio='" & Microsoft.VisualBasic.Right(sOrdenB, 14) & "' and Serie=" & txtSerie.Text &
+        Dim iManual As Integer = ICLSDevuelveDts.DevuelveValor("IDENT", "Planea_produccion", "WHERE Orden=" & Mid(sOrdenB, 1, Len(sOrdenB) - 3) & " and Folio='" & Microsoft.VisualBasic.Right(sOrdenB, 3) & "' and Serie=" & txtSerie.Text &
                      " and Codigo='" & sBusca_Codigo & "' and tipodoc='" + sLoteSerie + "'", "S")
 
         Dim iLuargoR As Integer = 2
         Dim iLuargoS As Integer = dtD.Rows.Count
-        If iLuargoS >= iLuargoR Then
+        If iLuargoS > iLuargoR Then
             Do
                 a = dtD.Rows(iLuargoR).Item("idprodu01")
                 b = dtD.Rows(iLuargoR).Item("Seccion")
@@ -69,7 +69,7 @@ Partial Public Class FrmPln02
                 End If
                 If b = 7 Then
                     Dim dtV As DataTable = ICLSDevuelveDts.DevuelveDTS("ident, idprodu01, Seccion, Unidad, Cantidad, Cantidad_u, Cantidad*" & dPorcentajeProd & " as TotalProd, Padre, Codigo, producto, mrp, " &
-                                                       "salida_act, Bautor, idprodu01b, Movdestino", "planea_produccion", "WHERE Orden=" & Mid$(sOrdenB, 24, Len(sOrdenB) - 23) & " and Folio='" & Microsoft.VisualBasic.Right(sOrdenB, 14) &
+                                                       "salida_act, Bautor, idprodu01b, Movdestino", "planea_produccion", "WHERE Orden=" & Mid$(sOrdenB, 1, Len(sOrdenB) - 3) & " and Folio='" & Microsoft.VisualBasic.Right(sOrdenB, 3) &
                                                        "' and padre='" & i & "'", 0).Tables(0)
                     For iFila As Integer = 0 To dtV.Rows.Count - 1
                         dtD.ImportRow(dtV.Rows(iFila))

@@ -147,9 +147,9 @@ Partial Public Class FrmPln02
                 If sTipoSistema = "AdminPAQ" Then
                     ' The AdminPAQ data takes a braced strict date literal; the other branch sends
                     ' a quoted yyyyMMdd string.
-                    IClsManttoTablas.operacion("INSERT INTO tiempome (identpp,tipo,Fecha,Horas,Identtc) VALUES (" & grdPartidas.CurrentRow.Cells.Item("IDENT").Value & "," & "1" & "," & dFechaOrden.ToString("{^yyyy/MM/dd}") & "," & sHoras & "," & iConceptoTM.ToString & ")")
+                    IClsManttoTablas.operacion("INSERT INTO tiempome (identpp,tipo,Fecha,Horas,Identtc) VALUES (" & grdPartidas.CurrentRow.Cells.Item("IDENT").Value & "," & If(bTiempoME = 1, "1", "2") & "," & dFechaOrden.ToString("{^yyyy/MM/dd}") & "," & sHoras & "," & iConceptoTM.ToString & ")")
                 Else
-                    IClsManttoTablas.operacion("INSERT INTO tiempome (identpp,tipo,Fecha,Horas,Identtc) VALUES (" & grdPartidas.CurrentRow.Cells.Item("IDENT").Value & "," & "1" & "," & "'" & dFechaOrden.ToString("yyyyMMdd") & "'" & "," & sHoras & "," & iConceptoTM.ToString & ")")
+                    IClsManttoTablas.operacion("INSERT INTO tiempome (identpp,tipo,Fecha,Horas,Identtc) VALUES (" & grdPartidas.CurrentRow.Cells.Item("IDENT").Value & "," & If(bTiempoME = 1, "1", "2") & "," & "'" & dFechaOrden.ToString("yyyyMMdd") & "'" & "," & sHoras & "," & iConceptoTM.ToString & ")")
                 End If
 
             Else
@@ -168,12 +168,12 @@ Partial Public Class FrmPln02
 
             Dim dtstituposu As New DataTable
 
-            dtstituposu = ICLSDevuelveDts.DevuelveDTS("TM.Fecha, tm.Horas, tc.Descrip, tm.ident, tm.identpp, tm.identtc, tm.tipo", "tiempome tm inner join tblconceptostk tc on tm.identtc=tc.ident", " where tm.tipo = 1 and (tc.ctipodoc=70 and tm.identpp=" & grdPartidas.CurrentRow.Cells.Item("IDENT").Value & ")", 2).Tables(0)
+            dtstituposu = ICLSDevuelveDts.DevuelveDTS("TM.Fecha, tm.Horas, tc.Descrip, tm.ident, tm.identpp, tm.identtc, tm.tipo", "tiempome tm inner join tblconceptostk tc on tm.identtc=tc.ident", " where tm.tipo = " & If(bTiempoME = 1, "1 and (tc.ctipodoc=70", "2 and (tc.ctipodoc=72") & " and tm.identpp=" & grdPartidas.CurrentRow.Cells.Item("IDENT").Value & ")", 2).Tables(0)
 
             dgvTiemposMuertos.DataSource = dtstituposu
 
             Dim iHorasTotalesTm As Double
-            iHorasTotalesTm = ICLSDevuelveDts.DevuelveValor("sum(horas) as Horas", "tiempome tm", "Where tm.tipo = 1 and tm.identpp=" & grdPartidas.CurrentRow.Cells.Item("IDENT").Value, "D")
+            iHorasTotalesTm = ICLSDevuelveDts.DevuelveValor("sum(horas) as Horas", "tiempome tm", "Where tm.tipo = " & If(bTiempoME = 1, "1", "2") & " and tm.identpp=" & grdPartidas.CurrentRow.Cells.Item("IDENT").Value, "D")
             txtTotalTME.Text = FormatNumber(iHorasTotalesTm, iDecimalesUnidades, TriState.True, TriState.False, TriState.True)
         End If
 
@@ -197,10 +197,10 @@ Partial Public Class FrmPln02
             If MessageBox.Show("Desea eliminar el tiempo muerto?", "Atención", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) = DialogResult.Yes Then
                 IClsManttoTablas.operacion("DELETE FROM tiempome" & " WHERE ident=" + iIdentTM.ToString)
                 Dim dtstituposu As New DataTable
-                dtstituposu = ICLSDevuelveDts.DevuelveDTS("TM.Fecha, tm.Horas, tc.Descrip, tm.ident, tm.identpp, tm.identtc, tm.tipo", "tiempome tm inner join tblconceptostk tc on tm.identtc=tc.ident", " where tm.tipo = 1 and (tc.ctipodoc=70 and tm.identpp=" & grdPartidas.CurrentRow.Cells.Item("IDENT").Value & ")", 5).Tables(0)
+                dtstituposu = ICLSDevuelveDts.DevuelveDTS("TM.Fecha, tm.Horas, tc.Descrip, tm.ident, tm.identpp, tm.identtc, tm.tipo", "tiempome tm inner join tblconceptostk tc on tm.identtc=tc.ident", " where tm.tipo = " & If(bTiempoME = 1, "1 and (tc.ctipodoc=70", "2 and (tc.ctipodoc=72") & " and tm.identpp=" & grdPartidas.CurrentRow.Cells.Item("IDENT").Value & ")", 5).Tables(0)
                 dgvTiemposMuertos.DataSource = dtstituposu
 
-                Dim iHorasTotalesTm As String = ICLSDevuelveDts.DevuelveValor("sum(horas) as Horas", "tiempome tm", "Where tm.tipo = 1 and tm.identpp=" & grdPartidas.CurrentRow.Cells.Item("IDENT").Value, "I")
+                Dim iHorasTotalesTm As String = ICLSDevuelveDts.DevuelveValor("sum(horas) as Horas", "tiempome tm", "Where tm.tipo = " & If(bTiempoME = 1, "1", "2") & " and tm.identpp=" & grdPartidas.CurrentRow.Cells.Item("IDENT").Value, "I")
                 If iHorasTotalesTm = "" Or iHorasTotalesTm = "NULL" Then
                     iHorasTotalesTm = "0.00"
                 End If

@@ -62,7 +62,7 @@ Partial Public Class FrmPln02
                         End If
                         For i As Integer = 0 To ds.Rows.Count - 1
                             If i = 0 Then
-                                Dim fI As Date = ds(0).Item("ffinal")
+                                Dim fI As Date = ds.Rows(0).Item("ffinal")
                                 Dim fF As Date = dtpFechF2.Value
                                 Dim fIS As String
                                 Dim fFS As String
@@ -74,8 +74,8 @@ Partial Public Class FrmPln02
                                     fIS = "'" & fI.ToString("yyyy/MM/dd") & "'"
                                     fFS = "'" & fF.ToString("yyyy/MM/dd") & "'"
                                 End If
-                                IClsManttoTablas.operacion("UPDATE planea_produccion set ffinal=" & fFS & ",tfinal=" & txtTurnF2.Text & " WHERE ident=" & ds(i).Item("ident"))
-                                IClsFuncionesTK.reprograma(ds(0).Item("finicial"), ds(0).Item("idprodu01"), ds(0).Item("maquina"), ds(0).Item("molde"), txtturnos.Text, txtTurnF2.Text, dtpFechF2.Value, 2, Lado)
+                                IClsManttoTablas.operacion("UPDATE planea_produccion set ffinal=" & fFS & ",tfinal=" & txtTurnF2.Text & " WHERE ident=" & ds.Rows(i).Item("ident"))
+                                IClsFuncionesTK.reprograma(ds.Rows(0).Item("finicial"), ds.Rows(0).Item("idprodu01"), ds.Rows(0).Item("maquina"), ds.Rows(0).Item("molde"), txtturnos.Text, txtTurnF2.Text, dtpFechF2.Value, 2, Lado)
                                 iRowSeleccionado = grdPartidas.CurrentRow.Index
 
                                 If ds.Rows.Count > 1 Then
@@ -112,13 +112,13 @@ Partial Public Class FrmPln02
                                 Else
                                     sIdenTTerm = ICLSDevuelveDts.DevuelveValor("ident", "planea_produccion", "WHERE finicial='" & dtFin.ToString("yyyy/MM/dd") & "' and tinicial=" & iTur, "S").Trim
                                 End If
-                                If sIdenTTerm <> "NULL" Then
+                                If sIdenTTerm <> "NULL" And sIdenTTerm <> "" Then
                                     MsgBox("Existe una orden programada en en esta fecha y en esté ciclo. Programe de forma manual", MsgBoxStyle.Critical)
                                     Return
                                 End If
                                 dtpFechaI.Value = dtFin.ToString("dd/MM/yyyy")
                                 txtTurnoI.Text = iTur
-                                IClsFuncionesTK.reprograma(ds(i).Item("finicial"), grdPartidas.Item("IDPRODU01", iRowSeleccionado).Value, ds(i).Item("maquina"), ds(i).Item("molde"), txtturnos.Text, iTur, dtFin, 0, Lado)
+                                IClsFuncionesTK.reprograma(ds.Rows(i).Item("finicial"), grdPartidas.Item("IDPRODU01", iRowSeleccionado).Value, ds.Rows(i).Item("maquina"), ds.Rows(i).Item("molde"), txtturnos.Text, iTur, dtFin, 0, Lado)
                             End If
                         Next
 

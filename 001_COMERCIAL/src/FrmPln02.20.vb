@@ -59,8 +59,12 @@ Partial Public Class FrmPln02
         ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "")
     End Sub
 
+    ''' <summary>
+    ''' Un ciclo vacío del panel de fechas toma el del renglón planeado.
+    ''' </summary>
     Private Sub GuardarTurno()
-        Throw New NotImplementedException("issue 7")
+        If txtTurnI2.Text.Trim = "" Then txtTurnI2.Text = txtTurnoI.Text
+        If txtTurnF2.Text.Trim = "" Then txtTurnF2.Text = txtTurnoF.Text
     End Sub
 
     Private Function nombreMaquina(seccion As Object) As String

@@ -13,11 +13,11 @@ Partial Public Class FrmPln02
 
             'Carga la Orden
             Dim bError As Boolean, bEnProduccion As Boolean, sSerie As String, SFolio As String, IdProdu As Integer, iIdent As Integer, iserie As Integer, dAhora As DateTime
-            If SelOrden() = False Then Exit Sub
+            If SelOrden() = True Then Exit Sub
             bytUserNvel = ValidaUsuario(Trim(mskAcceso.Text))
             If bytUserNvel = 5 Then
                 cboOrdenP.ValueMember = "LOTE"
-                SFolio = Trim(cboOrdenP.SelectedValue)
+                SFolio = Trim(cboOrdenP.SelectedValue).Split("-"c)(0)
                 sSerie = Trim(grdPartidas.CurrentRow.Cells("CCODIGOP01").Value)
                 IdProdu = grdPartidas.CurrentRow.Cells("IDPRODU01").Value
                 iIdent = grdPartidas.CurrentRow.Cells("IDENT").Value
@@ -34,7 +34,7 @@ Partial Public Class FrmPln02
                         bError = ICLSDevuelveDts.DevuelveBand("ident", "Planeaseries", " Where Ident = " & iIdent & " and (Mrp>0 or Salida_act>0)")
                     End If
 
-                    If OdbConnection.sTipoSistema <> "AdminPAQ" Then
+                    If OdbConnection.sTipoSistema = "AdminPAQ" Then
                         bEnProduccion = ICLSDevuelveDts.DevuelveBand("ident", "Planea_Produccion", " Where Rtrim(LTRIM(str(Orden))) + folio='" & SFolio & "' and IdProdu01=" & IdProdu & " and FInicial<" & dAhora.ToString("{^yyyy/MM/dd HH:mm:ss}") & " and MpReserva<>.T. and CANCEL_VIR = .F. and Serie= " & iserie)
                     Else
                         bEnProduccion = ICLSDevuelveDts.DevuelveBand("ident", "Planea_Produccion", " Where Rtrim(LTRIM(str(Orden))) + folio='" & SFolio & "' and IdProdu01=" & IdProdu & " and FInicial<'" & dAhora.ToString("yyyyMMdd HH:mm:ss") & "' and MpReserva<>1 and CANCEL_VIR =0 and Serie= " & iserie)
@@ -58,7 +58,7 @@ Partial Public Class FrmPln02
                                 & " WHERE alltrim(str(Orden)) + folio= '" & SFolio & "' and IdProdu01=" & IdProdu & " and Serie=1")
                             Else
                                 IClsManttoTablas.operacion("UPDATE Planea_produccion SET " _
-                                & "Finicial='', Ffinal='', TInicial=0, TFinal=0, Maquina='', Molde='', PxHora=0, Turnos=0, Turno_Ex=0, Dias=0, BManto=0, BNoLaboral=0, Grupo=0, DurHoras=0, Producir=0 " _
+                                & "Finicial=NULL, Ffinal=NULL, TInicial=0, TFinal=0, Maquina='', Molde='', PxHora=0, Turnos=0, Turno_Ex=0, Dias=0, BManto=0, BNoLaboral=0, Grupo=0, DurHoras=0, Producir=0 " _
                                 & " WHERE Rtrim(LTRIM(str(Orden))) + folio= '" & SFolio & "' and IdProdu01=" & IdProdu & " and Serie=1")
                             End If
 
@@ -75,7 +75,7 @@ Partial Public Class FrmPln02
 
                     SeleccionaOrden()
 
-                    If grdPartidas.RowCount > nIndex Then nIndex = nIndex - 1
+                    If grdPartidas.RowCount <= nIndex Then nIndex = nIndex - 1
 
                     grdPartidas.CurrentCell = grdPartidas.Item(0, nIndex)
                     SeleccionaReg()
@@ -95,7 +95,7 @@ Partial Public Class FrmPln02
             Dim bytUserNvel As Byte
 
             'Carga la Orden
-            If SelOrden() = False Then Exit Sub
+            If SelOrden() = True Then Exit Sub
             bytUserNvel = ValidaUsuario(Trim(mskAcceso.Text))
             If bytUserNvel = 5 Then
 
@@ -107,7 +107,7 @@ Partial Public Class FrmPln02
                 cboOrdenP.ValueMember = "LOTE"
                 SFolio = Trim(cboOrdenP.SelectedValue)
                 iMovDestino = Trim(grdPartidas.CurrentRow.Cells("MOVDESTINO").Value)
-                If iMovDestino < 2 Then
+                If iMovDestino >= 1 Then
                     Call ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "No se puede Eliminar de forma virtual una orden agrupada... ", TipoMsg.infException)
                     Exit Sub
                 Else
@@ -122,7 +122,7 @@ Partial Public Class FrmPln02
 
                     Dim berror As Boolean
 
-                    If OdbConnection.sTipoSistema <> "AdminPAQ" Then
+                    If OdbConnection.sTipoSistema = "AdminPAQ" Then
                         berror = ICLSDevuelveDts.DevuelveBand("ident", "Planea_Produccion", " Where ident=" & iIdent & " and Ffinal>" & dAhora.ToString("{^yyyy/MM/dd HH:mm:ss}") & " and MpReserva<>.T. and CANCEL_VIR = .F.")
                     Else
                         berror = ICLSDevuelveDts.DevuelveBand("ident", "Planea_Produccion", " Where ident=" & iIdent & " and Ffinal>'" & dAhora.ToString("yyyyMMdd HH:mm:ss") & "' and MpReserva<>1 and CANCEL_VIR = 0")
@@ -161,7 +161,7 @@ Partial Public Class FrmPln02
         Try
 
             'Carga la Orden
-            If SelOrden() = False Then Exit Sub
+            If SelOrden() = True Then Exit Sub
             If grdPartidas.CurrentRow.Selected = 0 Then
                 Call ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "Seleccione un Producto", TipoMsg.infException)
                 Exit Sub
@@ -189,9 +189,9 @@ Partial Public Class FrmPln02
                                                   "where ORDEN=" & sOrden _
                                                   & " AND RTRIM(LTRIM(FOLIO))='" & Sfolio _
                                                   & "' AND IDPRODU01=" & IdProdu _
-                                                  & "AND CANCEL_VIR=" & anticipo, "S")
+                                                  & " AND CANCEL_VIR=" & anticipo, "S")
             If resto = "" Or resto = "NULL" Then resto = "0"
-            If FormatNumber(TxtTotal.Text) = FormatNumber(resto, 0) Then
+            If FormatNumber(TxtTotal.Text) = FormatNumber(resto) Then
                 Call ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "No se tienen unidades Pendientes por Planear", TipoMsg.infOperacionexitosa)
                 Exit Sub
             End If
@@ -204,7 +204,7 @@ Partial Public Class FrmPln02
                 Dim nId As Integer, nSerie As Integer
                 nId = grdPartidas.CurrentRow.Cells("IDPRODU01").Value
                 nSerie = grdPartidas.CurrentRow.Cells("SERIE").Value
-                For i As Integer = 0 To grdPartidas.Rows.Count - 2
+                For i As Integer = 0 To grdPartidas.Rows.Count - 1
                     If nId = grdPartidas.Rows(i).Cells("IDPRODU01").Value Then
                         If nSerie < grdPartidas.Rows(i).Cells("SERIE").Value Then
                             nSerie = grdPartidas.Rows(i).Cells("SERIE").Value

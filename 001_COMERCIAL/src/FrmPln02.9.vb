@@ -17,13 +17,13 @@ Partial Public Class FrmPln02
             Dim lId As String
             Dim OrdenCompraBO As Integer
             Dim band As Byte
-            If Not SelOrden() Then
+            If SelOrden() Then
                 Exit Sub
             End If
-            ' A value below 1000 marks a grouped order. Text that is not numeric throws, and
+            ' A value of 1 or more marks a grouped order. Text that is not numeric throws, and
             ' the catch below reports it.
             OrdenCompraBO = Trim(grdPartidas.CurrentRow.Cells("MOVDESTINO").Value)
-            If OrdenCompraBO < 1000 Then
+            If OrdenCompraBO >= 1 Then
                 ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "No se puede Suspender una orden agrupada... ", 2)
                 Exit Sub
             Else
@@ -44,9 +44,9 @@ Partial Public Class FrmPln02
                 sSerieAba = sSerieAba.Substring(0, sSerieAba.IndexOf("_"))
             End If
             lbUbicar = ICLSDevuelveDts.DevuelveValor("clave", "tblconceptostk", "where ident=3 and ctipodoc=1000", "S").Trim
-            ' Reads the 5 characters after the concept key inside sLote as the line number. A
+            ' Reads the 2 characters after the concept key inside sLote as the line number. A
             ' missing key or a short lot throws.
-            nConsecLote = sLote.Substring(sLote.IndexOf(lbUbicar) + lbUbicar.Length, 5)
+            nConsecLote = sLote.Substring(sLote.IndexOf(lbUbicar) + 1, 2)
             '----------------------------------------------------sirve para buscar si ya fue cancelado el concepto
             sEstadoPedido = ICLSDevuelveDts.DevuelveDTS("Clave, Ident", "tblconceptostk TC inner join seguimiento S on TC.ident=S.estado", " where S.cFolio=" & iFolio & " and ctipodoc=10 and tipodoc='" & TextoSql(sSerieAba) & "' and partida=" & nConsecLote & " and s.serie='" & TextoSql(sSerieTemp) & "'", 0).Tables(0)
             ' With no matching row, iEstadoSuspension stays 0 and the method ends without a
@@ -81,9 +81,7 @@ Partial Public Class FrmPln02
                             Dim EstadoActual As Int16
                             iMotivo = CboMotivoS.SelectedValue
                             EstadoActual = 7
-                            ' This read starts one character later and takes 6 characters, so
-                            ' it can give a different number than the earlier read.
-                            nConsecLote = sLote.Substring(sLote.IndexOf(lbUbicar) + lbUbicar.Length + 1, 6)
+                            nConsecLote = sLote.Substring(sLote.IndexOf(lbUbicar) + 1, 2)
                             ' The log entry is written before the tracking and cost updates.
                             ' Nothing in this method undoes it if a later step throws.
                             IClsManttoTablas.mtoSeguimientoLog(iFolio, 10, 0, iMotivo, "", ".F.", ".F.", sSerieAba, txtSerieDoc.Text, nConsecLote)
@@ -98,12 +96,12 @@ Partial Public Class FrmPln02
                             If sSerieAba = "P" Then
                                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
                                     IClsManttoTablas.operacion("update mgw10010 set cimporte01=0 where cidmovim01=" & ICLSDevuelveDts.DevuelveValor("M10.cidmovim01", "mgw10008 M08 inner join mgw10010 M10 on M08.ciddocum01=M10.ciddocum01 inner join mgw10006 M06 on M06.cidconce01=m08.cidconce01",
-                                                           "where CFOLIO=" & iFolio & "and CSERIEDO01='" & TextoSql(sSerieTemp) & "' and M06.CCODIGOC01='" & TextoSql(txtCodConcep.Text) & "' and M10.CNUMEROM01=" & CStr(nConsecLote * 5), "I"))
+                                                           "where CFOLIO=" & iFolio & " and CSERIEDO01='" & TextoSql(sSerieTemp) & "' and M06.CCODIGOC01='" & TextoSql(txtCodConcep.Text) & "' and M10.CNUMEROM01=" & CStr(nConsecLote * 5), "I"))
                                 Else
                                     ' This system matches the line number unmultiplied.
                                     IClsManttoTablas.operacion("update adm" &
                                                            "Movimientos set CIMPORTEEXTRA1=0 where CIDMOVIMIENTO=" & ICLSDevuelveDts.DevuelveValor("M10.CIDMOVIMIENTO", "adm" & "Documentos M08 inner join adm" & "Movimientos M10 on M08.CIDDOCUMENTO=M10.CIDDOCUMENTO inner join adm" & "Conceptos M06 on M06.CIDCONCEPTODOCUMENTO=m08.CIDCONCEPTODOCUMENTO",
-                                                           "where CFOLIO=" & iFolio & "and CSERIEDOCUMENTO='" & TextoSql(sSerieTemp) & "' and M06.CCODIGOCONCEPTO='" & TextoSql(txtCodConcep.Text) & "' and CNUMEROMOVIMIENTO=" & CStr(nConsecLote), "I"))
+                                                           "where CFOLIO=" & iFolio & " and CSERIEDOCUMENTO='" & TextoSql(sSerieTemp) & "' and M06.CCODIGOCONCEPTO='" & TextoSql(txtCodConcep.Text) & "' and CNUMEROMOVIMIENTO=" & CStr(nConsecLote), "I"))
                                 End If
                             Else
                                 ' consec is also the line times 5.
