@@ -890,6 +890,7 @@ Partial Class FrmPln02
         Me.txtextra.Location = New System.Drawing.Point(354, 28)
         Me.txtextra.Size = New System.Drawing.Size(114, 22)
         Me.txtextra.Name = "txtextra"
+        Me.txtextra.Text = "0"
         Me.Label20.Location = New System.Drawing.Point(237, 56)
         Me.Label20.Size = New System.Drawing.Size(114, 22)
         Me.Label20.Name = "Label20"

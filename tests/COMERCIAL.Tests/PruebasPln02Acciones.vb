@@ -1,0 +1,156 @@
+Imports System.Data.SqlClient
+
+''' <summary>
+''' Las acciones de FrmPln02 sobre una partida: planear, borrar la planeación, baja virtual, serie
+''' parcial, suspender, tiempos muertos y extra, y reasignar fechas.
+''' </summary>
+Public Class PruebasPln02Acciones
+
+    Private Const CLAVE As String = "4321"
+    ' El primer lunes después de hoy: empieza la semana de trabajo de las máquinas.
+    Private ReadOnly lunes As Date = Today.AddDays(8 - Weekday(Today, FirstDayOfWeek.Monday))
+
+    Public Sub New()
+        DatosBasePln02()
+        Sql("INSERT INTO moldes_maquina (idprodu01, cve_molde, cve_maq, activa, ftrabajo, l_ensamble, ciclo, p_hora) VALUES (@p0, 7, 'INY-01', 1, 1, 0, 12, 240)", ID_COMPONENTE)
+        Usuario(1)
+    End Sub
+
+    ''' <summary>
+    ''' El usuario que firmó (FrmPrincipal.Usuario) con la clave CLAVE y el nivel dado, en
+    ''' tbl00001tk de CompacWAdmin.
+    ''' </summary>
+    Private Sub Usuario(nivel As Integer)
+        OdbConnection.CreaConnection("CompacWAdmin", OdbConnection.sTipoSistema)
+        Try
+            Sql("DELETE FROM tbl00001tk")
+            Sql("INSERT INTO tbl00001tk (iduser, nombre, clave, acceso) VALUES (@p0, 'Planeador', @p1, @p2)", CInt(COMERCIAL.My.MySettings.Default.Usuario), CLAVE, nivel)
+        Finally
+            OdbConnection.CreaConnection(COMERCIAL.My.MySettings.Default.RutaEmpresa, OdbConnection.sTipoSistema)
+        End Try
+    End Sub
+
+    Private Function Lee(texto As String, ParamArray valores() As Object) As DataTable
+        Dim dt As New DataTable
+        Using cn As SqlConnection = OdbConnection.getConnectionSQL()
+            Dim adaptador As New SqlDataAdapter(texto, cn)
+            For i As Integer = 0 To valores.Length - 1
+                adaptador.SelectCommand.Parameters.AddWithValue("@p" & i, valores(i))
+            Next
+            adaptador.Fill(dt)
+        End Using
+        Return dt
+    End Function
+
+    Private Function Renglon(orden As Integer, codigo As String, Optional serie As Integer = 1) As DataRow
+        Return Lee("SELECT * FROM planea_produccion WHERE orden=@p0 AND codigo=@p1 AND serie=@p2", orden, codigo, serie).Rows(0)
+    End Function
+
+    ''' <summary>
+    ''' Deja el renglón planeado en la máquina y el molde, del turno ini al fin.
+    ''' </summary>
+    Private Sub Planeado(orden As Integer, codigo As String, maquina As String, fi As Date, ti As Integer, ff As Date, tf As Integer, horas As Decimal)
+        Sql("UPDATE planea_produccion SET finicial=@p0, tinicial=@p1, ffinal=@p2, tfinal=@p3, maquina=@p4, molde='M-07', durhoras=@p5, producir=cantidad, dias=6, turnos=3, turno_ex=2, idturno=2, pxhora=240 WHERE orden=@p6 AND codigo=@p7",
+            fi, ti, ff, tf, maquina, horas, orden, codigo)
+    End Sub
+
+    ''' <summary>
+    ''' Abre la forma, muestra la orden y selecciona la partida; corre la acción respondiendo los
+    ''' cuadros de diálogo con respuesta y devuelve sus textos.
+    ''' </summary>
+    Private Function ConPartida(orden As Integer, codigo As String, respuesta As DialogResult, accion As Action(Of FrmPln02)) As List(Of String)
+        Return Responder(respuesta, Sub()
+                                        Using forma As FrmPln02 = AbrePln02()
+                                            MuestraOrdenPln02(forma, orden)
+                                            SeleccionaPartidaPln02(forma, codigo)
+                                            accion(forma)
+                                        End Using
+                                    End Sub)
+    End Function
+
+    Private Sub Planea(forma As FrmPln02, fecha As Date, turno As Integer, Optional clave As String = CLAVE)
+        forma.dtpFechaI.Value = fecha
+        forma.dtpFechaF.Value = fecha
+        forma.txtTurnoI.Text = turno.ToString
+        Disparar(forma.txtTurnoI, "OnLostFocus", EventArgs.Empty)
+        forma.mskAcceso.Text = clave
+        forma.tstPlanear.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub PlanearUnaPartidaGuardaSuPlanYLasBitacoras()
+        AddHandler AppDomain.CurrentDomain.FirstChanceException, Sub(s, e) Console.WriteLine("EXC " & e.Exception.GetType.Name & ": " & e.Exception.Message & " @ " & New StackTrace(1, False).ToString.Split({vbLf}, StringSplitOptions.None).Skip(1).Take(4).Aggregate(Function(a, b) a & " / " & b))
+        Dim mensaje As String = Nothing
+        Dim dialogos = ConPartida(ORDEN_ASIGNAR, "CMP-1", DialogResult.Yes, Sub(forma)
+                                                                                 Planea(forma, lunes, 1)
+                                                                                 mensaje = forma.Mensajes.Text
+                                                                             End Sub)
+        Dim r As DataRow = Renglon(ORDEN_ASIGNAR, "CMP-1")
+        ' 1000 piezas a 240 por hora: 4.10 horas, un turno de 8 horas (tres turnos diarios).
+        Assert.Equal(lunes, CDate(r("finicial")).Date)
+        Assert.Equal(1, CInt(r("tinicial")))
+        Assert.Equal(lunes, CDate(r("ffinal")).Date)
+        Assert.Equal(1, CInt(r("tfinal")))
+        Assert.Equal("INY-01", r("maquina").ToString.Trim)
+        Assert.Equal("M-07", r("molde").ToString.Trim)
+        Assert.Equal(1000D, CDec(r("producir")))
+        Assert.Equal(4.1D, CDec(r("durhoras")))
+        Assert.Equal(3, CInt(r("turnos")))
+        Dim log = Lee("SELECT * FROM log_reprograma")
+        Assert.Equal(1, log.Rows.Count)
+        Assert.Equal(ORDEN_ASIGNAR & "P01", log.Rows(0)("lote").ToString)
+        Assert.Equal(ID_COMPONENTE, CInt(log.Rows(0)("idprodu01")))
+        Assert.Equal("Proceso Terminado... Puede continuar", mensaje)
+        Assert.Empty(dialogos)
+    End Sub
+
+    <Fact>
+    Public Sub UnaClaveEquivocadaNoPlanea()
+        Dim dialogos = ConPartida(ORDEN_ASIGNAR, "CMP-1", DialogResult.Yes, Sub(forma) Planea(forma, lunes, 1, "0000"))
+        Assert.True(IsDBNull(Renglon(ORDEN_ASIGNAR, "CMP-1")("finicial")))
+        Assert.Equal(0, Lee("SELECT * FROM log_reprograma").Rows.Count)
+        Assert.Empty(dialogos)
+    End Sub
+
+    <Fact>
+    Public Sub UnPlanEncimadoRecorreAlQueOcupabaLaMaquina()
+        PedidoPln02(5006, 21, 3)
+        Planeado(5006, "PT-101", "INY-01", lunes, 1, lunes, 2, 12)
+        ConPartida(ORDEN_ASIGNAR, "CMP-1", DialogResult.Yes, Sub(forma) Planea(forma, lunes, 1))
+        Dim movido As DataRow = Renglon(5006, "PT-101")
+        ' Empieza en el turno siguiente al del plan nuevo y conserva sus 12 horas (dos turnos).
+        Assert.Equal(lunes, CDate(movido("finicial")).Date)
+        Assert.Equal(2, CInt(movido("tinicial")))
+        Assert.Equal(lunes, CDate(movido("ffinal")).Date)
+        Assert.Equal(3, CInt(movido("tfinal")))
+        Assert.Equal(1, CInt(Renglon(ORDEN_ASIGNAR, "CMP-1")("tinicial")))
+        Dim log = Lee("SELECT * FROM log_reprograma WHERE opcion=32")
+        Assert.Equal(1, log.Rows.Count)
+        Assert.Equal("5006P01", log.Rows(0)("lote").ToString)
+    End Sub
+
+    <Fact>
+    Public Sub UnPlanEncimadoConUnaOrdenEnProduccionSeRechaza()
+        PedidoPln02(5006, 21, 3)
+        Planeado(5006, "PT-101", "INY-01", Today.AddDays(-1), 1, lunes, 3, 100)
+        Dim dialogos = ConPartida(ORDEN_ASIGNAR, "CMP-1", DialogResult.OK, Sub(forma) Planea(forma, lunes, 1))
+        Assert.Equal({"Atención OK"}, dialogos)
+        Assert.True(IsDBNull(Renglon(ORDEN_ASIGNAR, "CMP-1")("finicial")))
+        Assert.Equal(Today.AddDays(-1), CDate(Renglon(5006, "PT-101")("finicial")).Date)
+    End Sub
+
+    <Fact>
+    Public Sub ElCalendarioSaltaElDescansoYElMantenimiento()
+        Dim tk As New ClsFuncionesTK
+        ' Seis días de tres turnos, el domingo sin turnos; 20 horas son tres turnos de 8.
+        Dim sabado As Date = lunes.AddDays(5)
+        Assert.Equal(lunes.AddDays(7).ToShortDateString & "|1|20|3|3", tk.Verifica_Tiempos(sabado, 2, 6, 3, 0, 240, False, 2, "INY-01", 20, "", 0))
+        ' Trabajando días no laborales, el domingo cuenta.
+        Assert.Equal(lunes.AddDays(6).ToShortDateString & "|1|20|3|3", tk.Verifica_Tiempos(sabado, 2, 6, 3, 0, 240, True, 2, "INY-01", 20, "", 0))
+        ' Un turno de mantenimiento de la máquina no se trabaja.
+        Sql("INSERT INTO dias_no_laborales (fecha, turno, maquina) VALUES (@p0, 2, 'INY-01')", lunes)
+        Assert.Equal(lunes.ToShortDateString & "|3|10|2|2", tk.Verifica_Tiempos(lunes, 1, 6, 3, 0, 240, False, 2, "INY-01", 10, "", 0))
+    End Sub
+
+End Class
