@@ -171,7 +171,7 @@ Public Class FnSubstring
     End Function
 End Class
 
-<SqliteFunction(Name:="LEFT", Arguments:=2, FuncType:=FunctionType.Scalar)>
+<SqliteFunction(Name:="IZQUIERDA", Arguments:=2, FuncType:=FunctionType.Scalar)>
 Public Class FnLeft
     Inherits FuncionTsql
     Protected Overrides Function Calcular(a As Object()) As Object
@@ -180,7 +180,7 @@ Public Class FnLeft
     End Function
 End Class
 
-<SqliteFunction(Name:="RIGHT", Arguments:=2, FuncType:=FunctionType.Scalar)>
+<SqliteFunction(Name:="DERECHA", Arguments:=2, FuncType:=FunctionType.Scalar)>
 Public Class FnRight
     Inherits FuncionTsql
     Protected Overrides Function Calcular(a As Object()) As Object

@@ -15,7 +15,7 @@ End Class
 
 Public Module Traductor
 
-    Private ReadOnly FuncionesTexto As String() = {"LTRIM", "RTRIM", "TRIM", "STR", "SUBSTRING", "SUBSTR", "LEFT", "RIGHT", "UPPER", "LOWER", "REPLACE", "CHAR", "NCHAR", "SPACE", "REPLICATE"}
+    Private ReadOnly FuncionesTexto As String() = {"LTRIM", "RTRIM", "TRIM", "STR", "SUBSTRING", "SUBSTR", "IZQUIERDA", "DERECHA", "UPPER", "LOWER", "REPLACE", "CHAR", "NCHAR", "SPACE", "REPLICATE"}
     Private ReadOnly OpcionesConValor As String() = {"DATEFORMAT", "LANGUAGE", "DATEFIRST", "LOCK_TIMEOUT", "TEXTSIZE", "ROWCOUNT", "DEADLOCK_PRIORITY"}
 
     Function Fichas(sql As String) As List(Of Ficha)
@@ -183,6 +183,10 @@ Public Module Traductor
                 Select Case f.Palabra()
                     Case "ISNULL"
                         f = New Ficha("i"c, "IFNULL")
+                    Case "LEFT"
+                        f = New Ficha("i"c, "IZQUIERDA")
+                    Case "RIGHT"
+                        f = New Ficha("i"c, "DERECHA")
                     Case "CONVERT"
                         Dim prof = 0, c = abre + 1, tipo = ""
                         Do While c < fichas.Count
