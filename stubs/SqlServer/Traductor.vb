@@ -130,7 +130,7 @@ Public Module Traductor
                     Case "INSERT", "UPDATE", "DELETE", "CREATE", "DROP", "ALTER", "TRUNCATE"
                         corta = Not {"ON", "FOR", "OF", "INSTEAD", "AFTER", ","}.Contains(If(previa Is Nothing, "", previa.Texto.ToUpperInvariant()))
                     Case "SELECT"
-                        corta = Not {"INSERT", "CREATE"}.Contains(primera) AndAlso Not {"UNION", "ALL", "EXCEPT", "INTERSECT", "AS"}.Contains(palPrevia)
+                        corta = Not {"INSERT", "CREATE", "WITH"}.Contains(primera) AndAlso Not {"UNION", "ALL", "EXCEPT", "INTERSECT", "AS"}.Contains(palPrevia)
                     Case "SET"
                         corta = primera <> "UPDATE" OrElse actual.Skip(1).Any(Function(x) x.Palabra() = "SET")
                 End Select
