@@ -41,7 +41,7 @@ Public Class BaseSqlite
             If Not File.Exists(ruta) Then Continue For
             Using tr = cnx.BeginTransaction()
                 For Each ins In Traductor.Dividir(File.ReadAllText(ruta))
-                    Dim sql = Traductor.Traducir(ins, Function(x) False)
+                    Dim sql = Traductor.Traducir(ins, Function(x) 0)
                     Try
                         Using cmd As New SqliteCommand(sql, cnx)
                             cmd.ExecuteNonQuery()
@@ -62,15 +62,19 @@ Public Class BaseSqlite
     Function Ejecutar(lote As String, parametros As Dictionary(Of String, Object)) As List(Of Resultado)
         Dim res As New List(Of Resultado)
         SyncLock candado
-            Dim textos As HashSet(Of String) = Nothing
-            Dim esTexto = Function(nombre As String) As Boolean
-                              Dim n = nombre.Trim("["c, "]"c, """"c)
-                              If n.StartsWith("@") Then Return parametros.ContainsKey(n) AndAlso TypeOf parametros(n) Is String
-                              If textos Is Nothing Then textos = ColumnasTexto()
-                              Return textos.Contains(n)
-                          End Function
+            Dim columnas As Dictionary(Of String, Integer) = Nothing
+            Dim tipoDe = Function(nombre As String) As Integer
+                             Dim n = nombre.Trim("["c, "]"c, """"c)
+                             If n.StartsWith("@") Then
+                                 If Not parametros.ContainsKey(n) Then Return 0
+                                 Dim v = parametros(n)
+                                 Return If(TypeOf v Is String, 1, If(TypeOf v Is Long OrElse TypeOf v Is Double OrElse TypeOf v Is Decimal OrElse TypeOf v Is Boolean, 2, 0))
+                             End If
+                             If columnas Is Nothing Then columnas = TiposColumnas()
+                             Return If(columnas.ContainsKey(n), columnas(n), 0)
+                         End Function
             For Each ins In Traductor.Dividir(lote)
-                Dim sql = Traductor.Traducir(ins, esTexto)
+                Dim sql = Traductor.Traducir(ins, tipoDe)
                 Dim r As Resultado
                 Try
                     r = EjecutarUna(sql, parametros)
@@ -86,15 +90,15 @@ Public Class BaseSqlite
                 End Try
                 res.Add(r)
                 If r.Mensaje IsNot Nothing Then Exit For
-                If {"CREATE", "ALTER", "DROP"}.Contains(ins.First(Function(x) x.Tipo <> "e"c).Palabra()) Then textos = Nothing
+                If {"CREATE", "ALTER", "DROP"}.Contains(ins.First(Function(x) x.Tipo <> "e"c).Palabra()) Then columnas = Nothing
             Next
         End SyncLock
         Return res
     End Function
 
-    ' Names of columns that are text in every table that has them (for + as concatenation).
-    Private Function ColumnasTexto() As HashSet(Of String)
-        Dim tipos As New Dictionary(Of String, Boolean)(StringComparer.OrdinalIgnoreCase)
+    ' Column name -> 1 when text in every table that has it, 2 when never text, 0 when mixed (for + as concatenation).
+    Private Function TiposColumnas() As Dictionary(Of String, Integer)
+        Dim tipos As New Dictionary(Of String, Integer)(StringComparer.OrdinalIgnoreCase)
         Dim tablas As New List(Of String)
         Using cmd As New SqliteCommand("SELECT name FROM sqlite_master WHERE type IN ('table','view')", cnx)
             Using rd = cmd.ExecuteReader()
@@ -109,13 +113,13 @@ Public Class BaseSqlite
                     While rd.Read()
                         Dim nombre = Convert.ToString(rd.GetValue(1))
                         Dim tipo = Convert.ToString(rd.GetValue(2)).ToUpperInvariant()
-                        Dim texto = tipo.Contains("CHAR") OrElse tipo.Contains("TEXT") OrElse tipo.Contains("CLOB")
-                        tipos(nombre) = If(tipos.ContainsKey(nombre), tipos(nombre) AndAlso texto, texto)
+                        Dim clase = If(tipo.Contains("CHAR") OrElse tipo.Contains("TEXT") OrElse tipo.Contains("CLOB"), 1, 2)
+                        tipos(nombre) = If(tipos.ContainsKey(nombre) AndAlso tipos(nombre) <> clase, 0, clase)
                     End While
                 End Using
             End Using
         Next
-        Return New HashSet(Of String)(tipos.Where(Function(p) p.Value).Select(Function(p) p.Key), StringComparer.OrdinalIgnoreCase)
+        Return tipos
     End Function
 
     Private Shared Function ValorSqlite(v As Object) As Object

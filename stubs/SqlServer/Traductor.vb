@@ -171,7 +171,9 @@ Public Module Traductor
         Return t.Count
     End Function
 
-    Function Traducir(fichas As List(Of Ficha), esTexto As Func(Of String, Boolean)) As String
+    ' tipoDe: 1 for a text column or parameter, 2 for a numeric one, 0 when unknown.
+    Function Traducir(fichas As List(Of Ficha), tipoDe As Func(Of String, Integer)) As String
+        Dim esTexto = Function(x As String) tipoDe(x) = 1
         ' 1: ISNULL, CONVERT(type, ...), CAST(x AS type), date literals
         Dim t As New List(Of Ficha)
         Dim saltar As New HashSet(Of Integer)
@@ -249,8 +251,9 @@ Public Module Traductor
                     pendientes.Remove(nivel)
                 End If
                 nivel -= 1
-            ElseIf f.Texto = "+" AndAlso (OperandoTexto(t, s, p - 1, True, esTexto) OrElse OperandoTexto(t, s, p + 1, False, esTexto)) Then
-                f.Texto = "||"
+            ElseIf f.Texto = "+" Then
+                If (OperandoTexto(t, s, p - 1, True, esTexto) AndAlso Not OperandoNumero(t, s, p + 1, tipoDe)) OrElse
+                   (OperandoTexto(t, s, p + 1, False, esTexto) AndAlso Not OperandoNumero(t, s, p - 1, tipoDe)) Then f.Texto = "||"
             End If
         Next
         Dim sql = String.Concat(t.Select(Function(x) x.Texto))
@@ -295,6 +298,16 @@ Public Module Traductor
         Loop
         f = t(s(q))
         Return (f.Tipo = "i"c OrElse f.Tipo = "q"c) AndAlso esTexto(f.Texto)
+    End Function
+
+    ' In T-SQL text + number is an addition.
+    Private Function OperandoNumero(t As List(Of Ficha), s As List(Of Integer), q As Integer, tipoDe As Func(Of String, Integer)) As Boolean
+        If q < 0 OrElse q >= s.Count Then Return False
+        Do While q + 2 < s.Count AndAlso t(s(q + 1)).Texto = "."
+            q += 2
+        Loop
+        Dim f = t(s(q))
+        Return f.Tipo = "n"c OrElse ((f.Tipo = "i"c OrElse f.Tipo = "q"c) AndAlso tipoDe(f.Texto) = 2)
     End Function
 
     Private Function Cerrar(t As List(Of Ficha), s As List(Of Integer), q As Integer) As Integer
