@@ -140,8 +140,9 @@ Public Class BaseSqlite
         End Select
         Using cmd As New SqliteCommand(sql, cnx)
             For Each p In parametros
-                If Regex.IsMatch(sql, Regex.Escape(p.Key) & "(?![\w@#$])", RegexOptions.IgnoreCase) Then
-                    cmd.Parameters.Add(New SqliteParameter(p.Key, ValorSqlite(p.Value)))
+                Dim nombre = p.Key.ToLowerInvariant()
+                If Regex.IsMatch(sql, Regex.Escape(nombre) & "(?![\w@#$])") Then
+                    cmd.Parameters.Add(New SqliteParameter(nombre, ValorSqlite(p.Value)))
                 End If
             Next
             If r.Comando > &HC1 Then

@@ -220,6 +220,7 @@ Public Module Traductor
                         End If
                 End Select
             End If
+            If f.Tipo = "i"c AndAlso f.Texto.StartsWith("@") AndAlso Not f.Texto.StartsWith("@@") Then f = New Ficha("i"c, f.Texto.ToLowerInvariant())
             If f.Tipo = "s"c Then
                 Dim contenido = f.Texto.Substring(1, f.Texto.Length - 2)
                 Dim fecha = Funciones.LeerFecha(contenido, 0, True)
