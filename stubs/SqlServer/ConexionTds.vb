@@ -1,7 +1,6 @@
 ' Stand-in for SQL Server: one client connection speaking TDS 7.4 (prelogin without TLS, login, batches, RPC, transactions).
 Public Class ConexionTds
 
-    Private Shared ReadOnly Intercalacion As Byte() = {&H9, &H4, &HD0, &H0, &H34}
     Private Shared ReadOnly Unicode As Encoding = Encoding.Unicode
     Private ReadOnly cliente As TcpClient
     Private ReadOnly flujo As NetworkStream
@@ -125,7 +124,7 @@ Public Class ConexionTds
             Return w.Bytes()
         End Try
         w.CambioEntorno(1, Unicode.GetBytes(nombreBase), Unicode.GetBytes("master"), True)
-        w.CambioEntorno(7, Intercalacion, New Byte() {}, False)
+        w.CambioEntorno(7, Escritor.Intercalacion, New Byte() {}, False)
         w.CambioEntorno(2, Unicode.GetBytes("us_english"), New Byte() {}, True)
         ' LOGINACK
         Dim ack As New Escritor()

@@ -11,7 +11,7 @@ End Class
 
 Public Class Escritor
 
-    Private Shared ReadOnly Intercalacion As Byte() = {&H9, &H4, &HD0, &H0, &H34}
+    Public Shared ReadOnly Intercalacion As Byte() = {&H9, &H4, &HD0, &H0, &H34}
     Private Shared ReadOnly Inv As CultureInfo = CultureInfo.InvariantCulture
     Private ReadOnly ms As New MemoryStream()
 
