@@ -3,7 +3,7 @@
 cd "$(dirname "$0")"
 export LANG=es_MX.UTF-8 MONO_IOMAP=all
 mkdir -p .run
-dotnet build COMERCIAL.slnx -nologo -v q || exit 1
+dotnet build COMERCIAL.slnx -nologo -v q -clp:ErrorsOnly || exit 1
 bash stubs/AdminPAQ/registro.sh || exit 1
 for s in stubs/*/iniciar.sh; do bash "$s" > /dev/null || exit 1; done
 mono stubs/AppKeyX/Ejemplo/bin/Debug/net48/Ejemplo.exe
