@@ -32,11 +32,11 @@ Public Class ClsManttoTablas
     Private Function Ejecuta(sql As String, ParamArray valores() As Object) As Integer
         Dim nombres As New List(Of String)
         For Each m As System.Text.RegularExpressions.Match In System.Text.RegularExpressions.Regex.Matches(sql, "@\w+")
-            If Not nombres.Contains(m.Value) Then nombres.Add(m.Value)
+            If valores.Length > 0 AndAlso Not nombres.Contains(m.Value) Then nombres.Add(m.Value)
         Next
         If OdbConnection.sTipoSistema = "AdminPAQ" Then
-            Dim comando As New OleDbCommand(System.Text.RegularExpressions.Regex.Replace(sql, "@\w+", "?"), OdbConnection.ConexionOle)
-            For Each m As System.Text.RegularExpressions.Match In System.Text.RegularExpressions.Regex.Matches(sql, "@\w+")
+            Dim comando As New OleDbCommand(If(valores.Length > 0, System.Text.RegularExpressions.Regex.Replace(sql, "@\w+", "?"), sql), OdbConnection.ConexionOle)
+            For Each m As System.Text.RegularExpressions.Match In System.Text.RegularExpressions.Regex.Matches(If(valores.Length > 0, sql, ""), "@\w+")
                 comando.Parameters.AddWithValue(m.Value, valores(nombres.IndexOf(m.Value)))
             Next
             If OdbConnection.ConexionOle.State = ConnectionState.Closed Then OdbConnection.ConexionOle.Open()

@@ -34,3 +34,56 @@ Public Class PruebasOffice
     End Sub
 
 End Class
+
+Public Class PruebasCorreo
+
+    Private ReadOnly mantto As New ClsManttoTablas
+
+    Public Sub New()
+        IniciarDetrasDeLicencia()
+        OdbConnection.CreaConnection("CompacWAdmin", OdbConnection.sTipoSistema)
+        mantto.operacion("DELETE FROM tbl00001tk WHERE iduser IN (1, 2)")
+        mantto.operacion("INSERT INTO tbl00001tk (iduser, nombre, paterno, email, clave, acceso, clavec, servsmtp, puerto, seguridad) VALUES " &
+                         "(1, 'Ana', 'Ruiz', 'ana@empresa.mx', 'c1', 5, 'x', '127.0.0.1', 2525, 0), (2, 'Luis', 'Paz', 'luis@empresa.mx', 'c2', 1, '', '', 0, 0)")
+        OdbConnection.CreaConnection(COMERCIAL.My.MySettings.Default.RutaEmpresa, OdbConnection.sTipoSistema)
+        mantto.operacion("DELETE FROM tblconceptostk WHERE ctipodoc IN (5000, 5003)")
+        mantto.operacion("INSERT INTO tblconceptostk (ident, clave, ctipodoc, valida) VALUES (1, '127.0.0.1', 5000, 0), (4, '', 5003, 0)")
+        mantto.operacion("DELETE FROM tbl00002tk")
+        mantto.operacion("DELETE FROM tbl00003tk")
+        mantto.operacion("INSERT INTO tbl00002tk (ident, operacion, subopera, para_to, para_cc, para_bcc) VALUES (7, 1, 2, '1" & vbTab & "2', '2', ''), (8, 1, 2, '', '1', '')")
+        mantto.operacion("INSERT INTO tbl00003tk (operacion, subopera, asunto, cuerpo, firma) VALUES (1, 2, 'Orden planeada', 'La orden quedó planeada.', 'Producción')")
+    End Sub
+
+    <Fact>
+    Public Sub EnvioCorreoElectronicoEntregaElMensajeAlServidor()
+        Dim raiz As New IO.DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
+        Do Until IO.File.Exists(IO.Path.Combine(raiz.FullName, "COMERCIAL.slnx"))
+            raiz = raiz.Parent
+        Loop
+        Dim carpeta As String = IO.Path.Combine(raiz.FullName, ".run", "correo")
+        IO.Directory.CreateDirectory(carpeta)
+        Dim antes = IO.Directory.GetFiles(carpeta)
+
+        Assert.Equal(1S, New ClsAutomatizacionOffice().EnvioCorreoElectronico(7, "Folio 15", "(15)"))
+
+        Dim nuevos As String() = {}
+        For intento As Integer = 1 To 50
+            nuevos = IO.Directory.GetFiles(carpeta).Except(antes).ToArray()
+            If nuevos.Length > 0 Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Dim mensaje As String = IO.File.ReadAllText(nuevos.Single())
+        Assert.Contains("X-Envelope-To: ana@empresa.mx, luis@empresa.mx, luis@empresa.mx", mensaje)
+        Assert.Contains("Cc: luis@empresa.mx", mensaje)
+        Assert.Matches("(?m)^From: .*ana@empresa\.mx", mensaje)
+        Assert.Contains("Subject: Orden planeada (15)", mensaje)
+        Dim cuerpo As String = Text.Encoding.UTF8.GetString(Convert.FromBase64String(mensaje.Substring(mensaje.IndexOf(vbCrLf & vbCrLf)).Trim))
+        Assert.Equal("La orden quedó planeada." & vbCrLf & vbCrLf & vbCrLf & "Folio 15" & vbCrLf & vbCrLf & vbCrLf & "Producción", cuerpo)
+    End Sub
+
+    <Fact>
+    Public Sub SinDestinatarioDevuelveMenosCuatro()
+        Assert.Equal(-4S, New ClsAutomatizacionOffice().EnvioCorreoElectronico(8))
+    End Sub
+
+End Class
