@@ -60,9 +60,16 @@ Public Module Traductor
                 j = If(j < 0, n, j + 1)
                 tipo = "q"c
             ElseIf Char.IsDigit(c) OrElse (c = "."c AndAlso j < n AndAlso Char.IsDigit(sql(j))) Then
-                Do While j < n AndAlso (Char.IsLetterOrDigit(sql(j)) OrElse sql(j) = "."c)
+                Do While j < n AndAlso (Char.IsDigit(sql(j)) OrElse sql(j) = "."c OrElse ("eE".IndexOf(sql(j)) >= 0 AndAlso j + 1 < n AndAlso Char.IsDigit(sql(j + 1))))
                     j += 1
                 Loop
+                ' T-SQL lets a word follow a number with no blank between (folio=0and …).
+                If j < n AndAlso Char.IsLetter(sql(j)) Then
+                    r.Add(New Ficha("n"c, sql.Substring(i, j - i)))
+                    r.Add(New Ficha("e"c, " "))
+                    i = j
+                    Continue While
+                End If
                 tipo = "n"c
             ElseIf Char.IsLetter(c) OrElse c = "_"c OrElse c = "@"c OrElse c = "#"c Then
                 Do While j < n AndAlso (Char.IsLetterOrDigit(sql(j)) OrElse "_@#$".IndexOf(sql(j)) >= 0)
