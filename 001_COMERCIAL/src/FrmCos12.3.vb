@@ -3,7 +3,7 @@ Imports System.ComponentModel
 Partial Public Class FrmCos12
     Inherits System.Windows.Forms.Form
 
-    Private Sub FrmCos12_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmCos12_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             iclsConfiguraControl.InicializaForm(Me, "Cálculo del costo mensual por clasificación")
             Me.BackColor = Color.FromKnownColor(KnownColor.Control)
@@ -103,7 +103,7 @@ Partial Public Class FrmCos12
 
                 ' A "NULL" result means nothing has been captured in tblcostoclasif yet. In that
                 ' case every active product of each active value is listed for a first capture.
-                If iCLSdevuelveDts.DevuelveValor("idcostocla", "tblcostoclasif", "", "S").Trim = "NULL" Then
+                If iCLSdevuelveDts.DevuelveValor("idcostocla", "tblcostoclasif", "", "S").Trim = "" Then
                     Dim dtmpPresentaciones As DataTable
                     dgvMp.Rows.Clear()
                     Me.Size = New System.Drawing.Size(1020, 355)
@@ -224,7 +224,7 @@ Partial Public Class FrmCos12
             Next
             ' Focus starts on column 4 of the first row. This runs only when at least one service
             ' exists, because Rows(0) would fail on an empty grid.
-            dgvServicios.CurrentCell = dgvServicios.Rows(0).Cells(4)
+            dgvServicios.CurrentCell = dgvServicios.Rows(0).Cells(5)
         Else
             MsgBox("Debes de asignar factor a los servicios", 1)
         End If

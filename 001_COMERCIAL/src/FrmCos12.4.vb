@@ -37,7 +37,7 @@ Partial Public Class FrmCos12
                         Dim iIdEjerc As Integer = iCLSdevuelveDts.DevuelveValor("CIDEJERCICIO", "mgw10031", "where CEJERCICIO=" & nudAnio.Value, "I")
                         Dim sCEntrada As String
                         Dim sCSalidas As String
-                        If iNumMes + 1 < 13 Then
+                        If iNumMes + 1 < 10 Then
                             sCEntrada = "centrada0" & iNumMes + 1
                             sCSalidas = "csalidas0" & iNumMes + 1
                         Else
@@ -123,7 +123,7 @@ Partial Public Class FrmCos12
                                                                                "where idprodu01=" & dtsaqui.Rows(A).Item(1) & " and padre='0' and  concep='OP' and convert(date,fecha,103)  between '" & dtmInicio.ToString("yyyy-MM-dd") & "' and '" & strFechaFin.ToString("yyyy-MM-dd") & "' group by idprodu01", "I")
                     If dblPaq > 0 Then
                     Else
-                        dblCostDef = 0
+                        dblPromedIns = 0
                     End If
 
                     Dim dblSalids As Double = 0
@@ -134,7 +134,7 @@ Partial Public Class FrmCos12
                         Dim iIdEjerc As Integer = iCLSdevuelveDts.DevuelveValor("CIDEJERCICIO", "mgw10031", "where CEJERCICIO=" & nudAnio.Value, "I")
                         Dim sCEntrada As String
                         Dim sCSalidas As String
-                        If iNumMes + 1 < 13 Then
+                        If iNumMes + 1 < 10 Then
                             sCEntrada = "centrada0" & iNumMes + 1
                             sCSalidas = "csalidas0" & iNumMes + 1
                         Else
@@ -162,7 +162,7 @@ Partial Public Class FrmCos12
 
                     ' The component cost is spread over the packages produced, giving a cost per
                     ' package.
-                    Dim dblCostProm As Double = Math.Round(dblPromedIns / dblPaq, OdbConnection.iDecimalesUnidades, MidpointRounding.ToEven)
+                    Dim dblCostProm As Double = If(dblPaq > 0, Math.Round(dblPromedIns / dblPaq, OdbConnection.iDecimalesUnidades, MidpointRounding.ToEven), 0)
                     ' The quotes in sValor are doubled so the order number stays inside its SQL
                     ' literal. Only distributions dated on the month's last day count.
                     Dim dblAdic As Double = iCLSdevuelveDts.DevuelveValor("sum(costonue)", "tblDistribucion", "where idprodu01=" & dtsaqui.Rows(A).Item(1) & " and fecha='" & strFechaFin.ToString("yyyy-MM-dd") & "' and Ordenpro='" & Replace(sValor, "'", "''") & "'", "I")

@@ -40,7 +40,7 @@ Partial Public Class FrmCos12
             ' Only rows with idservicio 1 are collected. Every such row needs fve > 0 and a
             ' non-empty cantidad, otherwise the run stops before any query.
             For k As Integer = 0 To dgvServicios.RowCount - 1
-                If CDbl(dgvServicios.Item("idservicio", k).Value) = 1 Then
+                If CDbl(dgvServicios.Item("cSelecion", k).Value) = 1 Then
                     Dim VAL As Boolean = dgvServicios.Item("fve", k).Value > 0 And dgvServicios.Item("cantidad", k).Value <> ""
                     If VAL Then
                         servicio &= dgvServicios.Item("idservicio", k).Value.ToString & ","
@@ -105,14 +105,14 @@ Partial Public Class FrmCos12
                             subcosto = unit / po
                             If vservicio <> dtosfact(ii)(6) Then
                                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                                    dgvProrrateo.Rows.Add(iCLSdevuelveDts.DevuelveValor("CCODIGOP01", "mgw10005", "where CIDPRODU01=" & dtosfact(ii)(4), "S").Trim(), iCLSdevuelveDts.DevuelveValor("CNOMBREP01", "mgw10005", "where CIDPRODU01=" & dtosfact(ii)(4), "S").Trim())
+                                    dgvProrrateo.Rows.Add(iCLSdevuelveDts.DevuelveValor("CCODIGOP01", "mgw10005", "where CIDPRODU01=" & dtosfact(ii)(6), "S").Trim(), iCLSdevuelveDts.DevuelveValor("CNOMBREP01", "mgw10005", "where CIDPRODU01=" & dtosfact(ii)(6), "S").Trim())
                                 Else
-                                    dgvProrrateo.Rows.Add(iCLSdevuelveDts.DevuelveValor("CCODIGOPRODUCTO", "admProductos", "where CIDPRODUCTO=" & dtosfact(ii)(4), "S").Trim(), iCLSdevuelveDts.DevuelveValor("CNOMBREPRODUCTO", "admProductos", "where CIDPRODUCTO=" & dtosfact(ii)(4), "S").Trim())
+                                    dgvProrrateo.Rows.Add(iCLSdevuelveDts.DevuelveValor("CCODIGOPRODUCTO", "admProductos", "where CIDPRODUCTO=" & dtosfact(ii)(6), "S").Trim(), iCLSdevuelveDts.DevuelveValor("CNOMBREPRODUCTO", "admProductos", "where CIDPRODUCTO=" & dtosfact(ii)(6), "S").Trim())
                                 End If
                                 vservicio = dtosfact(ii)(6)
                                 dgvProrrateo.Rows.Item(dgvProrrateo.RowCount - 1).DefaultCellStyle.BackColor = Color.Yellow
                             End If
-                            dgvProrrateo.Rows.Add(dtosfact(ii)(0).ToString.Trim, dtosfact(ii)(1).ToString.Trim, dtosfact(ii)(2).ToString.Trim, FormatNumber(subcosto, OdbConnection.iDecimalesUnidades, TriState.False, TriState.UseDefault), FormatNumber(po, OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.False, TriState.True), FormatNumber(unit, OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.True, TriState.True), FormatNumber(dtosfact(ii)(5).ToString.Trim, OdbConnection.iDecimalesUnidades, TriState.False, TriState.UseDefault, TriState.UseDefault), FormatNumber(po * dtosfact(ii)(4).ToString.Trim, OdbConnection.iDecimalesUnidades, TriState.True, TriState.True, TriState.False))
+                            dgvProrrateo.Rows.Add(dtosfact(ii)(0).ToString.Trim, dtosfact(ii)(1).ToString.Trim, dtosfact(ii)(2).ToString.Trim, FormatNumber(subcosto, OdbConnection.iDecimalesUnidades, TriState.False, TriState.UseDefault), FormatNumber(po, OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.False, TriState.True), FormatNumber(unit, OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.True, TriState.True), FormatNumber(dtosfact(ii)(5).ToString.Trim, OdbConnection.iDecimalesUnidades, TriState.False, TriState.UseDefault, TriState.UseDefault), FormatNumber(po * dtosfact(ii)(5).ToString.Trim, OdbConnection.iDecimalesUnidades, TriState.True, TriState.True, TriState.False))
                         End If
                     Next
                     ' An empty grid means no cost data was found for the month.
@@ -152,16 +152,16 @@ Partial Public Class FrmCos12
                                     ' goes to the block's last row. For example, three shares of
                                     ' 0.333 leave 0.001.
                                     If sumaFact < 1 Then
-                                        dgvProrrateo.Item("total", i - 1).Value = FormatNumber(dgvProrrateo.Item("total", i - 1).Value + (1 - sumaFact), OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.False, TriState.True)
+                                        dgvProrrateo.Item("subtotal", i - 1).Value = FormatNumber(dgvProrrateo.Item("subtotal", i - 1).Value + (1 - sumaFact), OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.False, TriState.True)
                                         sumaFact += 1 - sumaFact
                                     ElseIf sumaFact > 1 Then
-                                        dgvProrrateo.Item("total", i - 1).Value = FormatNumber(dgvProrrateo.Item("total", i - 1).Value - (1 - sumaFact), OdbConnection.iDecimalesUnidades, TriState.False, TriState.False, TriState.False)
+                                        dgvProrrateo.Item("subtotal", i - 1).Value = FormatNumber(dgvProrrateo.Item("subtotal", i - 1).Value - (sumaFact - 1), OdbConnection.iDecimalesUnidades, TriState.False, TriState.False, TriState.False)
                                         sumaFact -= sumaFact - 1
                                     End If
                                     ' Same correction for amounts, so the block total matches the
                                     ' service importe.
                                     If sumasServ < sumasS Then
-                                        dgvProrrateo.Item("sumasS", i - 1).Value = FormatNumber(dgvProrrateo.Item("sumasS", i - 1).Value + (sumasS - sumasServ), OdbConnection.iDecimalesUnidades, TriState.False, TriState.True, TriState.True)
+                                        dgvProrrateo.Item("Total", i - 1).Value = FormatNumber(dgvProrrateo.Item("Total", i - 1).Value + (sumasS - sumasServ), OdbConnection.iDecimalesUnidades, TriState.False, TriState.True, TriState.True)
                                     ElseIf sumasServ > sumasS Then
                                         dgvProrrateo.Item("Total", i - 1).Value = FormatNumber(dgvProrrateo.Item("Total", i - 1).Value - (sumasServ - sumasS), OdbConnection.iDecimalesUnidades, TriState.True, TriState.False, TriState.True)
                                     End If
@@ -193,7 +193,7 @@ Partial Public Class FrmCos12
                                     kop = i
                                 End If
                                 sumas += dgvProrrateo.Item("sUnitario", i).Value
-                                sumaf += dgvProrrateo.Item("subtotal", i).Value
+                                sumaf += dgvProrrateo.Item("sUnitario", i).Value
                             End If
                         Next
                         dgvProrrateo.PerformLayout()

@@ -38,15 +38,15 @@ Partial Public Class FrmCos12
                 ' then carries over to the service rows below them until the next such row.
                 If dgvProrrateo.Item("Clave Servicio", x).Value Is Nothing Then
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        sProducto = iCLSdevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "where ccodigop01='" & LimpiaTexto(dgvProrrateo.Item(19, x).Value) & "'", "I").Trim
+                        sProducto = iCLSdevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "where ccodigop01='" & LimpiaTexto(dgvProrrateo.Item(0, x).Value) & "'", "I").Trim
                     Else
-                        sProducto = iCLSdevuelveDts.DevuelveValor("cidproducto", "admproductos", "where ccodigoproducto='" & LimpiaTexto(dgvProrrateo.Item(19, x).Value) & "'", "I").Trim
+                        sProducto = iCLSdevuelveDts.DevuelveValor("cidproducto", "admproductos", "where ccodigoproducto='" & LimpiaTexto(dgvProrrateo.Item(0, x).Value) & "'", "I").Trim
                     End If
                 Else
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        sQuery = iCLSdevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "where ccodigop01='" & LimpiaTexto(dgvProrrateo.Item(18, x).Value) & "'", "S").Trim
+                        sQuery = iCLSdevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "where ccodigop01='" & LimpiaTexto(dgvProrrateo.Item(1, x).Value) & "'", "S").Trim
                     Else
-                        sQuery = iCLSdevuelveDts.DevuelveValor("cidproducto", "admproductos", "where ccodigoproducto='" & LimpiaTexto(dgvProrrateo.Item(18, x).Value) & "'", "S").Trim
+                        sQuery = iCLSdevuelveDts.DevuelveValor("cidproducto", "admproductos", "where ccodigoproducto='" & LimpiaTexto(dgvProrrateo.Item(1, x).Value) & "'", "S").Trim
                     End If
 
                     ' New unit cost is Kgs / Cantidad + Costo Un. For example, 50 / 10 + 3 = 8.
@@ -55,7 +55,7 @@ Partial Public Class FrmCos12
                     ' folio is always written as 0, which is the same value the delete above
                     ' clears. costonue is rounded to OdbConnection.iDecimalesUnidades decimals
                     ' before it is stored.
-                    iClsManttoTablas.operacion("INSERT INTO tblDistribucion(folio,fecha,Ordenpro,idprodu01,idservic,cantidad,costouni,costoord,factor,resultad,composic,distribu,costonue) values(0," & OdbConnection.sFecha & ",'" & LimpiaTexto(dgvProrrateo.Item("OP", x).Value) & "'," & sQuery & "," & sProducto & "," & CDbl(dgvProrrateo.Item("Cantidad", x).Value) & "," & CDbl(dgvProrrateo.Item("Costo Un.", x).Value) & "," & CDbl(dgvProrrateo.Item("Kgs", x).Value) & "," & CDbl(dgvProrrateo.Item("Factor", x).Value) & "," & CDbl(dgvProrrateo.Item("Resultado", x).Value) & "," & CDbl(dgvProrrateo.Item("Composición", x).Value) & "," & CDbl(dgvProrrateo.Item("Distribucion", x).Value) & "," & CDbl(FormatNumber(sNewCosto, OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)) & ")")
+                    iClsManttoTablas.operacion("INSERT INTO tblDistribucion(folio,fecha,Ordenpro,idprodu01,idservic,cantidad,costouni,costoord,factor,resultad,composic,distribu,costonue) values(0," & OdbConnection.sFecha & ",'" & LimpiaTexto(sNivel) & "'," & sQuery & "," & sProducto & "," & CDbl(dgvProrrateo.Item("Cantidad", x).Value) & "," & CDbl(dgvProrrateo.Item("Costo Un.", x).Value) & "," & CDbl(dgvProrrateo.Item("Kgs", x).Value) & "," & CDbl(dgvProrrateo.Item("Factor", x).Value) & "," & CDbl(dgvProrrateo.Item("sUnitario", x).Value) & "," & CDbl(dgvProrrateo.Item("subtotal", x).Value) & "," & CDbl(dgvProrrateo.Item("Total", x).Value) & "," & CDbl(FormatNumber(sNewCosto, OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)) & ")")
                 End If
             Next
         Else
@@ -80,7 +80,7 @@ Partial Public Class FrmCos12
             ToolStripButton3.Enabled = True
             dgvServicios.Enabled = False
             ' Stops before the last grid row, so a grid with a single row adds no items.
-            For x As Integer = 0 To dgvValorClasif.Rows.Count - 2
+            For x As Integer = 0 To dgvValorClasif.Rows.Count - 1
                 chkLisClasif.Items.Add(dgvValorClasif.Item("Valor", x).Value, False)
             Next
         Else

@@ -103,6 +103,12 @@ Partial Class FrmCos12
         Me.cIdMovi = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.idDocumento = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.cFolio = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cServicio1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cSumas = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cSumaf = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cSumaFact = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cSumasS = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cFVE = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.dgvServicios = New System.Windows.Forms.DataGridView()
         Me.DataGridViewTextBoxColumn31 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DataGridViewTextBoxColumn11 = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -110,6 +116,8 @@ Partial Class FrmCos12
         Me.DataGridViewTextBoxColumn12 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.cSelecion = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.CImporte = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cFveServ = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cCantidad = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Panel2 = New System.Windows.Forms.Panel()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.ToolStrip1 = New System.Windows.Forms.ToolStrip()
@@ -429,7 +437,7 @@ Partial Class FrmCos12
         'DataGridViewTextBoxColumn48
         '
         Me.DataGridViewTextBoxColumn48.HeaderText = "Valor Clasificación"
-        Me.DataGridViewTextBoxColumn48.Name = "DataGridViewTextBoxColumn48"
+        Me.DataGridViewTextBoxColumn48.Name = "Valor"
         Me.DataGridViewTextBoxColumn48.ReadOnly = True
         Me.DataGridViewTextBoxColumn48.SortMode = System.Windows.Forms.DataGridViewColumnSortMode.NotSortable
         Me.DataGridViewTextBoxColumn48.Width = 250
@@ -702,7 +710,7 @@ Partial Class FrmCos12
         DataGridViewCellStyle35.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.dgvProrrateo.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle35
         Me.dgvProrrateo.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgvProrrateo.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.cMP01, Me.cMP02, Me.cMP03, Me.cCostoTotal, Me.cMP04, Me.cMP05, Me.cMP06, Me.cIdMovi, Me.idDocumento, Me.cFolio})
+        Me.dgvProrrateo.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.cMP01, Me.cMP02, Me.cMP03, Me.cCostoTotal, Me.cMP04, Me.cMP05, Me.cMP06, Me.cIdMovi, Me.idDocumento, Me.cFolio, Me.cServicio1, Me.cSumas, Me.cSumaf, Me.cSumaFact, Me.cSumasS, Me.cFVE})
         DataGridViewCellStyle37.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle37.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle37.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -731,7 +739,7 @@ Partial Class FrmCos12
         '
         Me.cMP01.DataPropertyName = "codigMC"
         Me.cMP01.HeaderText = "Orden de Producción"
-        Me.cMP01.Name = "cMP01"
+        Me.cMP01.Name = "OP"
         '
         'cMP02
         '
@@ -739,7 +747,7 @@ Partial Class FrmCos12
         DataGridViewCellStyle26.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         Me.cMP02.DefaultCellStyle = DataGridViewCellStyle26
         Me.cMP02.HeaderText = "Código"
-        Me.cMP02.Name = "cMP02"
+        Me.cMP02.Name = "Servicio"
         Me.cMP02.ReadOnly = True
         Me.cMP02.Width = 80
         '
@@ -751,7 +759,7 @@ Partial Class FrmCos12
         DataGridViewCellStyle28.NullValue = Nothing
         Me.cMP03.DefaultCellStyle = DataGridViewCellStyle28
         Me.cMP03.HeaderText = "Producto"
-        Me.cMP03.Name = "cMP03"
+        Me.cMP03.Name = "Clave Servicio"
         Me.cMP03.Width = 200
         '
         'cCostoTotal
@@ -759,7 +767,7 @@ Partial Class FrmCos12
         DataGridViewCellStyle29.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         Me.cCostoTotal.DefaultCellStyle = DataGridViewCellStyle29
         Me.cCostoTotal.HeaderText = "Costo Unidad"
-        Me.cCostoTotal.Name = "cCostoTotal"
+        Me.cCostoTotal.Name = "Costo Un."
         Me.cCostoTotal.Width = 90
         '
         'cMP04
@@ -768,7 +776,7 @@ Partial Class FrmCos12
         DataGridViewCellStyle30.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         Me.cMP04.DefaultCellStyle = DataGridViewCellStyle30
         Me.cMP04.HeaderText = "Unidades Producidas"
-        Me.cMP04.Name = "cMP04"
+        Me.cMP04.Name = "Cantidad"
         Me.cMP04.Width = 90
         '
         'cMP05
@@ -777,7 +785,7 @@ Partial Class FrmCos12
         DataGridViewCellStyle31.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         Me.cMP05.DefaultCellStyle = DataGridViewCellStyle31
         Me.cMP05.HeaderText = "Costo orden"
-        Me.cMP05.Name = "cMP05"
+        Me.cMP05.Name = "Kgs"
         Me.cMP05.ReadOnly = True
         Me.cMP05.Width = 90
         '
@@ -787,7 +795,7 @@ Partial Class FrmCos12
         DataGridViewCellStyle32.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         Me.cMP06.DefaultCellStyle = DataGridViewCellStyle32
         Me.cMP06.HeaderText = "Factor"
-        Me.cMP06.Name = "cMP06"
+        Me.cMP06.Name = "Factor"
         Me.cMP06.Width = 80
         '
         'cIdMovi
@@ -795,22 +803,52 @@ Partial Class FrmCos12
         DataGridViewCellStyle33.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         Me.cIdMovi.DefaultCellStyle = DataGridViewCellStyle33
         Me.cIdMovi.HeaderText = "Resultado"
-        Me.cIdMovi.Name = "cIdMovi"
+        Me.cIdMovi.Name = "sUnitario"
         '
         'idDocumento
         '
         DataGridViewCellStyle41.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         Me.idDocumento.DefaultCellStyle = DataGridViewCellStyle41
         Me.idDocumento.HeaderText = "Composición"
-        Me.idDocumento.Name = "idDocumento"
+        Me.idDocumento.Name = "subtotal"
         '
         'cFolio
         '
         DataGridViewCellStyle42.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         Me.cFolio.DefaultCellStyle = DataGridViewCellStyle42
         Me.cFolio.HeaderText = "Distribución"
-        Me.cFolio.Name = "cFolio"
+        Me.cFolio.Name = "Total"
         Me.cFolio.Width = 90
+        '
+        'cServicio1
+        '
+        Me.cServicio1.HeaderText = "Servicio"
+        Me.cServicio1.Name = "Servicio1"
+        '
+        'cSumas
+        '
+        Me.cSumas.HeaderText = "Sumas"
+        Me.cSumas.Name = "sumas"
+        '
+        'cSumaf
+        '
+        Me.cSumaf.HeaderText = "Suma"
+        Me.cSumaf.Name = "sumaf"
+        '
+        'cSumaFact
+        '
+        Me.cSumaFact.HeaderText = "Suma factor"
+        Me.cSumaFact.Name = "sumaFact"
+        '
+        'cSumasS
+        '
+        Me.cSumasS.HeaderText = "Suma servicio"
+        Me.cSumasS.Name = "sumasS"
+        '
+        'cFVE
+        '
+        Me.cFVE.HeaderText = "FVE"
+        Me.cFVE.Name = "FVE"
         '
         'dgvServicios
         '
@@ -829,7 +867,7 @@ Partial Class FrmCos12
         DataGridViewCellStyle56.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.dgvServicios.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle56
         Me.dgvServicios.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgvServicios.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn31, Me.DataGridViewTextBoxColumn11, Me.cExist, Me.DataGridViewTextBoxColumn12, Me.cSelecion, Me.CImporte})
+        Me.dgvServicios.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn31, Me.DataGridViewTextBoxColumn11, Me.cExist, Me.DataGridViewTextBoxColumn12, Me.cSelecion, Me.CImporte, Me.cFveServ, Me.cCantidad})
         DataGridViewCellStyle59.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle59.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle59.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -862,7 +900,7 @@ Partial Class FrmCos12
         Me.DataGridViewTextBoxColumn11.DataPropertyName = "codigMC"
         Me.DataGridViewTextBoxColumn11.FillWeight = 141.1765!
         Me.DataGridViewTextBoxColumn11.HeaderText = "Servicio"
-        Me.DataGridViewTextBoxColumn11.Name = "DataGridViewTextBoxColumn11"
+        Me.DataGridViewTextBoxColumn11.Name = "servicio"
         Me.DataGridViewTextBoxColumn11.ReadOnly = True
         Me.DataGridViewTextBoxColumn11.Width = 300
         '
@@ -883,7 +921,7 @@ Partial Class FrmCos12
         DataGridViewCellStyle67.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         Me.DataGridViewTextBoxColumn12.DefaultCellStyle = DataGridViewCellStyle67
         Me.DataGridViewTextBoxColumn12.HeaderText = "idProducto"
-        Me.DataGridViewTextBoxColumn12.Name = "DataGridViewTextBoxColumn12"
+        Me.DataGridViewTextBoxColumn12.Name = "idservicio"
         Me.DataGridViewTextBoxColumn12.ReadOnly = True
         Me.DataGridViewTextBoxColumn12.Visible = False
         Me.DataGridViewTextBoxColumn12.Width = 100
@@ -900,7 +938,17 @@ Partial Class FrmCos12
         DataGridViewCellStyle68.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         Me.CImporte.DefaultCellStyle = DataGridViewCellStyle68
         Me.CImporte.HeaderText = "Importe"
-        Me.CImporte.Name = "CImporte"
+        Me.CImporte.Name = "importe"
+        '
+        'cFveServ
+        '
+        Me.cFveServ.HeaderText = "FVE"
+        Me.cFveServ.Name = "fve"
+        '
+        'cCantidad
+        '
+        Me.cCantidad.HeaderText = "Cantidad"
+        Me.cCantidad.Name = "cantidad"
         '
         'Panel2
         '

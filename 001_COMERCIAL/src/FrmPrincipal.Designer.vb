@@ -20,6 +20,8 @@ Partial Class FrmPrincipal
         Me.mnuPrincipal = New System.Windows.Forms.MenuStrip()
         Me.mnuArchivo = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuSalir = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuCostos = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuCostoClasificacion = New System.Windows.Forms.ToolStripMenuItem()
         Me.stsPrincipal = New System.Windows.Forms.StatusStrip()
         Me.lblEmpresa = New System.Windows.Forms.ToolStripStatusLabel()
         Me.lblUsuario = New System.Windows.Forms.ToolStripStatusLabel()
@@ -29,7 +31,7 @@ Partial Class FrmPrincipal
         '
         'mnuPrincipal
         '
-        Me.mnuPrincipal.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuArchivo})
+        Me.mnuPrincipal.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuArchivo, Me.mnuCostos})
         Me.mnuPrincipal.Location = New System.Drawing.Point(0, 0)
         Me.mnuPrincipal.Name = "mnuPrincipal"
         Me.mnuPrincipal.Size = New System.Drawing.Size(800, 24)
@@ -44,6 +46,17 @@ Partial Class FrmPrincipal
         '
         Me.mnuSalir.Name = "mnuSalir"
         Me.mnuSalir.Text = "Salir"
+        '
+        'mnuCostos
+        '
+        Me.mnuCostos.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuCostoClasificacion})
+        Me.mnuCostos.Name = "mnuCostos"
+        Me.mnuCostos.Text = "Costos"
+        '
+        'mnuCostoClasificacion
+        '
+        Me.mnuCostoClasificacion.Name = "mnuCostoClasificacion"
+        Me.mnuCostoClasificacion.Text = "Cálculo del costo mensual por clasificación"
         '
         'stsPrincipal
         '
@@ -81,6 +94,8 @@ Partial Class FrmPrincipal
     Friend WithEvents mnuPrincipal As System.Windows.Forms.MenuStrip
     Friend WithEvents mnuArchivo As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSalir As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCostos As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCostoClasificacion As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents stsPrincipal As System.Windows.Forms.StatusStrip
     Friend WithEvents lblEmpresa As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents lblUsuario As System.Windows.Forms.ToolStripStatusLabel

@@ -21,4 +21,8 @@ Public Class FrmPrincipal
         Close()
     End Sub
 
+    Private Sub mnuCostoClasificacion_Click(sender As Object, e As EventArgs) Handles mnuCostoClasificacion.Click
+        FrmCos12.ShowDialog()
+    End Sub
+
 End Class
