@@ -21,6 +21,16 @@ Public Class FrmPrincipal
         Close()
     End Sub
 
+    Private Sub mnuEntradas_Click(sender As Object, e As EventArgs) Handles mnuEntradas.Click
+        bDevolucion = 0
+        tipoMovimiento = "Entrada"
+        FrmApt01.ShowDialog()
+    End Sub
+
+    Private Sub mnuConfiguracionGeneral_Click(sender As Object, e As EventArgs) Handles mnuConfiguracionGeneral.Click
+        FrmGen08.ShowDialog()
+    End Sub
+
     Private Sub mnuCostoClasificacion_Click(sender As Object, e As EventArgs) Handles mnuCostoClasificacion.Click
         FrmCos12.ShowDialog()
     End Sub
