@@ -68,7 +68,7 @@ Partial Public Class FrmCos12
             dgvValorClasif.Rows.Clear()
             ' An empty second entry is treated as an unconfigured list, and loading stops before
             ' any grid is filled.
-            If aValor(1) = "" Then
+            If aValor.Length < 2 OrElse aValor(1) = "" Then
                 MsgBox("Debes de configurar los valores de clasificación en la opción configuración general " + vbCr + "En el apartado funcionalidad, en la sección de costos.", vbOKOnly)
                 Exit Sub
             Else

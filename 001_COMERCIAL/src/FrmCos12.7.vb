@@ -17,8 +17,8 @@ Partial Public Class FrmCos12
             For i As Integer = 0 To valores.Length - 1
                 comando.Parameters.AddWithValue("@p" & i, valores(i))
             Next
-            Dim adaptador As New SqlClient.SqlDataAdapter(comando)
-            adaptador.Fill(dt)
+            cn.Open()
+            dt.Load(comando.ExecuteReader())
         End Using
         Return dt
     End Function
