@@ -222,7 +222,7 @@ Partial Public Class FrmCos12
                 ' the unit decimals.
                 dgvServicios.Rows.Add(dtSer(i)(0).ToString(), dtSer(i)(1), My.Resources.tick, dtSer(i)(2), "1", FormatNumber(0, OdbConnection.iDecimalesUnidades))
             Next
-            ' Focus starts on column 4 of the first row. This runs only when at least one service
+            ' Focus starts on column 5 (Importe) of the first row. This runs only when at least one service
             ' exists, because Rows(0) would fail on an empty grid.
             dgvServicios.CurrentCell = dgvServicios.Rows(0).Cells(5)
         Else

@@ -37,7 +37,7 @@ Partial Public Class FrmCos12
                 generaPeriodo()
             Else
             End If
-            ' Only rows with idservicio 1 are collected. Every such row needs fve > 0 and a
+            ' Only rows marked 1 in cSelecion are collected. Every such row needs fve > 0 and a
             ' non-empty cantidad, otherwise the run stops before any query.
             For k As Integer = 0 To dgvServicios.RowCount - 1
                 If CDbl(dgvServicios.Item("cSelecion", k).Value) = 1 Then

@@ -79,7 +79,7 @@ Partial Public Class FrmCos12
             ToolStripButton5.Enabled = True
             ToolStripButton3.Enabled = True
             dgvServicios.Enabled = False
-            ' Stops before the last grid row, so a grid with a single row adds no items.
+            ' One item per classification value.
             For x As Integer = 0 To dgvValorClasif.Rows.Count - 1
                 chkLisClasif.Items.Add(dgvValorClasif.Item("Valor", x).Value, False)
             Next
