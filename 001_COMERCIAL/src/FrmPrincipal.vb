@@ -31,6 +31,10 @@ Public Class FrmPrincipal
         FrmGen08.ShowDialog()
     End Sub
 
+    Private Sub mnuVisualizadorGrafico_Click(sender As Object, e As EventArgs) Handles mnuVisualizadorGrafico.Click
+        FrmGen29.ShowDialog()
+    End Sub
+
     Private Sub mnuCostoClasificacion_Click(sender As Object, e As EventArgs) Handles mnuCostoClasificacion.Click
         FrmCos12.ShowDialog()
     End Sub
