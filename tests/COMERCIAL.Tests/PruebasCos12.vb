@@ -252,6 +252,25 @@ Public Class PruebasCos12
     End Sub
 
     ''' <summary>
+    ''' Con las existencias del sistema administrativo la apertura son las entradas menos las salidas
+    ''' de febrero en el ejercicio del año: 100 - 20 = 80 a 10 y 40 compradas a 13 dan 11.00.
+    ''' </summary>
+    <Fact>
+    Public Sub ConExistenciasDelSistemaLaAperturaEsElPeriodoAnterior()
+        Clasificaciones()
+        Costo(9101, 901, 2025, 2, 10)
+        Movimiento(9101, 19, 1, 40, 13, "2025-03-10")
+        mantto.operacion("INSERT INTO admEjercicios (CIDEJERCICIO, CEJERCICIO) VALUES (7, 2025)")
+        mantto.operacion("INSERT INTO admExistenciaCosto (CIDPRODUCTO, CIDEJERCICIO, CTIPOEXISTENCIA, CENTRADASPERIODO2, CSALIDASPERIODO2) VALUES (9101, 7, 1, 100, 20)")
+        Dim dialogos As List(Of String) = Nothing
+        Using forma = Abrir(dialogos)
+            forma.rdbInventario.Checked = True
+            Calcular(forma)
+            Assert.Equal(11.0, CostoDe(9101, 3), 2)
+        End Using
+    End Sub
+
+    ''' <summary>
     ''' Enero parte de diciembre del año anterior: el periodo 2026 se genera con la resina a 10, y 80
     ''' de apertura más 40 compradas a 13 dan 11.00.
     ''' </summary>
