@@ -3,7 +3,7 @@ Imports System.ComponentModel
 Partial Public Class FrmCos12
     Inherits System.Windows.Forms.Form
 
-    Private Sub FrmCos12_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub FrmCos12_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             iclsConfiguraControl.InicializaForm(Me, "Cálculo del costo mensual por clasificación")
             Me.BackColor = Color.FromKnownColor(KnownColor.Control)
@@ -68,7 +68,7 @@ Partial Public Class FrmCos12
             dgvValorClasif.Rows.Clear()
             ' An empty second entry is treated as an unconfigured list, and loading stops before
             ' any grid is filled.
-            If aValor(1) = "" Then
+            If aValor.Length < 2 OrElse aValor(1) = "" Then
                 MsgBox("Debes de configurar los valores de clasificación en la opción configuración general " + vbCr + "En el apartado funcionalidad, en la sección de costos.", vbOKOnly)
                 Exit Sub
             Else
@@ -103,7 +103,7 @@ Partial Public Class FrmCos12
 
                 ' A "NULL" result means nothing has been captured in tblcostoclasif yet. In that
                 ' case every active product of each active value is listed for a first capture.
-                If iCLSdevuelveDts.DevuelveValor("idcostocla", "tblcostoclasif", "", "S").Trim = "NULL" Then
+                If iCLSdevuelveDts.DevuelveValor("idcostocla", "tblcostoclasif", "", "S").Trim = "" Then
                     Dim dtmpPresentaciones As DataTable
                     dgvMp.Rows.Clear()
                     Me.Size = New System.Drawing.Size(1020, 355)
@@ -222,9 +222,9 @@ Partial Public Class FrmCos12
                 ' the unit decimals.
                 dgvServicios.Rows.Add(dtSer(i)(0).ToString(), dtSer(i)(1), My.Resources.tick, dtSer(i)(2), "1", FormatNumber(0, OdbConnection.iDecimalesUnidades))
             Next
-            ' Focus starts on column 4 of the first row. This runs only when at least one service
+            ' Focus starts on column 5 (Importe) of the first row. This runs only when at least one service
             ' exists, because Rows(0) would fail on an empty grid.
-            dgvServicios.CurrentCell = dgvServicios.Rows(0).Cells(4)
+            dgvServicios.CurrentCell = dgvServicios.Rows(0).Cells(5)
         Else
             MsgBox("Debes de asignar factor a los servicios", 1)
         End If

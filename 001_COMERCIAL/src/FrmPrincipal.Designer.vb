@@ -27,6 +27,8 @@ Partial Class FrmPrincipal
         Me.mnuConfiguracionGeneral = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuGraficas = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuVisualizadorGrafico = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuCostos = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuCostoClasificacion = New System.Windows.Forms.ToolStripMenuItem()
         Me.stsPrincipal = New System.Windows.Forms.StatusStrip()
         Me.lblEmpresa = New System.Windows.Forms.ToolStripStatusLabel()
         Me.lblUsuario = New System.Windows.Forms.ToolStripStatusLabel()
@@ -36,7 +38,7 @@ Partial Class FrmPrincipal
         '
         'mnuPrincipal
         '
-        Me.mnuPrincipal.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuArchivo, Me.mnuProduccion, Me.mnuConfiguracion, Me.mnuGraficas})
+        Me.mnuPrincipal.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuArchivo, Me.mnuProduccion, Me.mnuCostos, Me.mnuConfiguracion, Me.mnuGraficas})
         Me.mnuPrincipal.Location = New System.Drawing.Point(0, 0)
         Me.mnuPrincipal.Name = "mnuPrincipal"
         Me.mnuPrincipal.Size = New System.Drawing.Size(800, 24)
@@ -90,6 +92,17 @@ Partial Class FrmPrincipal
         Me.mnuVisualizadorGrafico.Name = "mnuVisualizadorGrafico"
         Me.mnuVisualizadorGrafico.Text = "Visualizador gráfico"
         '
+        'mnuCostos
+        '
+        Me.mnuCostos.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuCostoClasificacion})
+        Me.mnuCostos.Name = "mnuCostos"
+        Me.mnuCostos.Text = "Costos"
+        '
+        'mnuCostoClasificacion
+        '
+        Me.mnuCostoClasificacion.Name = "mnuCostoClasificacion"
+        Me.mnuCostoClasificacion.Text = "Cálculo del costo mensual por clasificación"
+        '
         'stsPrincipal
         '
         Me.stsPrincipal.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.lblEmpresa, Me.lblUsuario})
@@ -133,6 +146,8 @@ Partial Class FrmPrincipal
     Friend WithEvents mnuConfiguracionGeneral As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuGraficas As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuVisualizadorGrafico As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCostos As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCostoClasificacion As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents stsPrincipal As System.Windows.Forms.StatusStrip
     Friend WithEvents lblEmpresa As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents lblUsuario As System.Windows.Forms.ToolStripStatusLabel

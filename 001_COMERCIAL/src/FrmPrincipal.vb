@@ -39,4 +39,8 @@ Public Class FrmPrincipal
         FrmGen29.ShowDialog()
     End Sub
 
+    Private Sub mnuCostoClasificacion_Click(sender As Object, e As EventArgs) Handles mnuCostoClasificacion.Click
+        FrmCos12.ShowDialog()
+    End Sub
+
 End Class
