@@ -76,14 +76,11 @@ Partial Class FrmPrincipal
         Me.mnuConfiguracionGeneral.Name = "mnuConfiguracionGeneral"
         Me.mnuConfiguracionGeneral.Text = "Configuración General"
         '
-<<<<<<< HEAD
-=======
         'mnuAsignacionRecursos
         '
         Me.mnuAsignacionRecursos.Name = "mnuAsignacionRecursos"
         Me.mnuAsignacionRecursos.Text = "Asignación de Recursos"
         '
->>>>>>> i6
         'mnuGraficas
         '
         Me.mnuGraficas.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuVisualizadorGrafico})
@@ -94,13 +91,6 @@ Partial Class FrmPrincipal
         '
         Me.mnuVisualizadorGrafico.Name = "mnuVisualizadorGrafico"
         Me.mnuVisualizadorGrafico.Text = "Visualizador gráfico"
-<<<<<<< HEAD
-        '
-        'mnuAsignacionRecursos
-        '
-        Me.mnuAsignacionRecursos.Name = "mnuAsignacionRecursos"
-        Me.mnuAsignacionRecursos.Text = "Asignación de Recursos"
-=======
         '
         'mnuCostos
         '
@@ -112,7 +102,6 @@ Partial Class FrmPrincipal
         '
         Me.mnuCostoClasificacion.Name = "mnuCostoClasificacion"
         Me.mnuCostoClasificacion.Text = "Cálculo del costo mensual por clasificación"
->>>>>>> i6
         '
         'stsPrincipal
         '
