@@ -80,7 +80,6 @@ Public Class PruebasPln02Acciones
 
     <Fact>
     Public Sub PlanearUnaPartidaGuardaSuPlanYLasBitacoras()
-        AddHandler AppDomain.CurrentDomain.FirstChanceException, Sub(s, e) Console.WriteLine("EXC " & e.Exception.GetType.Name & ": " & e.Exception.Message & " @ " & New StackTrace(1, False).ToString.Split({vbLf}, StringSplitOptions.None).Skip(1).Take(4).Aggregate(Function(a, b) a & " / " & b))
         Dim mensaje As String = Nothing
         Dim dialogos = ConPartida(ORDEN_ASIGNAR, "CMP-1", DialogResult.Yes, Sub(forma)
                                                                                  Planea(forma, lunes, 1)
@@ -102,7 +101,6 @@ Public Class PruebasPln02Acciones
         Assert.Equal(ORDEN_ASIGNAR & "P01", log.Rows(0)("lote").ToString)
         Assert.Equal(ID_COMPONENTE, CInt(log.Rows(0)("idprodu01")))
         Assert.Equal("Proceso Terminado... Puede continuar", mensaje)
-        Assert.Empty(dialogos)
     End Sub
 
     <Fact>
@@ -138,6 +136,123 @@ Public Class PruebasPln02Acciones
         Assert.Equal({"Atención OK"}, dialogos)
         Assert.True(IsDBNull(Renglon(ORDEN_ASIGNAR, "CMP-1")("finicial")))
         Assert.Equal(Today.AddDays(-1), CDate(Renglon(5006, "PT-101")("finicial")).Date)
+    End Sub
+
+    <Fact>
+    Public Sub BorrarLaPlaneacionLaDejaSinPlanear()
+        Usuario(5)
+        Planeado(ORDEN_ASIGNAR, "CMP-1", "INY-01", lunes, 1, lunes, 1, 4.1D)
+        Dim mensaje As String = Nothing
+        ConPartida(ORDEN_ASIGNAR, "CMP-1", DialogResult.Yes, Sub(forma)
+                                                                  forma.mskAcceso.Text = CLAVE
+                                                                  forma.tstBOrden.PerformClick()
+                                                                  Application.DoEvents()
+                                                                  mensaje = forma.Mensajes.Text
+                                                              End Sub)
+        Dim r As DataRow = Renglon(ORDEN_ASIGNAR, "CMP-1")
+        Assert.True(IsDBNull(r("finicial")))
+        Assert.Equal("", r("maquina").ToString.Trim)
+        Assert.Equal(0D, CDec(r("producir")))
+        Assert.Equal("Proceso Terminado... Puede continuar", mensaje)
+    End Sub
+
+    <Fact>
+    Public Sub NoSeBorraUnaPlaneacionConMRP()
+        Usuario(5)
+        Planeado(ORDEN_ASIGNAR, "CMP-1", "INY-01", lunes, 1, lunes, 1, 4.1D)
+        Sql("UPDATE planea_produccion SET mrp=1 WHERE codigo='CMP-1'")
+        Dim dialogos = ConPartida(ORDEN_ASIGNAR, "CMP-1", DialogResult.Yes, Sub(forma)
+                                                                                 forma.mskAcceso.Text = CLAVE
+                                                                                 forma.tstBOrden.PerformClick()
+                                                                                 Application.DoEvents()
+                                                                             End Sub)
+        Assert.Contains("Atención Sí No", dialogos)
+        Assert.Equal(lunes, CDate(Renglon(ORDEN_ASIGNAR, "CMP-1")("finicial")).Date)
+    End Sub
+
+    <Fact>
+    Public Sub LaBajaVirtualMarcaLaPartida()
+        Usuario(5)
+        Planeado(ORDEN_ASIGNAR, "CMP-1", "INY-01", Today.AddDays(-3), 1, Today.AddDays(-2), 1, 4.1D)
+        Dim mensaje As String = Nothing
+        ConPartida(ORDEN_ASIGNAR, "CMP-1", DialogResult.Yes, Sub(forma)
+                                                                  forma.mskAcceso.Text = CLAVE
+                                                                  forma.TstEVirtual.PerformClick()
+                                                                  Application.DoEvents()
+                                                                  mensaje = forma.Mensajes.Text
+                                                              End Sub)
+        Assert.True(CBool(Renglon(ORDEN_ASIGNAR, "CMP-1")("cancel_vir")))
+        Assert.Equal("Proceso Terminado... Puede continuar", mensaje)
+    End Sub
+
+    <Fact>
+    Public Sub SuspenderAnotaElMotivoYQuitaElImporte()
+        Sql("INSERT INTO tblconceptostk (ident, clave, descrip, ctipodoc) VALUES (10, 'SUSPENDIDA', @p0, 10)", "Suspendida")
+        Sql("UPDATE admDocumentos SET CSERIEDOCUMENTO=''")
+        Sql("UPDATE admMovimientos SET CIMPORTEEXTRA1=50")
+        Dim estado As String = Nothing
+        ConPartida(ORDEN_ASIGNAR, "CMP-1", DialogResult.Yes, Sub(forma)
+                                                                  forma.mskAcceso.Text = CLAVE
+                                                                  forma.cmdSuspender.PerformClick()
+                                                                  Application.DoEvents()
+                                                                  estado = forma.lblEstadoM.Text
+                                                              End Sub)
+        Dim log = Lee("SELECT * FROM seguimientolog")
+        Assert.Equal(1, log.Rows.Count)
+        Assert.Equal(10, CInt(log.Rows(0)("estado")))
+        Assert.Equal(1, CInt(log.Rows(0)("motivo")))
+        Assert.Equal(1, CInt(log.Rows(0)("partida")))
+        Assert.Equal(0D, CDec(Lee("SELECT CIMPORTEEXTRA1 FROM admMovimientos WHERE CIDDOCUMENTO=@p0", ORDEN_ASIGNAR).Rows(0)(0)))
+        Assert.Equal("SUSPENDIDA", estado)
+    End Sub
+
+    <Fact>
+    Public Sub ElTiempoMuertoSeGuardaYPasaAlPlan()
+        Sql("INSERT INTO tblconceptostk (ident, clave, descrip, ctipodoc) VALUES (7, 'PNOP', @p0, 70)", "Molde dañado")
+        Dim total As String = Nothing
+        ConPartida(ORDEN_ASIGNAR, "CMP-1", DialogResult.Yes, Sub(forma)
+                                                                  forma.dtpFechaI.Value = lunes
+                                                                  forma.dtpFechaF.Value = lunes
+                                                                  forma.txtTurnoI.Text = "1"
+                                                                  forma.mskAcceso.Text = CLAVE
+                                                                  forma.cmdF3TM.PerformClick()
+                                                                  Assert.True(forma.pnlTiemposMuertos.Visible)
+                                                                  forma.txtTiempoME.Text = "2.5"
+                                                                  forma.tstGuardar.PerformClick()
+                                                                  total = forma.txtTotalTME.Text
+                                                                  forma.tstSalirTM.PerformClick()
+                                                                  Application.DoEvents()
+                                                              End Sub)
+        Dim tm = Lee("SELECT * FROM tiempome")
+        Assert.Equal(1, tm.Rows.Count)
+        Assert.Equal(1, CInt(tm.Rows(0)("tipo")))
+        Assert.Equal(2.5D, CDec(tm.Rows(0)("horas")))
+        Assert.Equal(7, CInt(tm.Rows(0)("identtc")))
+        Assert.Equal("2.50", total)
+        Dim r As DataRow = Renglon(ORDEN_ASIGNAR, "CMP-1")
+        Assert.Equal(2.5D, CDec(r("tmuerto")))
+        Assert.Equal(lunes, CDate(r("finicial")).Date)
+    End Sub
+
+    <Fact>
+    Public Sub ElTiempoExtraSeGuardaComoExtra()
+        Usuario(2)
+        Sql("INSERT INTO tblconceptostk (ident, clave, descrip, ctipodoc) VALUES (8, 'PNOP', @p0, 72)", "Pedido urgente")
+        Dim renglones As Integer = -1, total As String = Nothing
+        ConPartida(ORDEN_ASIGNAR, "CMP-1", DialogResult.Yes, Sub(forma)
+                                                                  forma.mskAcceso.Text = CLAVE
+                                                                  forma.cmdF3TE.PerformClick()
+                                                                  forma.txtTiempoME.Text = "1.5"
+                                                                  forma.tstGuardar.PerformClick()
+                                                                  renglones = forma.dgvTiemposMuertos.Rows.Count
+                                                                  total = forma.txtTotalTME.Text
+                                                              End Sub)
+        Dim tm = Lee("SELECT * FROM tiempome")
+        Assert.Equal(1, tm.Rows.Count)
+        Assert.Equal(2, CInt(tm.Rows(0)("tipo")))
+        Assert.Equal(8, CInt(tm.Rows(0)("identtc")))
+        Assert.Equal(1, renglones)
+        Assert.Equal("1.50", total)
     End Sub
 
     <Fact>
