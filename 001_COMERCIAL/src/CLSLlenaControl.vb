@@ -36,8 +36,10 @@ Public Class CLSLlenaControl
     End Sub
 
     Public Sub LimpiaCombo(cbo As ComboBox, dt As DataTable)
+        Dim display As String = cbo.DisplayMember
         cbo.DataSource = Nothing
         cbo.Items.Clear()
+        cbo.DisplayMember = display
         If dt IsNot Nothing Then dt.Clear()
     End Sub
 

@@ -105,6 +105,7 @@ Public Class PruebasPln02Acciones
                                                                                  Planea(forma, lunes, 1)
                                                                                  mensaje = forma.Mensajes.Text
                                                                              End Sub)
+        Assert.Empty(dialogos)
         Dim r As DataRow = Renglon(ORDEN_ASIGNAR, "CMP-1")
         ' 1000 piezas a 240 por hora: 4.10 horas, un turno de 8 horas (tres turnos diarios).
         Assert.Equal(lunes, CDate(r("finicial")).Date)
