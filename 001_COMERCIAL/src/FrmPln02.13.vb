@@ -687,8 +687,10 @@ Partial Public Class FrmPln02
                     End If
                     cboOrdenP.Text = sLoteSel
                     SeleccionaOrden()
-                    grdPartidas.CurrentCell = grdPartidas(0, iRenglon)
-                    SeleccionaReg()
+                    If iRenglon < grdPartidas.RowCount Then
+                        grdPartidas.CurrentCell = grdPartidas(0, iRenglon)
+                        SeleccionaReg()
+                    End If
                     ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "Proceso Terminado... Puede continuar", 1)
 
                 End If

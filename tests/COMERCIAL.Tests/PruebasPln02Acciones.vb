@@ -125,6 +125,23 @@ Public Class PruebasPln02Acciones
     End Sub
 
     <Fact>
+    Public Sub PlanearElTerminadoPasaLaPartidaAPlaneada()
+        Planeado(ORDEN_ASIGNAR, "CMP-1", "INY-02", lunes, 1, lunes, 1, 4.1D)
+        Dim mensaje As String = Nothing
+        Dim dialogos = ConPartida(ORDEN_ASIGNAR, "PT-101", DialogResult.Yes, Sub(forma)
+                                                                                  Planea(forma, lunes.AddDays(1), 1)
+                                                                                  mensaje = forma.Mensajes.Text
+                                                                              End Sub)
+        Assert.Empty(dialogos)
+        Assert.Equal("Proceso Terminado... Puede continuar", mensaje)
+        Assert.Equal(lunes.AddDays(1), CDate(Renglon(ORDEN_ASIGNAR, "PT-101")("finicial")).Date)
+        Dim seg = Lee("SELECT * FROM seguimientolog")
+        Assert.Equal(1, seg.Rows.Count)
+        Assert.Equal(4, CInt(seg.Rows(0)("estado")))
+        Assert.Equal(1, CInt(seg.Rows(0)("partida")))
+    End Sub
+
+    <Fact>
     Public Sub UnaClaveEquivocadaNoPlanea()
         Dim dialogos = ConPartida(ORDEN_ASIGNAR, "CMP-1", DialogResult.Yes, Sub(forma) Planea(forma, lunes, 1, "0000"))
         Assert.True(IsDBNull(Renglon(ORDEN_ASIGNAR, "CMP-1")("finicial")))
