@@ -123,7 +123,7 @@ Public Class ClsFuncionesTK
     End Function
 
     Private Shared Function Clave(fecha As Date, turno As Integer) As Long
-        Return fecha.Date.Ticks \ TimeSpan.TicksPerDay * 100 + turno
+        Return (fecha.Date.Ticks \ TimeSpan.TicksPerDay) * 100 + turno
     End Function
 
     Private Sub Fechas(ident As Object, fi As Date, ti As Integer, ff As Date, tf As Integer)

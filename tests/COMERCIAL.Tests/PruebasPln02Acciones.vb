@@ -224,6 +224,31 @@ Public Class PruebasPln02Acciones
     End Sub
 
     <Fact>
+    Public Sub UnaSerieParcialPlaneaLoPendienteEnUnRenglonNuevo()
+        Planeado(ORDEN_ASIGNAR, "CMP-1", "INY-01", lunes, 1, lunes, 1, 2.3D)
+        Sql("UPDATE planea_produccion SET producir=600, subgrupo=0, bactiva=1, bestatus=0, idalmacen=1")
+        Dim boton As String = Nothing, mensaje As String = Nothing, serie As String = Nothing, cantidad As String = Nothing
+        Dim dialogos = ConPartida(ORDEN_ASIGNAR, "CMP-1", DialogResult.Yes, Sub(forma)
+                                                                                 forma.tstSerie.PerformClick()
+                                                                                 boton = forma.tstSerie.Text
+                                                                                 mensaje = forma.Mensajes.Text
+                                                                                 serie = forma.txtSerie.Text
+                                                                                 cantidad = forma.txtCantidadP.Text
+                                                                                 Planea(forma, lunes.AddDays(1), 1)
+                                                                                 Assert.Equal("Parc. Plan.", forma.tstSerie.Text)
+                                                                             End Sub)
+        Assert.Empty(dialogos)
+        Assert.Equal("Cancelar", boton)
+        Assert.Equal("2", serie)
+        Assert.Equal("400.00", cantidad)
+        Dim nueva As DataRow = Renglon(ORDEN_ASIGNAR, "CMP-1", 2)
+        Assert.Equal(400D, CDec(nueva("producir")))
+        Assert.Equal(lunes.AddDays(1), CDate(nueva("finicial")).Date)
+        Assert.Equal("INY-01", nueva("maquina").ToString.Trim)
+        Assert.Equal(lunes, CDate(Renglon(ORDEN_ASIGNAR, "CMP-1")("finicial")).Date)
+    End Sub
+
+    <Fact>
     Public Sub SuspenderAnotaElMotivoYQuitaElImporte()
         Sql("INSERT INTO tblconceptostk (ident, clave, descrip, ctipodoc) VALUES (10, 'SUSPENDIDA', @p0, 10)", "Suspendida")
         Sql("UPDATE admDocumentos SET CSERIEDOCUMENTO=''")
