@@ -52,7 +52,7 @@ Partial Public Class FrmPln02
                         If OdbConnection.sTipoSistema = "AdminPAQ" Then
                             ds = ICLSDevuelveDts.DevuelveDTS("finicial,ffinal,idprodu01,maquina,molde,tinicial,tfinal,pxhora,sufijo,ident", "planea_produccion ", "where IIF(seriedoc='', LTRIM(RTRIM(str(orden)))+RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc)), LTRIM(RTRIM(str(orden)))+RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)))='" & cboOrdenP.Text.Replace("'", "''") & "' and sufijo<=" & iSufijo & " and seccion<3 order by sufijo desc", 1).Tables(0)
                         Else
-                            ds = ICLSDevuelveDts.DevuelveDTS("finicial,ffinal,idprodu01,maquina,molde,tinicial,tfinal,pxhora,sufijo,ident", "planea_produccion", "where CASE WHEN (seriedoc=NULL or SERIEDOC='')  THEN LTRIM(RTRIM(str(orden)+folio+'->'+tipodoc)) ELSE LTRIM(RTRIM(str(orden)))+RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END ='" & cboOrdenP.Text.Replace("'", "''") & "' and sufijo<=" & iSufijo & " and seccion<3 order by sufijo desc", 2).Tables(1)
+                            ds = ICLSDevuelveDts.DevuelveDTS("finicial,ffinal,idprodu01,maquina,molde,tinicial,tfinal,pxhora,sufijo,ident", "planea_produccion", "where CASE WHEN (seriedoc=NULL or SERIEDOC='')  THEN LTRIM(RTRIM(str(orden)+folio+'->'+tipodoc)) ELSE LTRIM(RTRIM(str(orden)))+RTRIM(LTRIM(folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END ='" & cboOrdenP.Text.Replace("'", "''") & "' and sufijo<=" & iSufijo & " and seccion<3 order by sufijo desc", 2).Tables(0)
                         End If
 
                         If iTurnoAnt < txtTurnF2.Text Then

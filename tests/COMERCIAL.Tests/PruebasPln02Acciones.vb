@@ -319,6 +319,37 @@ Public Class PruebasPln02Acciones
     End Sub
 
     <Fact>
+    Public Sub ReasignarElCicloFinalRecorreLoQueSigueEnLaMaquina()
+        Planeado(ORDEN_ASIGNAR, "CMP-1", "INY-02", lunes, 1, lunes, 1, 4.1D)
+        Planeado(ORDEN_ASIGNAR, "PT-101", "INY-01", lunes, 1, lunes, 1, 4.1D)
+        PedidoPln02(5006, 21, 3)
+        Planeado(5006, "PT-101", "INY-01", lunes, 2, lunes, 3, 12)
+        Dim visible As Boolean, inicial As String = Nothing
+        Dim dialogos = ConPartida(ORDEN_ASIGNAR, "PT-101", DialogResult.Yes, Sub(forma)
+                                                                                  forma.ToolStripButton1.PerformClick()
+                                                                                  visible = forma.pnlAsigFech.Visible
+                                                                                  inicial = forma.txtTurnF2.Text
+                                                                                  forma.txtTurnF2.Text = "2"
+                                                                                  forma.mskAcceso.Text = CLAVE
+                                                                                  forma.ToolStripButton4.PerformClick()
+                                                                                  Application.DoEvents()
+                                                                                  Assert.False(forma.pnlAsigFech.Visible)
+                                                                              End Sub)
+        Assert.True(visible)
+        Assert.Equal("1", inicial)
+        Assert.Equal(2, dialogos.Count)
+        Dim propio As DataRow = Renglon(ORDEN_ASIGNAR, "PT-101")
+        Assert.Equal(lunes, CDate(propio("ffinal")).Date)
+        Assert.Equal(2, CInt(propio("tfinal")))
+        ' El que seguía en INY-01 empieza después y conserva sus dos turnos.
+        Dim siguiente As DataRow = Renglon(5006, "PT-101")
+        Assert.Equal(lunes, CDate(siguiente("finicial")).Date)
+        Assert.Equal(3, CInt(siguiente("tinicial")))
+        Assert.Equal(lunes.AddDays(1), CDate(siguiente("ffinal")).Date)
+        Assert.Equal(1, CInt(siguiente("tfinal")))
+    End Sub
+
+    <Fact>
     Public Sub ElCalendarioSaltaElDescansoYElMantenimiento()
         Dim tk As New ClsFuncionesTK
         ' Seis días de tres turnos, el domingo sin turnos; 20 horas son tres turnos de 8.
