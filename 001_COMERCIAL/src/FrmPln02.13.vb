@@ -470,7 +470,11 @@ Partial Public Class FrmPln02
                                 Loop While h <= nFinH
                             End If
                         Else
-                            IClsManttoTablas.operacion("UPDATE Planeaseries SET TotalProd=CANTIDAD*" & bTotalproductices & ",FINICIAL=" & FechaIni.ToString("{^yyyy/MM/dd HH:mm:ss}") & ",TINICIAL=" & TurnoIni & ",FFINAL=" & FechaFin.ToString("{^yyyy/MM/dd HH:mm:ss}") & ",TFINAL=" & TurnoFin & " WHERE Identpp=" & sIdent)
+                            If OdbConnection.sTipoSistema = "AdminPAQ" Then
+                                IClsManttoTablas.operacion("UPDATE Planeaseries SET TotalProd=CANTIDAD*" & bTotalproductices & ",FINICIAL=" & FechaIni.ToString("{^yyyy/MM/dd HH:mm:ss}") & ",TINICIAL=" & TurnoIni & ",FFINAL=" & FechaFin.ToString("{^yyyy/MM/dd HH:mm:ss}") & ",TFINAL=" & TurnoFin & " WHERE Identpp=" & sIdent)
+                            Else
+                                IClsManttoTablas.operacion("UPDATE Planeaseries SET TotalProd=CANTIDAD*" & bTotalproductices & ",FINICIAL='" & FechaIni.ToString("yyyy/MM/dd") & "',TINICIAL=" & TurnoIni & ",FFINAL='" & FechaFin.ToString("yyyy/MM/dd") & "',TFINAL=" & TurnoFin & " WHERE Identpp=" & sIdent)
+                            End If
                         End If
 
                         If CDbl(TxtTotal.Text) <> CDbl(txtCantidadP.Text) Then

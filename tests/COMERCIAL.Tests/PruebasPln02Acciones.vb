@@ -350,6 +350,66 @@ Public Class PruebasPln02Acciones
     End Sub
 
     <Fact>
+    Public Sub ElPersonalAjustaLasPiezasPorHora()
+        Planeado(ORDEN_ASIGNAR, "CMP-1", "INY-01", lunes, 1, lunes, 1, 4.1D)
+        Dim piezas As String = Nothing
+        ConPartida(ORDEN_ASIGNAR, "CMP-1", DialogResult.OK, Sub(forma)
+                                                                 forma.TxtRecursoHumano.Text = "3"
+                                                                 piezas = forma.txtpxHora.Text
+                                                             End Sub)
+        ' 240 piezas por hora con 2 personas: con 3 son 360.
+        Assert.Equal("360", piezas)
+    End Sub
+
+    <Fact>
+    Public Sub ElConceptoBuscadoCambiaLosPedidosCargados()
+        Sql("INSERT INTO admConceptos (CIDCONCEPTODOCUMENTO, CIDDOCUMENTODE, CCODIGOCONCEPTO, CNOMBRECONCEPTO) VALUES (4, 2, @p0, @p1)", "PEDX", "Pedido de exportación")
+        PedidoPln02(5007, 21, 3)
+        Sql("UPDATE admDocumentos SET CIDCONCEPTODOCUMENTO=4 WHERE CFOLIO=5007")
+        Dim concepto As String = Nothing, lineas5001 As Integer = -1, lineas5007 As Integer = -1
+        Dim reloj As New Timer With {.Interval = 200}
+        AddHandler reloj.Tick, Sub()
+                                   Dim busqueda = Application.OpenForms.OfType(Of FrmGen002_Busquedas).FirstOrDefault(Function(f) f.Visible)
+                                   If busqueda Is Nothing Then Exit Sub
+                                   busqueda.txtFiltro.Text = "PEDX"
+                                   Disparar(busqueda, "OnKeyDown", New KeyEventArgs(Keys.Enter))
+                               End Sub
+        reloj.Start()
+        Using forma As FrmPln02 = AbrePln02()
+            forma.btnProd.PerformClick()
+            EsperaCargaPln02(forma)
+            reloj.Stop()
+            concepto = forma.txtCodConcep.Text
+            MuestraOrdenPln02(forma, ORDEN_ASIGNAR)
+            lineas5001 = forma.grdPartidas.Rows.Count
+            MuestraOrdenPln02(forma, 5007)
+            lineas5007 = forma.grdPartidas.Rows.Count
+        End Using
+        reloj.Dispose()
+        Assert.Equal("PEDX", concepto)
+        Assert.Equal(0, lineas5001)
+        Assert.Equal(2, lineas5007)
+    End Sub
+
+    <Fact>
+    Public Sub LaBitacoraYLaGraficaDelProductoSeAbren()
+        Sql("INSERT INTO estruc_producto (padre, codigo, idprodu01, n_optimo) VALUES ('0', 'CMP-1', @p0, 5000)", ID_COMPONENTE)
+        Dim bitacora As Boolean, codigo As String = Nothing
+        Dim dialogos = ConPartida(ORDEN_ASIGNAR, "CMP-1", DialogResult.OK, Sub(forma)
+                                                                                forma.Tstbitacora.PerformClick()
+                                                                                bitacora = Application.OpenForms.OfType(Of FrmGen09).Any(Function(f) f.Visible)
+                                                                                COMERCIAL.My.MyProject.Forms.FrmGen09.Close()
+                                                                                forma.tstGrafico.PerformClick()
+                                                                                codigo = COMERCIAL.My.MyProject.Forms.FrmIng14.Gcodigo
+                                                                            End Sub)
+        Assert.True(bitacora)
+        Assert.Equal(1, dialogos.Count)
+        Assert.Equal("CMP-1", codigo)
+        Assert.Equal(5000D, CDec(OdbConnection.GCampo1))
+        Assert.Equal("Liner 38mm", OdbConnection.GCampo2)
+    End Sub
+
+    <Fact>
     Public Sub ElCalendarioSaltaElDescansoYElMantenimiento()
         Dim tk As New ClsFuncionesTK
         ' Seis días de tres turnos, el domingo sin turnos; 20 horas son tres turnos de 8.
