@@ -167,6 +167,22 @@ Public Class PruebasPln02Acciones
     End Sub
 
     <Fact>
+    Public Sub LoRecorridoRecorreALosQueAlcanza()
+        PedidoPln02(5006, 21, 3)
+        PedidoPln02(5007, 21, 3)
+        Planeado(5006, "PT-101", "INY-01", lunes, 1, lunes, 2, 12)
+        Planeado(5007, "PT-101", "INY-01", lunes, 3, lunes, 3, 4)
+        ConPartida(ORDEN_ASIGNAR, "CMP-1", DialogResult.Yes, Sub(forma) Planea(forma, lunes, 1))
+        Dim primero As DataRow = Renglon(5006, "PT-101"), segundo As DataRow = Renglon(5007, "PT-101")
+        Assert.Equal({lunes, lunes}, {CDate(primero("finicial")).Date, CDate(primero("ffinal")).Date})
+        Assert.Equal({2, 3}, {CInt(primero("tinicial")), CInt(primero("tfinal"))})
+        ' El segundo ya no cabe el lunes: pasa al primer turno del martes.
+        Assert.Equal({lunes.AddDays(1), lunes.AddDays(1)}, {CDate(segundo("finicial")).Date, CDate(segundo("ffinal")).Date})
+        Assert.Equal({1, 1}, {CInt(segundo("tinicial")), CInt(segundo("tfinal"))})
+        Assert.Equal(2, Lee("SELECT * FROM log_reprograma WHERE opcion=32").Rows.Count)
+    End Sub
+
+    <Fact>
     Public Sub UnPlanEncimadoConUnaOrdenEnProduccionSeRechaza()
         PedidoPln02(5006, 21, 3)
         Planeado(5006, "PT-101", "INY-01", Today.AddDays(-1), 1, lunes, 3, 100)
