@@ -180,9 +180,9 @@ Partial Public Class FrmPln02
     End Sub
 
     Private Sub txtTurnoI_LostFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtTurnoI.LostFocus
-        ' When SelOrden returns more than zero, the start shift is neither checked nor
+        ' When no line is selected (SelOrden True), the start shift is neither checked nor
         ' recalculated.
-        If SelOrden() > 0 Then
+        If SelOrden() Then
             Exit Sub
         End If
         If Me.txtTurnoI.Text = "" Or Me.txtTurnoI.Text = "0" Then
