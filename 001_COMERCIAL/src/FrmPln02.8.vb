@@ -189,7 +189,7 @@ Partial Public Class FrmPln02
                                                   "where ORDEN=" & sOrden _
                                                   & " AND RTRIM(LTRIM(FOLIO))='" & Sfolio _
                                                   & "' AND IDPRODU01=" & IdProdu _
-                                                  & " AND CANCEL_VIR=" & anticipo, "S")
+                                                  & "AND CANCEL_VIR=" & anticipo, "S")
             If resto = "" Or resto = "NULL" Then resto = "0"
             If FormatNumber(TxtTotal.Text) = FormatNumber(resto) Then
                 Call ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "No se tienen unidades Pendientes por Planear", TipoMsg.infOperacionexitosa)

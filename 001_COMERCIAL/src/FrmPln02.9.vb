@@ -96,12 +96,12 @@ Partial Public Class FrmPln02
                             If sSerieAba = "P" Then
                                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
                                     IClsManttoTablas.operacion("update mgw10010 set cimporte01=0 where cidmovim01=" & ICLSDevuelveDts.DevuelveValor("M10.cidmovim01", "mgw10008 M08 inner join mgw10010 M10 on M08.ciddocum01=M10.ciddocum01 inner join mgw10006 M06 on M06.cidconce01=m08.cidconce01",
-                                                           "where CFOLIO=" & iFolio & " and CSERIEDO01='" & TextoSql(sSerieTemp) & "' and M06.CCODIGOC01='" & TextoSql(txtCodConcep.Text) & "' and M10.CNUMEROM01=" & CStr(nConsecLote * 5), "I"))
+                                                           "where CFOLIO=" & iFolio & "and CSERIEDO01='" & TextoSql(sSerieTemp) & "' and M06.CCODIGOC01='" & TextoSql(txtCodConcep.Text) & "' and M10.CNUMEROM01=" & CStr(nConsecLote * 5), "I"))
                                 Else
                                     ' This system matches the line number unmultiplied.
                                     IClsManttoTablas.operacion("update adm" &
                                                            "Movimientos set CIMPORTEEXTRA1=0 where CIDMOVIMIENTO=" & ICLSDevuelveDts.DevuelveValor("M10.CIDMOVIMIENTO", "adm" & "Documentos M08 inner join adm" & "Movimientos M10 on M08.CIDDOCUMENTO=M10.CIDDOCUMENTO inner join adm" & "Conceptos M06 on M06.CIDCONCEPTODOCUMENTO=m08.CIDCONCEPTODOCUMENTO",
-                                                           "where CFOLIO=" & iFolio & " and CSERIEDOCUMENTO='" & TextoSql(sSerieTemp) & "' and M06.CCODIGOCONCEPTO='" & TextoSql(txtCodConcep.Text) & "' and CNUMEROMOVIMIENTO=" & CStr(nConsecLote), "I"))
+                                                           "where CFOLIO=" & iFolio & "and CSERIEDOCUMENTO='" & TextoSql(sSerieTemp) & "' and M06.CCODIGOCONCEPTO='" & TextoSql(txtCodConcep.Text) & "' and CNUMEROMOVIMIENTO=" & CStr(nConsecLote), "I"))
                                 End If
                             Else
                                 ' consec is also the line times 5.
