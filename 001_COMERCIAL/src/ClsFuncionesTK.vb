@@ -14,7 +14,8 @@ Public Class ClsFuncionesTK
     ''' Revisa la ocupación de la máquina y el molde entre (fecha, turnoIni) y (fechaFin, turnoFin):
     ''' deja en dtACambiar los renglones planeados que se encimarían (sin los que ya están en
     ''' dtResultado ni el propio, sTF = orden+folio+idprodu01+serie), con el primero empezando donde
-    ''' termina lo revisado, para que Act_Fechas los recorra. 1 = se pudo revisar, 0 = hay un
+    ''' termina lo revisado, para que Act_Fechas los recorra. El molde llega con su clave completa o
+    ''' sin sus primeros 5 caracteres (Mid(,6)), según quien llama. 1 = se pudo revisar, 0 = hay un
     ''' renglón encimado que ya está en producción y no se puede mover.
     ''' </summary>
     Public Function Revisa_Ocupacion(fecha As Date, turnoIni As Integer, maquina As String, molde As String, ByRef fechaFin As Date, turnoFin As Int16, codigo As String, lote As String, idprodu01 As Integer, sTI As String, sTF As String, serie As Int16, dtResultado As DataTable, dtACambiar As DataTable, turnos As Int16) As Byte
