@@ -17,13 +17,13 @@ Partial Public Class FrmPln02
             Dim lId As String
             Dim OrdenCompraBO As Integer
             Dim band As Byte
-            If Not SelOrden() Then
+            If SelOrden() Then
                 Exit Sub
             End If
-            ' A value below 1000 marks a grouped order. Text that is not numeric throws, and
+            ' A value of 1 or more marks a grouped order. Text that is not numeric throws, and
             ' the catch below reports it.
             OrdenCompraBO = Trim(grdPartidas.CurrentRow.Cells("MOVDESTINO").Value)
-            If OrdenCompraBO < 1000 Then
+            If OrdenCompraBO >= 1 Then
                 ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "No se puede Suspender una orden agrupada... ", 2)
                 Exit Sub
             Else
@@ -44,9 +44,9 @@ Partial Public Class FrmPln02
                 sSerieAba = sSerieAba.Substring(0, sSerieAba.IndexOf("_"))
             End If
             lbUbicar = ICLSDevuelveDts.DevuelveValor("clave", "tblconceptostk", "where ident=3 and ctipodoc=1000", "S").Trim
-            ' Reads the 5 characters after the concept key inside sLote as the line number. A
+            ' Reads the 2 characters after the concept key inside sLote as the line number. A
             ' missing key or a short lot throws.
-            nConsecLote = sLote.Substring(sLote.IndexOf(lbUbicar) + lbUbicar.Length, 5)
+            nConsecLote = sLote.Substring(sLote.IndexOf(lbUbicar) + 1, 2)
             '----------------------------------------------------sirve para buscar si ya fue cancelado el concepto
             sEstadoPedido = ICLSDevuelveDts.DevuelveDTS("Clave, Ident", "tblconceptostk TC inner join seguimiento S on TC.ident=S.estado", " where S.cFolio=" & iFolio & " and ctipodoc=10 and tipodoc='" & TextoSql(sSerieAba) & "' and partida=" & nConsecLote & " and s.serie='" & TextoSql(sSerieTemp) & "'", 0).Tables(0)
             ' With no matching row, iEstadoSuspension stays 0 and the method ends without a
@@ -81,9 +81,7 @@ Partial Public Class FrmPln02
                             Dim EstadoActual As Int16
                             iMotivo = CboMotivoS.SelectedValue
                             EstadoActual = 7
-                            ' This read starts one character later and takes 6 characters, so
-                            ' it can give a different number than the earlier read.
-                            nConsecLote = sLote.Substring(sLote.IndexOf(lbUbicar) + lbUbicar.Length + 1, 6)
+                            nConsecLote = sLote.Substring(sLote.IndexOf(lbUbicar) + 1, 2)
                             ' The log entry is written before the tracking and cost updates.
                             ' Nothing in this method undoes it if a later step throws.
                             IClsManttoTablas.mtoSeguimientoLog(iFolio, 10, 0, iMotivo, "", ".F.", ".F.", sSerieAba, txtSerieDoc.Text, nConsecLote)

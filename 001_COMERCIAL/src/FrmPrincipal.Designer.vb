@@ -21,6 +21,7 @@ Partial Class FrmPrincipal
         Me.mnuArchivo = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuSalir = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuProduccion = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuAsignacionRecursos = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuEntradas = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuConfiguracion = New System.Windows.Forms.ToolStripMenuItem()
         Me.mnuConfiguracionGeneral = New System.Windows.Forms.ToolStripMenuItem()
@@ -34,6 +35,10 @@ Partial Class FrmPrincipal
         Me.tsb6 = New System.Windows.Forms.ToolStripButton()
         Me.tsb7 = New System.Windows.Forms.ToolStripButton()
         Me.tsb8 = New System.Windows.Forms.ToolStripButton()
+        Me.mnuGraficas = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuVisualizadorGrafico = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuCostos = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuCostoClasificacion = New System.Windows.Forms.ToolStripMenuItem()
         Me.stsPrincipal = New System.Windows.Forms.StatusStrip()
         Me.lblEmpresa = New System.Windows.Forms.ToolStripStatusLabel()
         Me.lblUsuario = New System.Windows.Forms.ToolStripStatusLabel()
@@ -44,7 +49,7 @@ Partial Class FrmPrincipal
         '
         'mnuPrincipal
         '
-        Me.mnuPrincipal.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuArchivo, Me.mnuProduccion, Me.mnuConfiguracion})
+        Me.mnuPrincipal.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuArchivo, Me.mnuProduccion, Me.mnuCostos, Me.mnuConfiguracion, Me.mnuGraficas})
         Me.mnuPrincipal.Location = New System.Drawing.Point(0, 0)
         Me.mnuPrincipal.Name = "mnuPrincipal"
         Me.mnuPrincipal.Size = New System.Drawing.Size(800, 24)
@@ -62,7 +67,7 @@ Partial Class FrmPrincipal
         '
         'mnuProduccion
         '
-        Me.mnuProduccion.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuEntradas})
+        Me.mnuProduccion.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuEntradas, Me.mnuAsignacionRecursos})
         Me.mnuProduccion.Name = "mnuProduccion"
         Me.mnuProduccion.Text = "Producción"
         '
@@ -126,6 +131,33 @@ Partial Class FrmPrincipal
         '
         Me.tsb8.Name = "tsb8"
         '
+        'mnuAsignacionRecursos
+        '
+        Me.mnuAsignacionRecursos.Name = "mnuAsignacionRecursos"
+        Me.mnuAsignacionRecursos.Text = "Asignación de Recursos"
+        '
+        'mnuGraficas
+        '
+        Me.mnuGraficas.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuVisualizadorGrafico})
+        Me.mnuGraficas.Name = "mnuGraficas"
+        Me.mnuGraficas.Text = "Gráficas"
+        '
+        'mnuVisualizadorGrafico
+        '
+        Me.mnuVisualizadorGrafico.Name = "mnuVisualizadorGrafico"
+        Me.mnuVisualizadorGrafico.Text = "Visualizador gráfico"
+        '
+        'mnuCostos
+        '
+        Me.mnuCostos.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuCostoClasificacion})
+        Me.mnuCostos.Name = "mnuCostos"
+        Me.mnuCostos.Text = "Costos"
+        '
+        'mnuCostoClasificacion
+        '
+        Me.mnuCostoClasificacion.Name = "mnuCostoClasificacion"
+        Me.mnuCostoClasificacion.Text = "Cálculo del costo mensual por clasificación"
+        '
         'stsPrincipal
         '
         Me.stsPrincipal.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.lblEmpresa, Me.lblUsuario})
@@ -166,6 +198,7 @@ Partial Class FrmPrincipal
     Friend WithEvents mnuArchivo As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSalir As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuProduccion As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAsignacionRecursos As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuEntradas As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuConfiguracion As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuConfiguracionGeneral As System.Windows.Forms.ToolStripMenuItem
@@ -179,6 +212,10 @@ Partial Class FrmPrincipal
     Friend WithEvents tsb6 As System.Windows.Forms.ToolStripButton
     Friend WithEvents tsb7 As System.Windows.Forms.ToolStripButton
     Friend WithEvents tsb8 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents mnuGraficas As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuVisualizadorGrafico As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCostos As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuCostoClasificacion As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents stsPrincipal As System.Windows.Forms.StatusStrip
     Friend WithEvents lblEmpresa As System.Windows.Forms.ToolStripStatusLabel
     Friend WithEvents lblUsuario As System.Windows.Forms.ToolStripStatusLabel

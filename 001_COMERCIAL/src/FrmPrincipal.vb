@@ -40,6 +40,10 @@ Public Class FrmPrincipal
         CargaAccesos()
     End Sub
 
+    Private Sub mnuAsignacionRecursos_Click(sender As Object, e As EventArgs) Handles mnuAsignacionRecursos.Click
+        FrmPln02.ShowDialog()
+    End Sub
+
     Private Sub mnuSalir_Click(sender As Object, e As EventArgs) Handles mnuSalir.Click
         Close()
     End Sub
@@ -52,6 +56,14 @@ Public Class FrmPrincipal
 
     Private Sub mnuConfiguracionGeneral_Click(sender As Object, e As EventArgs) Handles mnuConfiguracionGeneral.Click
         FrmGen08.ShowDialog()
+    End Sub
+
+    Private Sub mnuVisualizadorGrafico_Click(sender As Object, e As EventArgs) Handles mnuVisualizadorGrafico.Click
+        FrmGen29.ShowDialog()
+    End Sub
+
+    Private Sub mnuCostoClasificacion_Click(sender As Object, e As EventArgs) Handles mnuCostoClasificacion.Click
+        FrmCos12.ShowDialog()
     End Sub
 
 End Class
