@@ -64,15 +64,20 @@ Public Class PruebasAccesos
         Entrada(3, 1, 2)
         Entrada(4, 0, 0)
         Entrada(5, 1, 4, False)
-        Acceso(1, 1, 1)
-        Acceso(1, 2, 1)
+        Entrada(6, 1, 4)
+        Entrada(7, 1, 5)
+        Entrada(8, 1, 6)
+        For Each id As Integer In {1, 2, 6, 7}
+            Acceso(1, id, 1)
+        Next
         Acceso(1, 3, 0)
+        Acceso(1, 8, 0)
         Acceso(2, 3, 1)
         Using principal As New FrmPrincipal
             principal.Show()
             Application.DoEvents()
-            Assert.Equal({"Tesoreria", "Lista de Materiales", "Pedido"}, Visibles(principal))
-            Assert.Equal({True, False, True}, Botones(principal).Take(3).Select(Function(b) b.Enabled))
+            Assert.Equal({2, 3, 1, 6, 7, 8}.Select(Function(id) Nombres(id - 1)), Visibles(principal))
+            Assert.Equal({True, False, True, True, True, False}, Botones(principal).Take(6).Select(Function(b) b.Enabled))
 
             Dim textos = Responder(DialogResult.Cancel, Sub() principal.tsb3.PerformClick())
             Assert.Equal({"Pedido"}, textos)
@@ -109,6 +114,7 @@ Public Class PruebasAccesos
                 Clic(editor.pbagr)
                 Selecciona(editor.dgv_usados, 13)
                 Clic(editor.pbelim)
+                Assert.Equal({1, 20, 19, 18, 17, 16, 15}.Select(Function(id) Nombres(id - 1)), NombresDe(editor.dgv_usados))
                 editor.tstGuardar.PerformClick()
                 Assert.Equal("Operacion satisfactoria", editor.lblMensajes.Text.Trim)
                 Assert.False(editor.tstGuardar.Enabled)
