@@ -129,7 +129,6 @@ Public Class ClsAEM
             ai.AsignarIconos(nombre, image)
             dgv_usados.Rows.Insert(0, image, nombrea, idtema)
             dgv_dispo.Rows.Remove(dgv_dispo.CurrentRow)
-            ' Only rows 0-15 of valores are scanned when flagging the entry as in use.
             For i As Integer = 0 To 999
                 If valores(i, 0) = idtema Then
                     valores(i, 2) = "1"
