@@ -13,7 +13,8 @@ Public Module Ayuda
     End Sub
 
     ''' <summary>
-    ''' While accion runs, every modal dialog that opens is answered with the button of that result;
+    ''' While accion runs, every modal dialog that opens is answered with the button of that result
+    ''' (Mono's message boxes carry it only in their text: Yes, No, OK, Cancel);
     ''' the texts of the dialogs are collected.
     ''' </summary>
     Public Function Responder(respuesta As DialogResult, accion As Action) As List(Of String)
@@ -23,7 +24,7 @@ Public Module Ayuda
                                    For Each forma As Form In Application.OpenForms.Cast(Of Form).ToList()
                                        If forma.Modal AndAlso forma.Visible Then
                                            textos.Add(String.Join(" ", TextosDe(forma)))
-                                           Dim boton = BotonesDe(forma).FirstOrDefault(Function(b) b.DialogResult = respuesta)
+                                           Dim boton = BotonesDe(forma).FirstOrDefault(Function(b) b.DialogResult = respuesta OrElse b.Text.Replace("&", "") = respuesta.ToString())
                                            If boton IsNot Nothing Then boton.PerformClick() Else forma.Close()
                                        End If
                                    Next
