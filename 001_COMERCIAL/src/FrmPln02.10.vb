@@ -29,7 +29,7 @@ Partial Public Class FrmPln02
             Dim Cavidades As Integer
             Dim Ciclo As Double
 
-            If SelOrden() = False Then
+            If SelOrden() = True Then
                 Exit Sub
             End If
             If grdPartidas.CurrentRow.Selected = False Then
@@ -135,7 +135,7 @@ Partial Public Class FrmPln02
             Dim LQDatosSeccion = From a In LQDatosProductoPlanea
                                  Join UMEDIDA In DTTM26
                                  On a.OrdenProd("UNIDAD") Equals UMEDIDA("CIDUNIDAD")
-                                 Where a.OrdenProd("IDPRODU01") = grdPartidas.CurrentRow.Cells.Item("IDPRODU01").Value
+                                 Where a.OrdenProd("IDPRODU01") = grdPartidas.CurrentRow.Cells.Item("IDPRODU01").Value And a.OrdenProd("LOTE").ToString.Trim = Mone1
                                  Order By a.OrdenProd("SECCION")
                                  Select SERIE = SerieDoc, ORDEN = Mone1, SECCION = a.OrdenProd("SECCION"), CODIGO = Serie1, PORCENTAJE = CStr(porcentajeF)
 

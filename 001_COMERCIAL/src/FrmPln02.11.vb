@@ -47,8 +47,8 @@ Partial Public Class FrmPln02
             Dim VarClave As String
             Dim dtsConsult As DataTable
 
-            ' A result of 1 ends the handler before any selection is read.
-            If SelOrden() = 1 Then
+            ' A True result ends the handler before any selection is read.
+            If SelOrden() = True Then
                 Exit Sub
             End If
 
@@ -153,23 +153,21 @@ Partial Public Class FrmPln02
                              On a.OrdenProd("UNIDAD") Equals UMEDIDA("CIDUNIDAD")
 
             ' All lines of this lot and series except the current row's own product, ordered by
-            ' SECCION. Col4 is the planned quantity scaled to the lot share, as text.
+            ' SECCION. Disponible is the planned quantity scaled to the lot share, as text.
             Dim DTFinal() = (From a In DTUMEdidas
                              Where a.a.OrdenProd("LOTE").ToString.Trim = VarOrden And
-                                   a.a.OrdenProd("SERIE").ToString.Trim = VarSerieDoc And
-                                   a.a.OrdenProd("CCODIGOP01").ToString.Trim <> VarIdProduct1
+                                   a.a.OrdenProd("SERIEDOC").ToString.Trim = VarSerieDoc And
+                                   a.a.Productos("CCODIGOP01").ToString.Trim <> VarIdProduct1
                              Order By a.a.OrdenProd("SECCION")
-                             Select New With {.Col1 = a.a.Productos("CCODIGOP01").ToString,
-                                              .Col2 = a.a.Productos("CNOMBREP01").ToString,
-                                              .Col3 = a.UMEDIDA("CNOMBREU01"),
-                                              .Col4 = CStr(CDbl(a.a.OrdenProd("CANTIDAD")) * VarCantLote1),
+                             Select New With {.Codigo = a.a.Productos("CCODIGOP01").ToString,
+                                              .Descripcion = a.a.Productos("CNOMBREP01").ToString,
+                                              .Unidad = a.UMEDIDA("CNOMBREU01"),
+                                              .Disponible = CStr(CDbl(a.a.OrdenProd("CANTIDAD")) * VarCantLote1),
                                               .Col5 = a.a.OrdenProd("PADRE").ToString,
                                               .Col6 = a.a.OrdenProd("IDENT"),
                                               .Col7 = a.a.OrdenProd("SECCION").ToString,
                                               .Col8 = a.a.OrdenProd("PARTIDA"),
-                                              .Col9 = a.a.OrdenProd("IDPRODU01"),
-                                              .Col10 = a.a.OrdenProd("TIPO"),
-                                              .Col11 = a.a.OrdenProd("CLASIFICACION")}).ToArray
+                                              .Col9 = a.a.OrdenProd("IDPRODU01")}).ToArray
 
             Dim varIdent As String = Trim(grdPartidas.CurrentRow.Cells!IDENT.Value)
 

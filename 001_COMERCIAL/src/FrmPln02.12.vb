@@ -208,21 +208,19 @@ Partial Public Class FrmPln02
             ' Lines whose unit id has no row in DTTM26 are dropped as well.
             Dim selPorc2 = From a In selPorc Join UMEDIDA In DTTM26 On a.OrdenProd.Item("UNIDAD") Equals UMEDIDA.Item("CIDUNIDAD")
 
-            ' Drops components whose scaled quantity rounds to zero. CInt rounds halves to even,
-            ' so factor 2 at ratio 0.25 gives 0.5, then 0, and the row is removed.
-            Dim selPorc3 = From a In selPorc2 Where a.UMEDIDA.Item("CFACTORCONVERSION").ToString = " " Or (Not Trim(a.UMEDIDA.Item("CFACTORCONVERSION").ToString) = " " And (CInt(PorcentajeE * CDbl(Trim(a.UMEDIDA.Item("CFACTORCONVERSION").ToString))) > 0))
+            ' Only the lines of the selected order; drops those whose scaled quantity rounds to zero.
+            ' CInt rounds halves to even, so 2 at ratio 0.25 gives 0.5, then 0, and the row is removed.
+            Dim selPorc3 = From a In selPorc2 Where a.a.OrdenProd.Item("LOTE").ToString.Trim = FolioOrden And a.a.OrdenProd.Item("SERIEDOC").ToString.Trim = serie And CInt(PorcentajeE * CDbl(a.a.OrdenProd.Item("CANTIDAD"))) > 0
 
             ' Rows are ordered by SECCION so components are grouped by section.
-            Dim selDatos = From a In selPorc3 Order By a.a.OrdenProd.Item("SECCION") Select xCodigoProd = a.a.OrdenProd.Item("CODIGO"), _
+            Dim selDatos = From a In selPorc3 Order By a.a.OrdenProd.Item("SECCION") Select Codigo = a.a.OrdenProd.Item("CODIGO"), _
                       xOrden = a.a.OrdenProd.Item("ORDEN"), _
                       xFolio = a.a.OrdenProd.Item("FOLIO"), _
                       xSeccion = a.a.OrdenProd.Item("SECCION"), _
-                      xSeccionC = nombreMaquina(a.a.OrdenProd.Item("SECCION")), _
                       xPadre = a.a.OrdenProd.Item("PADRE"), _
-                      xNombreP = a.a.OrdenProd.Item("CNOMBRE"), _
-                      xUmedida = Trim(a.UMEDIDA.Item("CIDUNIDAD").ToString), _
-                      xCantidad = (CInt(PorcentajeE * CDbl(Trim(a.UMEDIDA.Item("CFACTORCONVERSION").ToString)))), _
-                      xCantidad2 = Math.Round(CInt(PorcentajeE * CDbl(Trim(a.UMEDIDA.Item("CFACTORCONVERSION").ToString))) / a.a.Productos.Item("CTEXTOEXTRA6"), 3)
+                      Descripcion = a.a.OrdenProd.Item("CNOMBREP01"), _
+                      Unidad = Trim(a.UMEDIDA.Item("CNOMBREU01").ToString), _
+                      Disponible = CInt(PorcentajeE * CDbl(a.a.OrdenProd.Item("CANTIDAD")))
 
             ' The report fields are joined by "|" in a fixed order, and none are escaped.
             SerieMov = folioCF

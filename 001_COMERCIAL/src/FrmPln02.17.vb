@@ -33,10 +33,10 @@ Partial Public Class FrmPln02
                 Case 4
                     FormatNumber = "#,##0.00000"
             End Select
-            ' Fields are separated by Chr(184). Indexes 0 to 22 are read below, so the string must
+            ' Fields are separated by "|". Indexes 0 to 22 are read below, so the string must
             ' hold at least 23 fields. With fewer, the first missing index throws, the Catch shows
             ' the message, and the workbook is left half built.
-            sCadDatos = sCadena.Split(Chr(184))
+            sCadDatos = sCadena.Split("|"c)
             ' Worksheets.Add returns the new sheet. It is activated because the gridline setting
             ' below applies to the active window, not to a given sheet.
             hoja = libro.Worksheets.Add()
@@ -206,9 +206,9 @@ Partial Public Class FrmPln02
             hoja.Cells.Item(22, 4) = "Cant. Requerida"
             ' Row 22 holds the column headings, so material rows start directly under it at 23.
             iRenglon = 23
-            ' The loop stops at Rows.Count - 2, so the last grid row is never copied. With zero or
-            ' one row the loop does not run and only the headers are printed.
-            For r As Integer = 0 To (dgvRpt.Rows.Count - 2) Step 1
+            ' Every grid row is copied. With no rows the loop does not run and only the headers are
+            ' printed.
+            For r As Integer = 0 To (dgvRpt.Rows.Count - 1) Step 1
                 ' Grid columns 3, 4, 5 and 6 are written to sheet columns B, D, F and H, one sheet
                 ' row per grid row, starting at row 23.
                 hoja.Cells.Item(iRenglon, 2) = dgvRpt.Item(3, r).Value

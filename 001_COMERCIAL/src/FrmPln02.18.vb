@@ -28,9 +28,9 @@ Partial Public Class FrmPln02
             End Select
 
             ' Fields are read by position up to index 7, so sCadena needs at least eight
-            ' comma-separated values. With fewer, the index error lands in the Catch and only its
-            ' message is shown. A comma inside a value shifts every later field.
-            Dim aCodigos() As String = sCadena.Split(New Char() {","c})
+            ' "|"-separated values. With fewer, the index error lands in the Catch and only its
+            ' message is shown. A "|" inside a value shifts every later field.
+            Dim aCodigos() As String = sCadena.Split(New Char() {"|"c})
 
             xlWorkSheet = xlWorkBook.Worksheets.Add()
 

@@ -69,9 +69,8 @@ Partial Public Class FrmPln02
             xlWorkSheet.Cells(2, 3) = "CANTIDAD"
             xlWorkSheet.Cells(3, 1) = StringArr(1)
             xlWorkSheet.Cells(4, 1) = "O.F. / LOTE"
-            ' Field 24 is the highest index read, so the record needs at least 25 fields. A
-            ' shorter one throws and only the message is shown.
-            xlWorkSheet.Cells(4, 2) = StringArr(24)
+            ' Field 3 is the order's lot, as on the O.F. / LOTE line of rptEtiqueta4.
+            xlWorkSheet.Cells(4, 2) = StringArr(3)
 
             With xlWorkSheet.Range("A10:F12")
                 .HorizontalAlignment = Excel.XlHAlign.xlHAlignLeft
@@ -108,7 +107,7 @@ Partial Public Class FrmPln02
             Dim Nombre As String = String.Concat("etiquetaProducto1",
                                                  Now.Day & "-",
                                                  Now.Month & "-",
-                                                 Now.Year)
+                                                 CStr(Now.Year))
 
             ' The folder must already exist. SaveAs does not create it, and the failure ends in
             ' the message box.
@@ -187,7 +186,7 @@ Partial Public Class FrmPln02
 
 
             xlWorkSheet.Cells(4, 1) = "O.F / LOTE"
-            xlWorkSheet.Cells(4, 2) = StringArr(10)
+            xlWorkSheet.Cells(4, 2) = StringArr(3)
 
 
             '' etiqueta de cantidad 
@@ -198,9 +197,8 @@ Partial Public Class FrmPln02
             xlWorkSheet.Cells(1, 4) = "CANTIDAD:"
             xlWorkSheet.Cells(2, 5) = StringArr(7)
             xlWorkSheet.Cells(6, 1) = "OC:"
-            ' Field 22 is the highest index read, so the record needs at least 23 fields. A
-            ' shorter one throws and only the message is shown.
-            xlWorkSheet.Cells(6, 2) = StringArr(22)
+            ' Field 6 is the customer's order, as on the OC line of rptEtiqueta3.
+            xlWorkSheet.Cells(6, 2) = StringArr(6)
             xlWorkSheet.Cells(7, 1) = "CODE:"
             xlWorkSheet.Cells(7, 2) = StringArr(4)
             With xlWorkSheet.Range("A10:F12")
@@ -220,7 +218,7 @@ Partial Public Class FrmPln02
 
             xlWorkSheet.PageSetup.Orientation = 1
             ' Orientation 1 above is portrait.
-            xlWorkSheet.PageSetup.Zoom = True
+            xlWorkSheet.PageSetup.Zoom = False
             xlWorkSheet.PageSetup.FitToPagesWide = 1
             xlWorkSheet.PageSetup.FitToPagesTall = 1
 
@@ -230,7 +228,7 @@ Partial Public Class FrmPln02
             Dim Nombre As String = String.Concat("etiquetaProducto2",
                                                  Now.Day & "-",
                                                  Now.Month & "-",
-                                                 Now.Year)
+                                                 CStr(Now.Year))
 
             xlWorkBook.SaveAs("C:\ReportesProduccion\" & Nombre & ".xlsx")
 
