@@ -67,10 +67,6 @@ Partial Public Class FrmPln02
         If txtTurnF2.Text.Trim = "" Then txtTurnF2.Text = txtTurnoF.Text
     End Sub
 
-    Private Function nombreMaquina(seccion As Object) As String
-        Throw New NotImplementedException("issue 7")
-    End Function
-
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Me.Close()
     End Sub
