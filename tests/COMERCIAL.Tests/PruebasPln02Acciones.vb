@@ -59,33 +59,13 @@ Public Class PruebasPln02Acciones
     ''' cuadros de diálogo con respuesta y devuelve sus textos.
     ''' </summary>
     Private Function ConPartida(orden As Integer, codigo As String, respuesta As DialogResult, accion As Action(Of FrmPln02)) As List(Of String)
-        Dim textos As New List(Of String)
-        ' Los botones del cuadro de mensajes de Mono no llevan DialogResult: Sí se contesta por su texto.
-        Dim reloj As New Timer With {.Interval = 200}
-        AddHandler reloj.Tick, Sub()
-                                   For Each dialogo As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal AndAlso f.Visible).ToList()
-                                       Dim lista = Botones(dialogo).ToList()
-                                       textos.Add(String.Join(" ", {dialogo.Text}.Concat(lista.Select(Function(b) b.Text))))
-                                       Dim si = lista.FirstOrDefault(Function(b) respuesta = DialogResult.Yes AndAlso (b.Text.Replace("&", "") = "Yes" OrElse b.Text.Replace("&", "") = "Sí"))
-                                       If si IsNot Nothing Then si.PerformClick() Else dialogo.Close()
-                                   Next
-                               End Sub
-        reloj.Start()
-        Try
-            Using forma As FrmPln02 = AbrePln02()
-                MuestraOrdenPln02(forma, orden)
-                SeleccionaPartidaPln02(forma, codigo)
-                accion(forma)
-            End Using
-        Finally
-            reloj.Stop()
-            reloj.Dispose()
-        End Try
-        Return textos
-    End Function
-
-    Private Function Botones(control As Control) As IEnumerable(Of Button)
-        Return control.Controls.Cast(Of Control).SelectMany(Function(c) If(TypeOf c Is Button, {CType(c, Button)}, Botones(c)))
+        Return Responder(respuesta, Sub()
+                                        Using forma As FrmPln02 = AbrePln02()
+                                            MuestraOrdenPln02(forma, orden)
+                                            SeleccionaPartidaPln02(forma, codigo)
+                                            accion(forma)
+                                        End Using
+                                    End Sub)
     End Function
 
     Private Sub Planea(forma As FrmPln02, fecha As Date, turno As Integer, Optional clave As String = CLAVE)
