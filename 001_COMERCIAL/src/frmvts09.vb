@@ -20,8 +20,8 @@ Public Class Frmvts09
         End Set
     End Property
     ''' <summary>
-    ''' Mode 1 adds stock and suggested columns. Other values add one column per characteristic
-    ''' value plus a total, and mode 2 also adds a required column. It must be set before Load.
+    ''' Mode 1 adds required, origin, stock and suggested columns. Other values add one column per
+    ''' characteristic value plus a total, and mode 2 also adds a required column. It must be set before Load.
     ''' </summary>
     Property DBanderaG() As Byte
         Get
@@ -155,7 +155,7 @@ Public Class Frmvts09
 
             Next
 
-            If banderaG = 2 Then
+            If banderaG = 1 Or banderaG = 2 Then
                 Dim col1 As New DataGridViewTextBoxColumn
                 col1.Name = "cCantidad"
                 col1.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
@@ -166,6 +166,12 @@ Public Class Frmvts09
             End If
 
             If banderaG = 1 Then
+                Dim col2 As New DataGridViewTextBoxColumn
+                col2.Name = "cOrigen"
+                col2.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
+                col2.HeaderText = "Origen"
+                col2.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleCenter
+                DgvValores.Columns.Add(col2)
                 Dim col3 As New DataGridViewTextBoxColumn
                 col3.Name = "cExistencia"
                 col3.AutoSizeMode = DataGridViewAutoSizeColumnMode.Fill
@@ -289,9 +295,10 @@ Public Class Frmvts09
                     For i As Integer = 0 To dCantAsig.Rows.Count - 1
                         Dim cCaracteristica As String
 
-                        ' Item(2) is the second characteristic-value id in the selected columns.
+                        ' Item(1) is the first characteristic-value id in the selected columns (the AdminPAQ
+                        ' branch reads Item(2), the second).
                         cCaracteristica = If(OdbConnection.sTipoSistema = "AdminPAQ", IClsDevuelveDts.DevuelveValor("cnemocar01", "mgw10022", "WHERE cidvalor01=" & dCantAsig(i).Item(2), "S").Trim(),
-                                                IClsDevuelveDts.DevuelveValor("CVALORCARACTERISTICA", "admcaracteristicasValores", "WHERE cidvalorcaracteristica=" & dCantAsig(i).Item(2), "S").Trim())
+                                                IClsDevuelveDts.DevuelveValor("CVALORCARACTERISTICA", "admcaracteristicasValores", "WHERE cidvalorcaracteristica=" & dCantAsig(i).Item(1), "S").Trim())
 
                         Dim cantOrigen As String
                         If stmpSalidas <> "" Then
