@@ -42,6 +42,21 @@ Public Class CLSdevuelveDts
         Return dt.Rows(0)(0).ToString()
     End Function
 
+    ''' <summary>
+    ''' The rows of a statement whose values go as parameters (OdbConnection.Comando).
+    ''' </summary>
+    Friend Function Consulta(sql As String, ParamArray valores() As Object) As DataTable
+        Dim dt As New DataTable
+        Dim comando As IDbCommand = OdbConnection.Comando(sql, valores)
+        Try
+            If comando.Connection.State = ConnectionState.Closed Then comando.Connection.Open()
+            dt.Load(comando.ExecuteReader())
+        Finally
+            If TypeOf comando Is SqlCommand Then comando.Connection.Dispose()
+        End Try
+        Return dt
+    End Function
+
     Public Function DevuelveBand(campo As String, tabla As String, condicion As String) As Integer
         Return If(DevuelveDTS(campo, tabla, condicion).Tables(0).Rows.Count > 0, 1, 0)
     End Function

@@ -1,5 +1,3 @@
-Imports System.Data.OleDb
-Imports System.Data.SqlClient
 
 ''' <summary>
 ''' Cálculos de la planeación: ocupación de máquinas, fechas y turnos.
@@ -26,7 +24,7 @@ Public Class ClsFuncionesTK
             yaMovidos.Add(CInt(r("Ident")))
         Next
         dtACambiar.Rows.Clear()
-        For Each r As DataRow In Consulta("SELECT * FROM planea_produccion WHERE finicial IS NOT NULL ORDER BY finicial, tinicial").Rows
+        For Each r As DataRow In New CLSdevuelveDts().Consulta("SELECT * FROM planea_produccion WHERE finicial IS NOT NULL ORDER BY finicial, tinicial").Rows
             Dim sMaq As String = Trim(r("maquina").ToString), sMolde As String = Trim(r("molde").ToString)
             If sMaq = "" OrElse CBool(r("cancel_vir")) OrElse yaMovidos.Contains(CInt(r("ident"))) Then Continue For
             If Trim(r("orden").ToString) & Trim(r("folio").ToString) & r("idprodu01").ToString & r("serie").ToString = sTF Then Continue For
@@ -93,7 +91,7 @@ Public Class ClsFuncionesTK
     ''' enciman, lado 2 también adelanta los que quedan separados.
     ''' </summary>
     Public Sub reprograma(finicial As Date, idprodu01 As Integer, maquina As String, molde As String, turnos As Integer, turnoFin As Integer, fecha As Date, modo As Integer, lado As Byte)
-        Dim renglones = Consulta("SELECT * FROM planea_produccion WHERE finicial IS NOT NULL ORDER BY finicial, tinicial").Rows.Cast(Of DataRow).Where(Function(r) Trim(r("maquina").ToString) = Trim(maquina) AndAlso Not CBool(r("cancel_vir"))).ToList()
+        Dim renglones = New CLSdevuelveDts().Consulta("SELECT * FROM planea_produccion WHERE finicial IS NOT NULL ORDER BY finicial, tinicial").Rows.Cast(Of DataRow).Where(Function(r) Trim(r("maquina").ToString) = Trim(maquina) AndAlso Not CBool(r("cancel_vir"))).ToList()
         Dim propio As DataRow = renglones.FirstOrDefault(Function(r) CInt(r("idprodu01")) = idprodu01 AndAlso CDate(r("finicial")) = finicial)
         If propio Is Nothing Then Exit Sub
         Dim inicio As Long = Clave(propio("finicial"), propio("tinicial"))
@@ -128,7 +126,7 @@ Public Class ClsFuncionesTK
     End Function
 
     Private Sub Fechas(ident As Object, fi As Date, ti As Integer, ff As Date, tf As Integer)
-        Ejecuta("UPDATE planea_produccion SET finicial=@fi, tinicial=@ti, ffinal=@ff, tfinal=@tf WHERE ident=@ident", fi, ti, ff, tf, ident)
+        Call New ClsManttoTablas().Ejecuta("UPDATE planea_produccion SET finicial=@fi, tinicial=@ti, ffinal=@ff, tfinal=@tf WHERE ident=@ident", fi, ti, ff, tf, ident)
     End Sub
 
     ''' <summary>
@@ -144,7 +142,7 @@ Public Class ClsFuncionesTK
             Me.turnosDia = turnosDia
             Me.turnoEx = turnoEx
             Me.noLaboral = noLaboral
-            For Each r As DataRow In Consulta("SELECT fecha, turno FROM dias_no_laborales WHERE maquina=@maquina", Trim(maquina)).Rows
+            For Each r As DataRow In New CLSdevuelveDts().Consulta("SELECT fecha, turno FROM dias_no_laborales WHERE maquina=@maquina", Trim(maquina)).Rows
                 mantenimiento.Add(Clave(r("fecha"), r("turno")))
             Next
         End Sub
@@ -183,50 +181,5 @@ Public Class ClsFuncionesTK
             Next
         End Sub
     End Class
-
-    ''' <summary>
-    ''' Los valores van como parámetros en el orden en que la sentencia nombra cada @parámetro.
-    ''' </summary>
-    Private Shared Function Consulta(sql As String, ParamArray valores() As Object) As DataTable
-        Dim dt As New DataTable
-        If OdbConnection.sTipoSistema = "AdminPAQ" Then
-            Dim adaptador As New OleDbDataAdapter(System.Text.RegularExpressions.Regex.Replace(sql, "@\w+", "?"), OdbConnection.ConexionOle)
-            For i As Integer = 0 To valores.Length - 1
-                adaptador.SelectCommand.Parameters.AddWithValue("p" & i, valores(i))
-            Next
-            adaptador.Fill(dt)
-            Return dt
-        End If
-        Using cn As SqlConnection = OdbConnection.getConnectionSQL()
-            Dim adaptador As New SqlDataAdapter(sql, cn)
-            Dim nombres = System.Text.RegularExpressions.Regex.Matches(sql, "@\w+")
-            For i As Integer = 0 To valores.Length - 1
-                adaptador.SelectCommand.Parameters.AddWithValue(nombres(i).Value, valores(i))
-            Next
-            adaptador.Fill(dt)
-        End Using
-        Return dt
-    End Function
-
-    Private Shared Sub Ejecuta(sql As String, ParamArray valores() As Object)
-        If OdbConnection.sTipoSistema = "AdminPAQ" Then
-            Dim comando As New OleDbCommand(System.Text.RegularExpressions.Regex.Replace(sql, "@\w+", "?"), OdbConnection.ConexionOle)
-            For i As Integer = 0 To valores.Length - 1
-                comando.Parameters.AddWithValue("p" & i, valores(i))
-            Next
-            If OdbConnection.ConexionOle.State = ConnectionState.Closed Then OdbConnection.ConexionOle.Open()
-            comando.ExecuteNonQuery()
-            Exit Sub
-        End If
-        Using cn As SqlConnection = OdbConnection.getConnectionSQL()
-            Dim comando As New SqlCommand(sql, cn)
-            Dim nombres = System.Text.RegularExpressions.Regex.Matches(sql, "@\w+")
-            For i As Integer = 0 To valores.Length - 1
-                comando.Parameters.AddWithValue(nombres(i).Value, valores(i))
-            Next
-            cn.Open()
-            comando.ExecuteNonQuery()
-        End Using
-    End Sub
 
 End Class

@@ -26,30 +26,14 @@ Public Class ClsManttoTablas
                 usuario, lote, idprodu01, motivo, opcion, tmuerto, loteref, Now)
     End Sub
 
-    ''' <summary>
-    ''' Los valores van como parámetros en el orden en que la sentencia nombra cada @parámetro.
-    ''' </summary>
-    Private Function Ejecuta(sql As String, ParamArray valores() As Object) As Integer
-        Dim nombres As New List(Of String)
-        For Each m As System.Text.RegularExpressions.Match In System.Text.RegularExpressions.Regex.Matches(sql, "@\w+")
-            If valores.Length > 0 AndAlso Not nombres.Contains(m.Value) Then nombres.Add(m.Value)
-        Next
-        If OdbConnection.sTipoSistema = "AdminPAQ" Then
-            Dim comando As New OleDbCommand(If(valores.Length > 0, System.Text.RegularExpressions.Regex.Replace(sql, "@\w+", "?"), sql), OdbConnection.ConexionOle)
-            For Each m As System.Text.RegularExpressions.Match In System.Text.RegularExpressions.Regex.Matches(If(valores.Length > 0, sql, ""), "@\w+")
-                comando.Parameters.AddWithValue(m.Value, valores(nombres.IndexOf(m.Value)))
-            Next
-            If OdbConnection.ConexionOle.State = ConnectionState.Closed Then OdbConnection.ConexionOle.Open()
+    Friend Function Ejecuta(sql As String, ParamArray valores() As Object) As Integer
+        Dim comando As IDbCommand = OdbConnection.Comando(sql, valores)
+        Try
+            If comando.Connection.State = ConnectionState.Closed Then comando.Connection.Open()
             Return comando.ExecuteNonQuery()
-        End If
-        Using cn As SqlConnection = OdbConnection.getConnectionSQL()
-            Dim comando As New SqlCommand(sql, cn)
-            For i As Integer = 0 To nombres.Count - 1
-                comando.Parameters.AddWithValue(nombres(i), If(valores(i), DBNull.Value))
-            Next
-            cn.Open()
-            Return comando.ExecuteNonQuery()
-        End Using
+        Finally
+            If TypeOf comando Is SqlCommand Then comando.Connection.Dispose()
+        End Try
     End Function
 
 End Class

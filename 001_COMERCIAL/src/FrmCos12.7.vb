@@ -6,22 +6,9 @@ Partial Public Class FrmCos12
     ''' costo de diciembre de ese periodo.
     ''' </summary>
     Private Sub generaPeriodo()
-        EjecutaSQL("INSERT INTO tblcostoclasif (idcostocla, idvalorcla, idproducto, anioperiod, costoper12) SELECT idcostocla, idvalorcla, idproducto, @p0, costoper12 FROM tblcostoclasif WHERE anioperiod=@p1 AND idproducto NOT IN (SELECT idproducto FROM tblcostoclasif WHERE anioperiod=@p0)",
+        iCLSdevuelveDts.Consulta("INSERT INTO tblcostoclasif (idcostocla, idvalorcla, idproducto, anioperiod, costoper12) SELECT idcostocla, idvalorcla, idproducto, @p0, costoper12 FROM tblcostoclasif WHERE anioperiod=@p1 AND idproducto NOT IN (SELECT idproducto FROM tblcostoclasif WHERE anioperiod=@p0)",
                    CInt(nudAnio.Value), iAnio)
     End Sub
-
-    Private Function EjecutaSQL(sql As String, ParamArray valores() As Object) As DataTable
-        Dim dt As New DataTable
-        Using cn As SqlClient.SqlConnection = OdbConnection.getConnectionSQL()
-            Dim comando As New SqlClient.SqlCommand(sql, cn)
-            For i As Integer = 0 To valores.Length - 1
-                comando.Parameters.AddWithValue("@p" & i, valores(i))
-            Next
-            cn.Open()
-            dt.Load(comando.ExecuteReader())
-        End Using
-        Return dt
-    End Function
 
     ''' <summary>
     ''' Calcula el costo del mes para cada valor de clasificación marcado: primero los productos
@@ -128,7 +115,7 @@ Partial Public Class FrmCos12
     Private Sub tsbCancelarSerieDev_Click(sender As Object, e As EventArgs) Handles tsbCancelarSerieDev.Click
         For i As Integer = 0 To dgvMp.RowCount - 1
             If dgvMp.Item(0, i).Value <> "" Then
-                Dim dt As DataTable = EjecutaSQL("SELECT CPRECIOCAPTURADO FROM admMovimientos WHERE CIDDOCUMENTODE=19 AND CIDPRODUCTO=@p0 ORDER BY CFECHA DESC", CInt(dgvMp.Item(3, i).Value))
+                Dim dt As DataTable = iCLSdevuelveDts.Consulta("SELECT CPRECIOCAPTURADO FROM admMovimientos WHERE CIDDOCUMENTODE=19 AND CIDPRODUCTO=@p0 ORDER BY CFECHA DESC", CInt(dgvMp.Item(3, i).Value))
                 If dt.Rows.Count > 0 Then
                     dgvMp.Item(2, i).Value = FormatNumber(dt.Rows(0)(0), OdbConnection.iDecimalesUnidades)
                 End If
@@ -145,7 +132,7 @@ Partial Public Class FrmCos12
         For i As Integer = 0 To dgvMp.RowCount - 1
             If dgvMp.Item(0, i).Value <> "" Then
                 idCosto += 1
-                EjecutaSQL("INSERT INTO tblcostoclasif (idcostocla, idvalorcla, idproducto, anioperiod, costoper" & iNumMes & ") VALUES (@p0, @p1, @p2, @p3, @p4)",
+                iCLSdevuelveDts.Consulta("INSERT INTO tblcostoclasif (idcostocla, idvalorcla, idproducto, anioperiod, costoper" & iNumMes & ") VALUES (@p0, @p1, @p2, @p3, @p4)",
                            idCosto, CInt(dgvMp.Item(4, i).Value), CInt(dgvMp.Item(3, i).Value), CInt(nudAnio.Value), CDbl(dgvMp.Item(2, i).Value))
             End If
         Next

@@ -42,6 +42,27 @@ Public Module OdbConnection
         Return Nothing
     End Function
 
+    ''' <summary>
+    ''' A command on the connection of the system type, with the values as parameters in the order the
+    ''' statement first names each @parameter; without values the statement goes as written.
+    ''' </summary>
+    Friend Function Comando(sql As String, valores() As Object) As IDbCommand
+        Dim usos As List(Of String) = System.Text.RegularExpressions.Regex.Matches(If(valores.Length > 0, sql, ""), "@\w+").Cast(Of System.Text.RegularExpressions.Match).Select(Function(m) m.Value).ToList()
+        Dim nombres As List(Of String) = usos.Distinct().ToList()
+        If sTipoSistema = "AdminPAQ" Then
+            Dim ole As New OleDbCommand(If(valores.Length > 0, System.Text.RegularExpressions.Regex.Replace(sql, "@\w+", "?"), sql), ConexionOle)
+            For Each nombre As String In usos
+                ole.Parameters.AddWithValue(nombre, valores(nombres.IndexOf(nombre)))
+            Next
+            Return ole
+        End If
+        Dim comandoSQL As New SqlCommand(sql, getConnectionSQL())
+        For i As Integer = 0 To nombres.Count - 1
+            comandoSQL.Parameters.AddWithValue(nombres(i), If(valores(i), DBNull.Value))
+        Next
+        Return comandoSQL
+    End Function
+
     Public Function getConnectionSQL() As SqlConnection
         Dim cadena As New SqlConnectionStringBuilder(My.Settings.CadenaSQL)
         cadena.DataSource = conexion.Servidor & "," & My.Settings.PuertoSQL
