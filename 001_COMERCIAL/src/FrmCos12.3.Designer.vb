@@ -46,12 +46,15 @@ Partial Class FrmCos12
     Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
     Friend WithEvents rdbInventario As System.Windows.Forms.RadioButton
     Friend WithEvents rdbKardex As RadioButton
-    Friend WithEvents cServicio1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cServicio As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cClaveServicio As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cSumas As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cSumaf As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cSumaFact As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cSumasS As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cFVE As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cCostoUn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cKgs As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cFveServ As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cCantidad As System.Windows.Forms.DataGridViewTextBoxColumn
 End Class

@@ -104,6 +104,8 @@ Partial Public Class FrmCos12
                             ' 100 give unit 12 and subcosto 0.12.
                             subcosto = unit / po
                             If vservicio <> dtosfact(ii)(6) Then
+                                ' A blank row closes the previous service's block.
+                                If vservicio <> 0 Then dgvProrrateo.Rows.Add("", "")
                                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
                                     dgvProrrateo.Rows.Add(iCLSdevuelveDts.DevuelveValor("CCODIGOP01", "mgw10005", "where CIDPRODU01=" & dtosfact(ii)(6), "S").Trim(), iCLSdevuelveDts.DevuelveValor("CNOMBREP01", "mgw10005", "where CIDPRODU01=" & dtosfact(ii)(6), "S").Trim())
                                 Else
@@ -111,8 +113,10 @@ Partial Public Class FrmCos12
                                 End If
                                 vservicio = dtosfact(ii)(6)
                                 dgvProrrateo.Rows.Item(dgvProrrateo.RowCount - 1).DefaultCellStyle.BackColor = Color.Yellow
+                                dgvProrrateo.Item("Servicio", dgvProrrateo.RowCount - 1).Value = dgvProrrateo.Item(1, dgvProrrateo.RowCount - 1).Value
                             End If
-                            dgvProrrateo.Rows.Add(dtosfact(ii)(0).ToString.Trim, dtosfact(ii)(1).ToString.Trim, dtosfact(ii)(2).ToString.Trim, FormatNumber(subcosto, OdbConnection.iDecimalesUnidades, TriState.False, TriState.UseDefault), FormatNumber(po, OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.False, TriState.True), FormatNumber(unit, OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.True, TriState.True), FormatNumber(dtosfact(ii)(5).ToString.Trim, OdbConnection.iDecimalesUnidades, TriState.False, TriState.UseDefault, TriState.UseDefault), FormatNumber(po * dtosfact(ii)(5).ToString.Trim, OdbConnection.iDecimalesUnidades, TriState.True, TriState.True, TriState.False))
+                            ' The row also carries its service: the name from the row above and the id.
+                            dgvProrrateo.Rows.Add(dtosfact(ii)(0).ToString.Trim, dtosfact(ii)(1).ToString.Trim, dtosfact(ii)(2).ToString.Trim, FormatNumber(subcosto, OdbConnection.iDecimalesUnidades, TriState.False, TriState.UseDefault), FormatNumber(po, OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.False, TriState.True), FormatNumber(unit, OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.True, TriState.True), FormatNumber(dtosfact(ii)(5).ToString.Trim, OdbConnection.iDecimalesUnidades, TriState.False, TriState.UseDefault, TriState.UseDefault), FormatNumber(po * dtosfact(ii)(5).ToString.Trim, OdbConnection.iDecimalesUnidades, TriState.True, TriState.True, TriState.False), Nothing, Nothing, dgvProrrateo.Item("Servicio", dgvProrrateo.RowCount - 1).Value, dtosfact(ii)(6))
                         End If
                     Next
                     ' An empty grid means no cost data was found for the month.
@@ -133,11 +137,11 @@ Partial Public Class FrmCos12
                                 Exit For
                             End If
                         Next
-                        ' Shares and amounts are only written at a block end past row 4. kop..i-1
+                        ' Shares and amounts are written at each block end, a blank row. kop..i-1
                         ' are the rows of that block.
                         For i As Integer = 0 To dgvProrrateo.RowCount - 1
                             If dgvProrrateo.Item("Servicio", i).Value = "" Then
-                                If i > 4 Then
+                                If i > 0 Then
                                     dgvProrrateo.Item("sumas", i).Value = FormatNumber(sumas, OdbConnection.iDecimalesUnidades, TriState.False, TriState.UseDefault, TriState.UseDefault)
                                     dgvProrrateo.Item("sumaf", i).Value = FormatNumber(sumaf, OdbConnection.iDecimalesUnidades, TriState.True, TriState.False, TriState.False)
                                     For ilp As Integer = kop To i - 1
@@ -165,6 +169,10 @@ Partial Public Class FrmCos12
                                     ElseIf sumasServ > sumasS Then
                                         dgvProrrateo.Item("Total", i - 1).Value = FormatNumber(dgvProrrateo.Item("Total", i - 1).Value - (sumasServ - sumasS), OdbConnection.iDecimalesUnidades, TriState.True, TriState.False, TriState.True)
                                     End If
+                                    ' What the service adds to each unit produced, which guardar saves as costonue.
+                                    For ilp As Integer = kop To i - 1
+                                        dgvProrrateo.Item("Costo Un.", ilp).Value = FormatNumber(dgvProrrateo.Item("Total", ilp).Value / dgvProrrateo.Item("Cantidad", ilp).Value, OdbConnection.iDecimalesUnidades)
+                                    Next
                                     dgvProrrateo.Item("sumaFact", i).Value = FormatNumber(sumaFact, OdbConnection.iDecimalesUnidades, TriState.False, TriState.False, TriState.True)
                                     If sumasServ = sumasS Then
                                         dgvProrrateo.Item("sumasS", i).Value = FormatNumber(sumasServ, OdbConnection.iDecimalesUnidades, TriState.True, TriState.True, TriState.False)
@@ -172,8 +180,8 @@ Partial Public Class FrmCos12
                                         dgvProrrateo.Item("FVE", i).Value = FormatNumber(sumasS, OdbConnection.iDecimalesUnidades, TriState.False, TriState.False, TriState.False)
                                     End If
                                     For k As Integer = 0 To dgvServicios.RowCount - 1
-                                        If dgvProrrateo.Item("Servicio1", i).Value IsNot Nothing Then
-                                            If dgvProrrateo.Item("Servicio", i).Value.ToString.Trim = dgvServicios.Item("servicio", k).Value.ToString.Trim Then
+                                        If i + 1 < dgvProrrateo.RowCount Then
+                                            If dgvProrrateo.Item("Servicio", i + 1).Value.ToString.Trim = dgvServicios.Item("servicio", k).Value.ToString.Trim Then
                                                 sumasS = dgvServicios.Item("importe", k).Value
                                                 Exit For
                                             End If

@@ -55,7 +55,7 @@ Partial Public Class FrmCos12
                     ' folio is always written as 0, which is the same value the delete above
                     ' clears. costonue is rounded to OdbConnection.iDecimalesUnidades decimals
                     ' before it is stored.
-                    iClsManttoTablas.operacion("INSERT INTO tblDistribucion(folio,fecha,Ordenpro,idprodu01,idservic,cantidad,costouni,costoord,factor,resultad,composic,distribu,costonue) values(0," & OdbConnection.sFecha & ",'" & LimpiaTexto(sNivel) & "'," & sQuery & "," & sProducto & "," & CDbl(dgvProrrateo.Item("Cantidad", x).Value) & "," & CDbl(dgvProrrateo.Item("Costo Un.", x).Value) & "," & CDbl(dgvProrrateo.Item("Kgs", x).Value) & "," & CDbl(dgvProrrateo.Item("Factor", x).Value) & "," & CDbl(dgvProrrateo.Item("sUnitario", x).Value) & "," & CDbl(dgvProrrateo.Item("subtotal", x).Value) & "," & CDbl(dgvProrrateo.Item("Total", x).Value) & "," & CDbl(FormatNumber(sNewCosto, OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)) & ")")
+                    iClsManttoTablas.operacion("INSERT INTO tblDistribucion(folio,fecha,Ordenpro,idprodu01,idservic,cantidad,costouni,costoord,factor,resultad,composic,distribu,costonue) values(0," & OdbConnection.sFecha & ",'" & LimpiaTexto(dgvProrrateo.Item("OP", x).Value) & "'," & sQuery & "," & sProducto & "," & CDbl(dgvProrrateo.Item("Cantidad", x).Value) & "," & CDbl(dgvProrrateo.Item("Costo Un.", x).Value) & "," & CDbl(dgvProrrateo.Item("Kgs", x).Value) & "," & CDbl(dgvProrrateo.Item("Factor", x).Value) & "," & CDbl(dgvProrrateo.Item("sUnitario", x).Value) & "," & CDbl(dgvProrrateo.Item("subtotal", x).Value) & "," & CDbl(dgvProrrateo.Item("Total", x).Value) & "," & CDbl(FormatNumber(sNewCosto, OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.UseDefault, TriState.UseDefault)) & ")")
                 End If
             Next
         Else
@@ -89,7 +89,7 @@ Partial Public Class FrmCos12
             ToolStripButton2.Enabled = False
             ToolStripButton5.Enabled = False
             ToolStripButton3.Enabled = False
-            dgvServicios.Enabled = False
+            dgvServicios.Enabled = True
         End If
     End Sub
 

@@ -145,4 +145,11 @@ Partial Public Class FrmCos12
         Close()
     End Sub
 
+    ''' <summary>
+    ''' El panel de captura lleva un degradado, como los encabezados de los demás paneles.
+    ''' </summary>
+    Private Sub pnlMP_Paint(sender As Object, e As PaintEventArgs) Handles pnlMP.Paint
+        e.Graphics.FillRectangle(New Drawing2D.LinearGradientBrush(pnlMP.ClientRectangle, Color.White, Color.SteelBlue, Drawing2D.LinearGradientMode.Vertical), pnlMP.ClientRectangle)
+    End Sub
+
 End Class

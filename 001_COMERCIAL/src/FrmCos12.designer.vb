@@ -103,12 +103,15 @@ Partial Class FrmCos12
         Me.cIdMovi = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.idDocumento = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.cFolio = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.cServicio1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cServicio = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cClaveServicio = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.cSumas = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.cSumaf = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.cSumaFact = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.cSumasS = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.cFVE = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cCostoUn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cKgs = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.dgvServicios = New System.Windows.Forms.DataGridView()
         Me.DataGridViewTextBoxColumn31 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DataGridViewTextBoxColumn11 = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -710,7 +713,7 @@ Partial Class FrmCos12
         DataGridViewCellStyle35.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.dgvProrrateo.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle35
         Me.dgvProrrateo.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgvProrrateo.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.cMP01, Me.cMP02, Me.cMP03, Me.cCostoTotal, Me.cMP04, Me.cMP05, Me.cMP06, Me.cIdMovi, Me.idDocumento, Me.cFolio, Me.cServicio1, Me.cSumas, Me.cSumaf, Me.cSumaFact, Me.cSumasS, Me.cFVE})
+        Me.dgvProrrateo.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.cMP01, Me.cMP02, Me.cMP03, Me.cCostoTotal, Me.cMP04, Me.cMP05, Me.cMP06, Me.cIdMovi, Me.idDocumento, Me.cFolio, Me.cServicio, Me.cClaveServicio, Me.cSumas, Me.cSumaf, Me.cSumaFact, Me.cSumasS, Me.cFVE, Me.cCostoUn, Me.cKgs})
         DataGridViewCellStyle37.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle37.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle37.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -747,7 +750,7 @@ Partial Class FrmCos12
         DataGridViewCellStyle26.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         Me.cMP02.DefaultCellStyle = DataGridViewCellStyle26
         Me.cMP02.HeaderText = "Código"
-        Me.cMP02.Name = "Servicio"
+        Me.cMP02.Name = "cMP02"
         Me.cMP02.ReadOnly = True
         Me.cMP02.Width = 80
         '
@@ -759,7 +762,7 @@ Partial Class FrmCos12
         DataGridViewCellStyle28.NullValue = Nothing
         Me.cMP03.DefaultCellStyle = DataGridViewCellStyle28
         Me.cMP03.HeaderText = "Producto"
-        Me.cMP03.Name = "Clave Servicio"
+        Me.cMP03.Name = "cMP03"
         Me.cMP03.Width = 200
         '
         'cCostoTotal
@@ -767,7 +770,7 @@ Partial Class FrmCos12
         DataGridViewCellStyle29.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         Me.cCostoTotal.DefaultCellStyle = DataGridViewCellStyle29
         Me.cCostoTotal.HeaderText = "Costo Unidad"
-        Me.cCostoTotal.Name = "Costo Un."
+        Me.cCostoTotal.Name = "cCostoTotal"
         Me.cCostoTotal.Width = 90
         '
         'cMP04
@@ -785,7 +788,7 @@ Partial Class FrmCos12
         DataGridViewCellStyle31.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         Me.cMP05.DefaultCellStyle = DataGridViewCellStyle31
         Me.cMP05.HeaderText = "Costo orden"
-        Me.cMP05.Name = "Kgs"
+        Me.cMP05.Name = "cMP05"
         Me.cMP05.ReadOnly = True
         Me.cMP05.Width = 90
         '
@@ -820,10 +823,15 @@ Partial Class FrmCos12
         Me.cFolio.Name = "Total"
         Me.cFolio.Width = 90
         '
-        'cServicio1
+        'cServicio
         '
-        Me.cServicio1.HeaderText = "Servicio"
-        Me.cServicio1.Name = "Servicio1"
+        Me.cServicio.HeaderText = "Servicio"
+        Me.cServicio.Name = "Servicio"
+        '
+        'cClaveServicio
+        '
+        Me.cClaveServicio.HeaderText = "Clave Servicio"
+        Me.cClaveServicio.Name = "Clave Servicio"
         '
         'cSumas
         '
@@ -849,6 +857,16 @@ Partial Class FrmCos12
         '
         Me.cFVE.HeaderText = "FVE"
         Me.cFVE.Name = "FVE"
+        '
+        'cCostoUn
+        '
+        Me.cCostoUn.HeaderText = "Costo Un. del servicio"
+        Me.cCostoUn.Name = "Costo Un."
+        '
+        'cKgs
+        '
+        Me.cKgs.HeaderText = "Kgs"
+        Me.cKgs.Name = "Kgs"
         '
         'dgvServicios
         '
@@ -902,7 +920,7 @@ Partial Class FrmCos12
         Me.DataGridViewTextBoxColumn11.HeaderText = "Servicio"
         Me.DataGridViewTextBoxColumn11.Name = "servicio"
         Me.DataGridViewTextBoxColumn11.ReadOnly = True
-        Me.DataGridViewTextBoxColumn11.Width = 300
+        Me.DataGridViewTextBoxColumn11.Width = 200
         '
         'cExist
         '
@@ -934,7 +952,6 @@ Partial Class FrmCos12
         '
         'CImporte
         '
-        Me.CImporte.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
         DataGridViewCellStyle68.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         Me.CImporte.DefaultCellStyle = DataGridViewCellStyle68
         Me.CImporte.HeaderText = "Importe"
@@ -944,11 +961,13 @@ Partial Class FrmCos12
         '
         Me.cFveServ.HeaderText = "FVE"
         Me.cFveServ.Name = "fve"
+        Me.cFveServ.Width = 50
         '
         'cCantidad
         '
         Me.cCantidad.HeaderText = "Cantidad"
         Me.cCantidad.Name = "cantidad"
+        Me.cCantidad.Width = 60
         '
         'Panel2
         '

@@ -64,6 +64,7 @@ Public Class FrmPrincipal
 
     Private Sub mnuCostoClasificacion_Click(sender As Object, e As EventArgs) Handles mnuCostoClasificacion.Click
         FrmCos12.ShowDialog()
+        FrmCos12.Dispose()
     End Sub
 
     Private Sub mnuAcercaDe_Click(sender As Object, e As EventArgs) Handles mnuAcercaDe.Click

@@ -19,9 +19,10 @@ Public Module Ayuda
     ''' </summary>
     Public Function Responder(respuesta As DialogResult, accion As Action) As List(Of String)
         Dim textos As New List(Of String)
+        Dim abiertas As List(Of Form) = Application.OpenForms.Cast(Of Form).ToList()
         Dim reloj As New Timer With {.Interval = 200}
         AddHandler reloj.Tick, Sub()
-                                   For Each forma As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                   For Each forma As Form In Application.OpenForms.Cast(Of Form).Except(abiertas).ToList()
                                        If forma.Modal AndAlso forma.Visible Then
                                            textos.Add(String.Join(" ", TextosDe(forma)))
                                            Dim boton = BotonesDe(forma).FirstOrDefault(Function(b) b.DialogResult = respuesta OrElse b.Text.Replace("&", "") = respuesta.ToString())

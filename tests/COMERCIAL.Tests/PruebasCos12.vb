@@ -24,7 +24,7 @@ Public Class PruebasCos12
         mantto.operacion("INSERT INTO admClasificacionesValores (CIDVALORCLASIFICACION, CCODIGOVALORCLASIFICACION, CVALORCLASIFICACION) VALUES (901, 'MP', 'MATERIAS'), (902, 'PQ', 'PAQUETES')")
         mantto.operacion("INSERT INTO admProductos (CIDPRODUCTO, CCODIGOPRODUCTO, CNOMBREPRODUCTO, CTIPOPRODUCTO, CSTATUSPRODUCTO, CIDVALORCLASIFICACION1) VALUES " &
                          "(9101, 'C9101', 'Resina', 1, 1, 901), (9102, 'C9102', 'Tapa', 1, 1, 901), (9201, 'P9201', 'Paquete 1', 1, 1, 902), (9202, 'P9202', 'Paquete 2', 1, 1, 902), " &
-                         "(9203, 'P9203', 'Paquete 3', 1, 1, 902), (9204, 'P9204', 'Paquete 4', 1, 1, 902), (9301, 'S9301', 'Luz', 3, 1, 0)")
+                         "(9203, 'P9203', 'Paquete 3', 1, 1, 902), (9204, 'P9204', 'Paquete 4', 1, 1, 902), (9300, 'S9300', 'Gas', 3, 1, 0), (9301, 'S9301', 'Luz', 3, 1, 0)")
     End Sub
 
     Private Sub Costo(idproducto As Integer, idvalor As Integer, anio As Integer, mes As Integer, costo As Double)
@@ -63,6 +63,30 @@ Public Class PruebasCos12
         forma.cmbMes.SelectedIndex = 2
         Return forma
     End Function
+
+    ''' <summary>
+    ''' Abre la forma como el menú Costos (ShowDialog de su instancia por omisión), la maneja con accion
+    ''' en cuanto se ve y la cierra; una falla de accion se lanza otra vez aquí.
+    ''' </summary>
+    Private Shared Sub DesdeElMenu(principal As FrmPrincipal, accion As Action(Of FrmCos12))
+        Dim falla As Exception = Nothing
+        Dim alVerse As EventHandler = Nothing
+        alVerse = Sub()
+                      Dim forma As FrmCos12 = Application.OpenForms.OfType(Of FrmCos12).FirstOrDefault()
+                      If forma Is Nothing OrElse Not forma.Visible Then Exit Sub
+                      RemoveHandler Application.Idle, alVerse
+                      Try
+                          accion(forma)
+                      Catch ex As Exception
+                          falla = ex
+                      End Try
+                      forma.Close()
+                  End Sub
+        AddHandler Application.Idle, alVerse
+        principal.mnuCostoClasificacion.PerformClick()
+        RemoveHandler Application.Idle, alVerse
+        If falla IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(falla).Throw()
+    End Sub
 
     Private Function CostoDe(idproducto As Integer, mes As Integer, Optional anio As Integer = 2025) As Double
         Return CDbl(consulta.DevuelveValor("costoper" & mes, "tblcostoclasif", "WHERE idproducto=" & idproducto & " AND anioperiod=" & anio, "D"))
@@ -109,7 +133,8 @@ Public Class PruebasCos12
 
     ''' <summary>
     ''' Prorrateo de 1000 del servicio Luz sobre cuatro paquetes de marzo: 10, 10 y 10 producidos con
-    ''' factor 1 y 20 con factor 2 (resultados 10, 10, 10 y 40 de 70).
+    ''' factor 1 y 20 con factor 2 (resultados 10, 10, 10 y 40 de 70). Gas, con importe 600, tiene factor
+    ''' donde la prueba lo pone.
     ''' </summary>
     Private Sub DatosDelProrrateo()
         Clasificaciones()
@@ -121,11 +146,13 @@ Public Class PruebasCos12
         Next
     End Sub
 
-    Private Function Prorratear(forma As FrmCos12, importe As String, fve As String, mes As Integer) As List(Of String)
+    Private Function Prorratear(forma As FrmCos12, fve As String, mes As Integer) As List(Of String)
         Assert.Empty(Responder(DialogResult.OK, Sub() forma.tsbGenerar.PerformClick()))
-        forma.dgvServicios.Item("importe", 0).Value = importe
-        If fve IsNot Nothing Then forma.dgvServicios.Item("fve", 0).Value = fve
-        forma.dgvServicios.Item("cantidad", 0).Value = "1"
+        For k As Integer = 0 To forma.dgvServicios.RowCount - 1
+            forma.dgvServicios.Item("importe", k).Value = If(forma.dgvServicios.Item("servicio", k).Value = "Gas", "600", "1000")
+            If fve IsNot Nothing Then forma.dgvServicios.Item("fve", k).Value = fve
+            forma.dgvServicios.Item("cantidad", k).Value = "1"
+        Next
         forma.ToolStripButton4.PerformClick()
         forma.chkLisClasif.SetItemChecked(forma.chkLisClasif.Items.IndexOf("PAQUETES"), True)
         forma.cmbMes.SelectedIndex = mes - 1
@@ -133,23 +160,48 @@ Public Class PruebasCos12
     End Function
 
     Private Function Distribucion() As DataTable
-        Return consulta.DevuelveDTS("idprodu01, idservic, Ordenpro, fecha, cantidad, factor, resultad, composic, distribu", "tblDistribucion", "WHERE folio=0 ORDER BY idprodu01").Tables(0)
+        Return consulta.DevuelveDTS("idprodu01, idservic, Ordenpro, fecha, cantidad, factor, resultad, composic, distribu, costonue", "tblDistribucion", "WHERE folio=0 ORDER BY idservic, idprodu01").Tables(0)
     End Function
 
+    ''' <summary>
+    ''' Abierta dos veces desde el menú, la forma es nueva las dos: doce meses, y la captura de la segunda
+    ''' guarda el costo del mes elegido (noviembre).
+    ''' </summary>
     <Fact>
     Public Sub AbreDesdeElMenuConLosProductosDeCadaValorDeClasificacion()
         Clasificaciones()
+        Dim meses As New List(Of Integer)
         Using principal As New FrmPrincipal
             principal.Show()
-            Dim dialogos = Responder(DialogResult.OK, Sub() principal.mnuCostoClasificacion.PerformClick())
-            Assert.Single(dialogos)
-            Assert.StartsWith("Cálculo del costo mensual por clasificación", dialogos(0))
+            For vez As Integer = 1 To 2
+                DesdeElMenu(principal, Sub(forma)
+                                           Assert.StartsWith("Cálculo del costo mensual por clasificación", forma.Text)
+                                           Assert.Equal({"MATERIAS", "PAQUETES"}, forma.dgvValorClasif.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Valor").Value.ToString).OrderBy(Function(v) v))
+                                           Assert.Equal({">> MP", "Resina", "Tapa", ">> PQ", "Paquete 1", "Paquete 2", "Paquete 3", "Paquete 4"}, forma.dgvMp.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value.ToString))
+                                           meses.Add(forma.cmbMes.Items.Count)
+                                           forma.nudAnio.Value = 2025
+                                           forma.cmbMes.SelectedIndex = 10
+                                           If meses.Count = 2 Then forma.tsbAceptarSerieDev.PerformClick()
+                                       End Sub)
+            Next
         End Using
-        Dim forma As FrmCos12 = COMERCIAL.My.MyProject.Forms.FrmCos12
-        Assert.Equal({"MATERIAS", "PAQUETES"}, forma.dgvValorClasif.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells("Valor").Value.ToString).OrderBy(Function(v) v))
-        Assert.Equal({">> MP", "Resina", "Tapa", ">> PQ", "Paquete 1", "Paquete 2", "Paquete 3", "Paquete 4"}, forma.dgvMp.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(1).Value.ToString))
-        Assert.Equal(12, forma.cmbMes.Items.Count)
-        COMERCIAL.My.MyProject.Forms.FrmCos12 = Nothing
+        Assert.Equal({12, 12}, meses)
+        Assert.Equal("6", consulta.DevuelveValor("count(*)", "tblcostoclasif", "WHERE anioperiod=2025 AND costoper11 IS NOT NULL", "I"))
+    End Sub
+
+    <Fact>
+    Public Sub ElPanelDeCapturaSePintaConDegradado()
+        Clasificaciones()
+        Using principal As New FrmPrincipal
+            principal.Show()
+            DesdeElMenu(principal, Sub(forma)
+                                       Using imagen As New Bitmap(forma.pnlMP.Width, forma.pnlMP.Height)
+                                           forma.pnlMP.DrawToBitmap(imagen, New Rectangle(Point.Empty, imagen.Size))
+                                           Dim abajo As Color = imagen.GetPixel(imagen.Width \ 2, imagen.Height - 4)
+                                           Assert.True(abajo.B > abajo.R + 60, abajo.ToString)
+                                       End Using
+                                   End Sub)
+        End Using
     End Sub
 
     <Fact>
@@ -196,30 +248,45 @@ Public Class PruebasCos12
         End Using
     End Sub
 
+    ''' <summary>
+    ''' Gas sobre los paquetes 1 y 2 con factores 1 y 3 (resultados 10 y 30 de 40), antes que Luz.
+    ''' </summary>
     <Fact>
-    Public Sub ElProrrateoRepartePorFactorElImporteDelServicio()
+    Public Sub ElProrrateoRepartePorFactorElImporteDeCadaServicio()
         DatosDelProrrateo()
-        Dim dialogos As List(Of String) = Nothing
-        Using forma = Abrir(dialogos)
-            Assert.Equal({Aviso}, Prorratear(forma, "1000", "1", 3))
-            Dim dt As DataTable = Distribucion()
-            Assert.Equal({9201, 9202, 9203, 9204}, dt.AsEnumerable.Select(Function(r) CInt(r("idprodu01"))))
-            Assert.All(dt.AsEnumerable, Sub(r)
-                                            Assert.Equal(9301, CInt(r("idservic")))
-                                            Assert.Equal("PAQUETES", r("Ordenpro").ToString)
-                                            Assert.Equal(New Date(2025, 3, 31), CDate(r("fecha")).Date)
-                                            Assert.Equal(CDbl(r("composic")) * 1000, CDbl(r("distribu")), 2)
-                                        End Sub)
-            Assert.Equal({10.0, 10.0, 10.0, 40.0}, dt.AsEnumerable.Select(Function(r) CDbl(r("resultad"))))
-            For Each r As DataRow In dt.Rows
-                Assert.InRange(CDbl(r("composic")), CDbl(r("resultad")) / 70 - 0.011, CDbl(r("resultad")) / 70 + 0.011)
-            Next
-            Assert.Equal(1.0, dt.AsEnumerable.Sum(Function(r) CDbl(r("composic"))), 2)
-            Assert.Equal(1000.0, dt.AsEnumerable.Sum(Function(r) CDbl(r("distribu"))), 2)
+        mantto.operacion("INSERT INTO tblfactorServ (idfactor, idservicio, idprodu01, factor) VALUES (1, 9300, 9201, 1), (2, 9300, 9202, 3)")
+        Using principal As New FrmPrincipal
+            principal.Show()
+            DesdeElMenu(principal, Sub(forma)
+                                       forma.nudAnio.Value = 2025
+                                       Assert.Equal({Aviso}, Prorratear(forma, "1", 3))
+                                       Assert.InRange(forma.dgvServicios.Columns("importe").Width, 90, 400)
+                                       Dim dt As DataTable = Distribucion()
+                                       Assert.Equal({9201, 9202, 9201, 9202, 9203, 9204}, dt.AsEnumerable.Select(Function(r) CInt(r("idprodu01"))))
+                                       Assert.Equal({9300, 9300, 9301, 9301, 9301, 9301}, dt.AsEnumerable.Select(Function(r) CInt(r("idservic"))))
+                                       Assert.All(dt.AsEnumerable, Sub(r)
+                                                                       Assert.Equal("PAQUETES", r("Ordenpro").ToString)
+                                                                       Assert.Equal(New Date(2025, 3, 31), CDate(r("fecha")).Date)
+                                                                       Assert.Equal(CDbl(r("composic")) * If(CInt(r("idservic")) = 9300, 600, 1000), CDbl(r("distribu")), 2)
+                                                                       Assert.Equal(CDbl(r("distribu")) / CDbl(r("cantidad")), CDbl(r("costonue")), 2)
+                                                                   End Sub)
+                                       Assert.Equal({10.0, 30.0, 10.0, 10.0, 10.0, 40.0}, dt.AsEnumerable.Select(Function(r) CDbl(r("resultad"))))
+                                       Assert.Equal({150.0, 450.0}, dt.AsEnumerable.Take(2).Select(Function(r) CDbl(r("distribu"))))
+                                       For Each r As DataRow In dt.AsEnumerable.Skip(2)
+                                           Assert.InRange(CDbl(r("composic")), CDbl(r("resultad")) / 70 - 0.011, CDbl(r("resultad")) / 70 + 0.011)
+                                       Next
+                                       For Each servicio In dt.AsEnumerable.GroupBy(Function(r) CInt(r("idservic")))
+                                           Assert.Equal(1.0, servicio.Sum(Function(r) CDbl(r("composic"))), 2)
+                                           Assert.Equal(If(servicio.Key = 9300, 600.0, 1000.0), servicio.Sum(Function(r) CDbl(r("distribu"))), 2)
+                                       Next
 
-            ' Aceptar otra vez reemplaza la distribución del mes.
-            Assert.Equal({Aviso}, Prorratear(forma, "1000", "1", 3))
-            Assert.Equal(4, Distribucion().Rows.Count)
+                                       ' Ocultar la lista de clasificaciones deja los servicios para corregirlos;
+                                       ' Aceptar otra vez reemplaza la distribución del mes.
+                                       forma.ToolStripButton4.PerformClick()
+                                       Assert.True(forma.dgvServicios.Enabled)
+                                       Assert.Equal({Aviso}, Prorratear(forma, "1", 3))
+                                       Assert.Equal(6, Distribucion().Rows.Count)
+                                   End Sub)
         End Using
     End Sub
 
@@ -228,9 +295,9 @@ Public Class PruebasCos12
         DatosDelProrrateo()
         Dim dialogos As List(Of String) = Nothing
         Using forma = Abrir(dialogos)
-            Assert.Equal({Aviso}, Prorratear(forma, "1000", Nothing, 3))
+            Assert.Equal({Aviso}, Prorratear(forma, Nothing, 3))
             Assert.Equal(0, Distribucion().Rows.Count)
-            Assert.Equal({Aviso, Aviso}, Prorratear(forma, "1000", "1", 4))
+            Assert.Equal({Aviso, Aviso}, Prorratear(forma, "1", 4))
             Assert.Equal(0, Distribucion().Rows.Count)
         End Using
     End Sub
@@ -316,7 +383,7 @@ Public Class PruebasCos12
         DatosDelProrrateo()
         Dim dialogos As List(Of String) = Nothing
         Using forma = Abrir(dialogos)
-            Prorratear(forma, "1000", "1", 3)
+            Prorratear(forma, "1", 3)
             Assert.False(forma.dgvProrrateo.Visible)
             forma.ToolStripButton5.PerformClick()
             Assert.True(forma.dgvProrrateo.Visible)
