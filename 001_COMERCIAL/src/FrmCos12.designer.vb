@@ -952,6 +952,7 @@ Partial Class FrmCos12
         '
         'CImporte
         '
+        Me.CImporte.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
         DataGridViewCellStyle68.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         Me.CImporte.DefaultCellStyle = DataGridViewCellStyle68
         Me.CImporte.HeaderText = "Importe"
