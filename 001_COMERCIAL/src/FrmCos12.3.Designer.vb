@@ -47,6 +47,7 @@ Partial Class FrmCos12
     Friend WithEvents rdbInventario As System.Windows.Forms.RadioButton
     Friend WithEvents rdbKardex As RadioButton
     Friend WithEvents cServicio As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cServicio1 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cClaveServicio As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cSumas As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cSumaf As System.Windows.Forms.DataGridViewTextBoxColumn
@@ -54,6 +55,8 @@ Partial Class FrmCos12
     Friend WithEvents cSumasS As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cFVE As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cCostoUn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cCodigoProducto As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents cCodigoServicio As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cKgs As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cFveServ As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents cCantidad As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -104,7 +104,8 @@ Partial Public Class FrmCos12
                             ' 100 give unit 12 and subcosto 0.12.
                             subcosto = unit / po
                             If vservicio <> dtosfact(ii)(6) Then
-                                ' A blank row closes the previous service's block.
+                                ' A blank row closes the previous service's block and names the next one (Servicio1); the
+                                ' header keeps the service's code for guardar.
                                 If vservicio <> 0 Then dgvProrrateo.Rows.Add("", "")
                                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
                                     dgvProrrateo.Rows.Add(iCLSdevuelveDts.DevuelveValor("CCODIGOP01", "mgw10005", "where CIDPRODU01=" & dtosfact(ii)(6), "S").Trim(), iCLSdevuelveDts.DevuelveValor("CNOMBREP01", "mgw10005", "where CIDPRODU01=" & dtosfact(ii)(6), "S").Trim())
@@ -114,9 +115,12 @@ Partial Public Class FrmCos12
                                 vservicio = dtosfact(ii)(6)
                                 dgvProrrateo.Rows.Item(dgvProrrateo.RowCount - 1).DefaultCellStyle.BackColor = Color.Yellow
                                 dgvProrrateo.Item("Servicio", dgvProrrateo.RowCount - 1).Value = dgvProrrateo.Item(1, dgvProrrateo.RowCount - 1).Value
+                                dgvProrrateo.Item(19, dgvProrrateo.RowCount - 1).Value = dgvProrrateo.Item(0, dgvProrrateo.RowCount - 1).Value
+                                If dgvProrrateo.RowCount > 1 Then dgvProrrateo.Item("Servicio1", dgvProrrateo.RowCount - 2).Value = dgvProrrateo.Item(1, dgvProrrateo.RowCount - 1).Value
                             End If
-                            ' The row also carries its service: the name from the row above and the id.
+                            ' The row also carries its service (the name from the row above and the id) and, for guardar, its code.
                             dgvProrrateo.Rows.Add(dtosfact(ii)(0).ToString.Trim, dtosfact(ii)(1).ToString.Trim, dtosfact(ii)(2).ToString.Trim, FormatNumber(subcosto, OdbConnection.iDecimalesUnidades, TriState.False, TriState.UseDefault), FormatNumber(po, OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.False, TriState.True), FormatNumber(unit, OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.True, TriState.True), FormatNumber(dtosfact(ii)(5).ToString.Trim, OdbConnection.iDecimalesUnidades, TriState.False, TriState.UseDefault, TriState.UseDefault), FormatNumber(po * dtosfact(ii)(5).ToString.Trim, OdbConnection.iDecimalesUnidades, TriState.True, TriState.True, TriState.False), Nothing, Nothing, dgvProrrateo.Item("Servicio", dgvProrrateo.RowCount - 1).Value, dtosfact(ii)(6))
+                            dgvProrrateo.Item(18, dgvProrrateo.RowCount - 1).Value = dtosfact(ii)(1).ToString.Trim
                         End If
                     Next
                     ' An empty grid means no cost data was found for the month.
@@ -180,8 +184,8 @@ Partial Public Class FrmCos12
                                         dgvProrrateo.Item("FVE", i).Value = FormatNumber(sumasS, OdbConnection.iDecimalesUnidades, TriState.False, TriState.False, TriState.False)
                                     End If
                                     For k As Integer = 0 To dgvServicios.RowCount - 1
-                                        If i + 1 < dgvProrrateo.RowCount Then
-                                            If dgvProrrateo.Item("Servicio", i + 1).Value.ToString.Trim = dgvServicios.Item("servicio", k).Value.ToString.Trim Then
+                                        If dgvProrrateo.Item("Servicio1", i).Value IsNot Nothing Then
+                                            If dgvProrrateo.Item("Servicio1", i).Value.ToString.Trim = dgvServicios.Item("servicio", k).Value.ToString.Trim Then
                                                 sumasS = dgvServicios.Item("importe", k).Value
                                                 Exit For
                                             End If

@@ -38,15 +38,15 @@ Partial Public Class FrmCos12
                 ' then carries over to the service rows below them until the next such row.
                 If dgvProrrateo.Item("Clave Servicio", x).Value Is Nothing Then
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        sProducto = iCLSdevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "where ccodigop01='" & LimpiaTexto(dgvProrrateo.Item(0, x).Value) & "'", "I").Trim
+                        sProducto = iCLSdevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "where ccodigop01='" & LimpiaTexto(dgvProrrateo.Item(19, x).Value) & "'", "I").Trim
                     Else
-                        sProducto = iCLSdevuelveDts.DevuelveValor("cidproducto", "admproductos", "where ccodigoproducto='" & LimpiaTexto(dgvProrrateo.Item(0, x).Value) & "'", "I").Trim
+                        sProducto = iCLSdevuelveDts.DevuelveValor("cidproducto", "admproductos", "where ccodigoproducto='" & LimpiaTexto(dgvProrrateo.Item(19, x).Value) & "'", "I").Trim
                     End If
                 Else
                     If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                        sQuery = iCLSdevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "where ccodigop01='" & LimpiaTexto(dgvProrrateo.Item(1, x).Value) & "'", "S").Trim
+                        sQuery = iCLSdevuelveDts.DevuelveValor("cidprodu01", "mgw10005", "where ccodigop01='" & LimpiaTexto(dgvProrrateo.Item(18, x).Value) & "'", "S").Trim
                     Else
-                        sQuery = iCLSdevuelveDts.DevuelveValor("cidproducto", "admproductos", "where ccodigoproducto='" & LimpiaTexto(dgvProrrateo.Item(1, x).Value) & "'", "S").Trim
+                        sQuery = iCLSdevuelveDts.DevuelveValor("cidproducto", "admproductos", "where ccodigoproducto='" & LimpiaTexto(dgvProrrateo.Item(18, x).Value) & "'", "S").Trim
                     End If
 
                     ' New unit cost is Kgs / Cantidad + Costo Un. For example, 50 / 10 + 3 = 8.

@@ -104,6 +104,7 @@ Partial Class FrmCos12
         Me.idDocumento = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.cFolio = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.cServicio = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cServicio1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.cClaveServicio = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.cSumas = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.cSumaf = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -111,6 +112,8 @@ Partial Class FrmCos12
         Me.cSumasS = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.cFVE = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.cCostoUn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cCodigoProducto = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.cCodigoServicio = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.cKgs = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.dgvServicios = New System.Windows.Forms.DataGridView()
         Me.DataGridViewTextBoxColumn31 = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -713,7 +716,7 @@ Partial Class FrmCos12
         DataGridViewCellStyle35.WrapMode = System.Windows.Forms.DataGridViewTriState.[True]
         Me.dgvProrrateo.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle35
         Me.dgvProrrateo.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgvProrrateo.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.cMP01, Me.cMP02, Me.cMP03, Me.cCostoTotal, Me.cMP04, Me.cMP05, Me.cMP06, Me.cIdMovi, Me.idDocumento, Me.cFolio, Me.cServicio, Me.cClaveServicio, Me.cSumas, Me.cSumaf, Me.cSumaFact, Me.cSumasS, Me.cFVE, Me.cCostoUn, Me.cKgs})
+        Me.dgvProrrateo.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.cMP01, Me.cMP02, Me.cMP03, Me.cCostoTotal, Me.cMP04, Me.cMP05, Me.cMP06, Me.cIdMovi, Me.idDocumento, Me.cFolio, Me.cServicio, Me.cClaveServicio, Me.cServicio1, Me.cSumas, Me.cSumaf, Me.cSumaFact, Me.cSumasS, Me.cFVE, Me.cCodigoProducto, Me.cCodigoServicio, Me.cCostoUn, Me.cKgs})
         DataGridViewCellStyle37.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle37.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle37.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -828,6 +831,11 @@ Partial Class FrmCos12
         Me.cServicio.HeaderText = "Servicio"
         Me.cServicio.Name = "Servicio"
         '
+        'cServicio1
+        '
+        Me.cServicio1.HeaderText = "Servicio siguiente"
+        Me.cServicio1.Name = "Servicio1"
+        '
         'cClaveServicio
         '
         Me.cClaveServicio.HeaderText = "Clave Servicio"
@@ -862,6 +870,16 @@ Partial Class FrmCos12
         '
         Me.cCostoUn.HeaderText = "Costo Un. del servicio"
         Me.cCostoUn.Name = "Costo Un."
+        '
+        'cCodigoProducto
+        '
+        Me.cCodigoProducto.HeaderText = "Código producto"
+        Me.cCodigoProducto.Name = "cCodigoProducto"
+        '
+        'cCodigoServicio
+        '
+        Me.cCodigoServicio.HeaderText = "Código servicio"
+        Me.cCodigoServicio.Name = "cCodigoServicio"
         '
         'cKgs
         '
