@@ -27,12 +27,13 @@ Public Class CLSdevuelveDts
     End Function
 
     ''' <summary>
-    ''' El primer valor como texto: "" sin renglones y "NULL" para un nulo; con tipo "I" o "D" un
-    ''' nulo o la falta de renglones dan "0".
+    ''' El primer valor como texto: "" sin renglones y "NULL" para un nulo; con tipo "I" un nulo o la
+    ''' falta de renglones dan "0", con tipo "D" (fecha o número) Nothing, que da la fecha vacía o 0.
     ''' </summary>
-    Public Function DevuelveValor(campo As String, tabla As String, condicion As String, tipo As String) As String
+    Public Function DevuelveValor(campo As String, tabla As String, condicion As String, tipo As String) As Object
         Dim dt As DataTable = DevuelveDTS(campo, tabla, condicion).Tables(0)
-        Dim numerico As Boolean = tipo = "I" OrElse tipo = "D"
+        Dim numerico As Boolean = tipo = "I"
+        If tipo = "D" AndAlso (dt.Rows.Count = 0 OrElse IsDBNull(dt.Rows(0)(0))) Then Return Nothing
         If dt.Rows.Count = 0 Then
             Return If(numerico, "0", "")
         End If

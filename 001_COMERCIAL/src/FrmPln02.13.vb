@@ -442,7 +442,7 @@ Partial Public Class FrmPln02
                                 End If
                             Else
                                 If CDbl(TxtTotal.Text) <> CDbl(txtCantidadP.Text) Then
-                                    IClsManttoTablas.operacion("UPDATE Planea_produccion SET TotalProd=cantidad_u*" & txtCantidadP.Text & ",FINICIAL='" & FechaIni.ToString("yyyy/MM/dd") & "',TINICIAL=" & TurnoIni & ",FFINAL='" & FechaFin.ToString("yyyy/MM/dd") & "',TFINAL=" & TurnoFin & " WHERE Orden=" & Mid(Lote, 1, Len(Lote) - 3) & " and Folio='" & Strings.Right(Lote, 3) & "' and padre='" & sCodigo & "' and SECCION >= 3")
+                                    IClsManttoTablas.operacion("UPDATE Planea_produccion SET TotalProd=cantidad_u*" & CDbl(txtCantidadP.Text) & ",FINICIAL='" & FechaIni.ToString("yyyy/MM/dd") & "',TINICIAL=" & TurnoIni & ",FFINAL='" & FechaFin.ToString("yyyy/MM/dd") & "',TFINAL=" & TurnoFin & " WHERE Orden=" & Mid(Lote, 1, Len(Lote) - 3) & " and Folio='" & Strings.Right(Lote, 3) & "' and padre='" & sCodigo & "' and SECCION >= 3")
                                 Else
                                     IClsManttoTablas.operacion("UPDATE Planea_produccion SET TotalProd=CANTIDAD*" & bTotalproductices & ",FINICIAL='" & FechaIni.ToString("yyyy/MM/dd") & "',TINICIAL=" & TurnoIni & ",FFINAL='" & FechaFin.ToString("yyyy/MM/dd") & "',TFINAL=" & TurnoFin & " WHERE Orden=" & Mid(Lote, 1, Len(Lote) - 3) & " and Folio='" & Strings.Right(Lote, 3) & "' and padre='" & sCodigo & "' and SECCION >= 3")
                                 End If

@@ -136,9 +136,9 @@ Partial Class FrmPln02
         Me.txtTurnoF = New System.Windows.Forms.TextBox()
         Me.Panel18 = New System.Windows.Forms.Panel()
         Me.Panel21 = New System.Windows.Forms.Panel()
-        Me.dtpFechaF = New System.Windows.Forms.DateTimePicker()
-        Me.TxtTotal = New System.Windows.Forms.TextBox()
         Me.dtpFechaI = New System.Windows.Forms.DateTimePicker()
+        Me.TxtTotal = New System.Windows.Forms.TextBox()
+        Me.dtpFechaF = New System.Windows.Forms.DateTimePicker()
         Me.lblTurnoF = New System.Windows.Forms.Label()
         Me.Panel20 = New System.Windows.Forms.Panel()
         Me.lblTurnoI = New System.Windows.Forms.Label()
@@ -389,7 +389,7 @@ Partial Class FrmPln02
         Me.Mensaje.Location = New System.Drawing.Point(3, 3)
         Me.Mensaje.Size = New System.Drawing.Size(22, 22)
         Me.Mensaje.Name = "Mensaje"
-        Me.Mensajes.Location = New System.Drawing.Point(3, 28)
+        Me.Mensajes.Location = New System.Drawing.Point(28, 3)
         Me.Mensajes.Size = New System.Drawing.Size(700, 22)
         Me.Mensajes.Name = "Mensajes"
         Me.Mensajes.Text = "Mensajes"
@@ -437,6 +437,7 @@ Partial Class FrmPln02
         Me.TstEVirtual.Name = "TstEVirtual"
         Me.TstEVirtual.Text = "TstEVirtual"
         Me.tabOP.Name = "tabOP"
+        Me.tabOP.Size = New System.Drawing.Size(1243, 652)
         Me.rbtBuscar.Location = New System.Drawing.Point(120, 28)
         Me.rbtBuscar.Size = New System.Drawing.Size(114, 22)
         Me.rbtBuscar.Name = "rbtBuscar"
@@ -856,8 +857,8 @@ Partial Class FrmPln02
         Me.txtTiempoME.Location = New System.Drawing.Point(354, 31)
         Me.txtTiempoME.Size = New System.Drawing.Size(114, 22)
         Me.txtTiempoME.Name = "txtTiempoME"
-        Me.lblTituloTME.Location = New System.Drawing.Point(120, 31)
-        Me.lblTituloTME.Size = New System.Drawing.Size(114, 22)
+        Me.lblTituloTME.Location = New System.Drawing.Point(3, 31)
+        Me.lblTituloTME.Size = New System.Drawing.Size(231, 22)
         Me.lblTituloTME.Name = "lblTituloTME"
         Me.lblTituloTME.Text = "TituloTME"
         Me.Panel11.Location = New System.Drawing.Point(120, 259)
@@ -868,7 +869,7 @@ Partial Class FrmPln02
         Me.Label18.Name = "Label18"
         Me.Label18.Text = "Label18"
         Me.dgvTiemposMuertos.Location = New System.Drawing.Point(3, 81)
-        Me.dgvTiemposMuertos.Size = New System.Drawing.Size(470, 150)
+        Me.dgvTiemposMuertos.Size = New System.Drawing.Size(470, 120)
         Me.dgvTiemposMuertos.Name = "dgvTiemposMuertos"
         Me.tstNuevo.Name = "tstNuevo"
         Me.tstNuevo.Text = "tstNuevo"
@@ -909,7 +910,7 @@ Partial Class FrmPln02
         Me.Label22.Name = "Label22"
         Me.Label22.Text = "Label22"
         Me.grdPartidas.Location = New System.Drawing.Point(3, 453)
-        Me.grdPartidas.Size = New System.Drawing.Size(1200, 330)
+        Me.grdPartidas.Size = New System.Drawing.Size(1237, 196)
         Me.grdPartidas.Name = "grdPartidas"
         Me.dtpTiempoME.Location = New System.Drawing.Point(120, 56)
         Me.dtpTiempoME.Size = New System.Drawing.Size(114, 22)
@@ -1051,6 +1052,11 @@ Partial Class FrmPln02
         Me.dgvRpt.Visible = False
         Me.pnlTiemposMuertos.Size = New System.Drawing.Size(490, 320)
         Me.dgvTiemposMuertos.Location = New System.Drawing.Point(6, 110)
+        Me.dtpFechaI.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        Me.dtpFechaF.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        Me.dtpFechI2.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        Me.dtpFechF2.Format = System.Windows.Forms.DateTimePickerFormat.Short
+        Me.dtpTiempoME.Format = System.Windows.Forms.DateTimePickerFormat.Short
         Me.grdPartidas.Anchor = CType(System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right, System.Windows.Forms.AnchorStyles)
         Me.grdPartidas.AllowUserToAddRows = False
         Me.grdPartidas.AllowUserToDeleteRows = False

@@ -69,8 +69,9 @@ Public Class PruebasPln02Acciones
     End Function
 
     Private Sub Planea(forma As FrmPln02, fecha As Date, turno As Integer, Optional clave As String = CLAVE)
-        forma.dtpFechaI.Value = fecha
-        forma.dtpFechaF.Value = fecha
+        ' Como el usuario, que escoge el día: cada selector conserva su hora.
+        forma.dtpFechaI.Value = fecha + forma.dtpFechaI.Value.TimeOfDay
+        forma.dtpFechaF.Value = fecha + forma.dtpFechaF.Value.TimeOfDay
         forma.txtTurnoI.Text = turno.ToString
         Disparar(forma.txtTurnoI, "OnLostFocus", EventArgs.Empty)
         forma.mskAcceso.Text = clave
@@ -79,23 +80,26 @@ Public Class PruebasPln02Acciones
     End Sub
 
     <Fact>
-    Public Sub PlanearUnaPartidaGuardaSuPlanYLasBitacoras()
+    Public Sub PlanearParteDeUnaPartidaGuardaSuPlanYLasBitacoras()
+        Sql("UPDATE planea_produccion SET cantidad=2400 WHERE orden=@p0 AND codigo='CMP-1'", ORDEN_ASIGNAR)
         Dim mensaje As String = Nothing
         Dim dialogos = ConPartida(ORDEN_ASIGNAR, "CMP-1", DialogResult.Yes, Sub(forma)
+                                                                                 forma.txtCantidadP.Text = "1200"
+                                                                                 Disparar(forma.txtCantidadP, "OnLostFocus", EventArgs.Empty)
                                                                                  Planea(forma, lunes, 1)
                                                                                  mensaje = forma.Mensajes.Text
                                                                              End Sub)
         Assert.Empty(dialogos)
         Dim r As DataRow = Renglon(ORDEN_ASIGNAR, "CMP-1")
-        ' 1000 piezas a 240 por hora: 4.10 horas, un turno de 8 horas (tres turnos diarios).
+        ' 1,200 de las 2,400 piezas a 240 por hora: 5 horas, un turno de 8 horas (tres turnos diarios).
         Assert.Equal(lunes, CDate(r("finicial")).Date)
         Assert.Equal(1, CInt(r("tinicial")))
         Assert.Equal(lunes, CDate(r("ffinal")).Date)
         Assert.Equal(1, CInt(r("tfinal")))
         Assert.Equal("INY-01", r("maquina").ToString.Trim)
         Assert.Equal("M-07", r("molde").ToString.Trim)
-        Assert.Equal(1000D, CDec(r("producir")))
-        Assert.Equal(4.1D, CDec(r("durhoras")))
+        Assert.Equal(1200D, CDec(r("producir")))
+        Assert.Equal(5D, CDec(r("durhoras")))
         Assert.Equal(3, CInt(r("turnos")))
         Dim log = Lee("SELECT * FROM log_reprograma")
         Assert.Equal(1, log.Rows.Count)
@@ -279,6 +283,7 @@ Public Class PruebasPln02Acciones
                                                                   forma.txtTiempoME.Text = "2.5"
                                                                   forma.tstGuardar.PerformClick()
                                                                   total = forma.txtTotalTME.Text
+                                                                  Assert.True(EnVista(forma.txtTotalTME))
                                                                   forma.tstSalirTM.PerformClick()
                                                                   Application.DoEvents()
                                                               End Sub)
