@@ -175,7 +175,6 @@ Public Class FrmGen23
     End Sub
 
     Private Sub tstSalir1_Click(sender As Object, e As EventArgs) Handles tstSalir1.Click
-        Me.Dispose()
         Me.Close()
     End Sub
 End Class
