@@ -9,11 +9,9 @@ Public Class ClsFuncionesAdminPAQ
         Dim margenU As Double = ICLSdevuelveDts.DevuelveValor(" cmargenu01 ", " mgw10005 ", "WHERE  cidprodu01=" & idprod, "S")
         Dim costo As Double = ICLSdevuelveDts.DevuelveValor(" ccostoes01 ", " mgw10005 ", " WHERE  cidprodu01=" & idprod, "S")
 
-        ' A zero margin returns the cost: cost 250 gives (0/100+1)*250 = 250.
-        If margenU = 0 Then
-            margenU = ((margenU / 100) + 1)
-            margenU = margenU * costo
-        End If
+        ' The cost raised by the margin: cost 250 gives (20/100+1)*250 = 300 with margin 20, and 250 with margin 0.
+        margenU = ((margenU / 100) + 1)
+        margenU = margenU * costo
 
         Return margenU
     End Function

@@ -36,4 +36,18 @@ Public Class PruebasDatos
         Assert.Throws(Of SqlException)(Sub() Call New CLSdevuelveDts().DevuelveDTS("x", "tblconceptostk", "WHERE"))
     End Sub
 
+    ''' <summary>
+    ''' CalculaCosto reads the host ERP's product table mgw10005 with no SQL branch; on the SQL connection it
+    ''' reads a table of that name, made here.
+    ''' </summary>
+    <Fact>
+    Public Sub CalculaCostoSubeElCostoPorElMargen()
+        Dim mantto As New ClsManttoTablas
+        mantto.operacion("DROP TABLE IF EXISTS mgw10005")
+        mantto.operacion("CREATE TABLE mgw10005 (cidprodu01 INT, cmargenu01 DECIMAL(18,4), ccostoes01 DECIMAL(18,4))")
+        mantto.operacion("INSERT INTO mgw10005 (cidprodu01, cmargenu01, ccostoes01) VALUES (1, 20, 100), (2, 0, 250)")
+        Assert.Equal(120.0, New ClsFuncionesAdminPAQ().CalculaCosto(1), 6)
+        Assert.Equal(250.0, New ClsFuncionesAdminPAQ().CalculaCosto(2), 6)
+    End Sub
+
 End Class
