@@ -356,7 +356,7 @@ Public Class Frmvts09
                     Dim sepCaract() As String = OdbConnection.lstCaracteristicas(I).Split(",")
 
                     If sepCaract(0) = OdbConnection.GCampo1 Then
-                        If DgvValores.RowCount = 0 Then
+                        If DgvValores.RowCount = 0 Or banderaG = 1 Then
                             DgvValores.Rows.Add()
                         End If
                         ' Headers from column 1 up to the one before the total are searched. A
@@ -373,6 +373,7 @@ Public Class Frmvts09
                         Next
 
                         If banderaG = 1 Then
+                            DgvValores.Item(0, iFila).Value = sepCaract(1)
                             ' The entry may carry one to three characteristic values after the
                             ' product. Any other length keeps the ids from the previous matching
                             ' entry, because these variables are declared outside the loop.
@@ -405,11 +406,11 @@ Public Class Frmvts09
 
                 Dim filaGrid As Byte = 0
                 DgvValores.Rows.Add()
-                If banderaG <> 2 Then
+                If banderaG <> 1 And banderaG <> 2 Then
                     ' Accept processes only rows whose first cell is not empty, so this label
                     ' makes row 0 count.
                     DgvValores.Item(0, 0).Value = "Producto"
-                    DgvValores.Columns(1).ReadOnly = True
+                    DgvValores.Columns(0).ReadOnly = True
                 End If
 
             End If
@@ -642,8 +643,8 @@ Public Class Frmvts09
                                 Else
                                     If DgvValores.Item(DgvValores.Columns.Count - 1, I).Value <> "" And DgvValores.Item(DgvValores.Columns.Count - 1, I).Value <> 0 And DgvValores.Item(DgvValores.Columns.Count - 1, I).Value <> Nothing Then
                                         cadena &= DgvValores.Item(J, I).Value & ","
-                                        cadena = sCodProd & "," & cadena & DgvValores.Item(DgvValores.Columns.Count - 3, I).Value
-                                        total += CDbl(DgvValores.Item(DgvValores.Columns.Count - 4, I).Value)
+                                        cadena = sCodProd & "," & cadena & DgvValores.Item(DgvValores.Columns.Count - 1, I).Value
+                                        total += CDbl(DgvValores.Item(DgvValores.Columns.Count - 1, I).Value)
                                         Exit For
                                     Else
                                         cadena &= DgvValores.Item(J, I).Value & ","
@@ -662,9 +663,8 @@ Public Class Frmvts09
                                             cadena = cadena.Substring(0, cadena.Length - 1)
                                             If buscaCaracteristica(cadena) = False Then
 
-                                                ' The removal runs here only when lblElimina is
-                                                ' hidden. The matching step after the loop runs only
-                                                ' when it is visible.
+                                                ' The removal runs only when lblElimina is hidden,
+                                                ' here and in the matching step after the loop.
                                                 If lblElimina.Visible = False Then
                                                     Dim dato As String = cadena.Substring(0, cadena.LastIndexOf(","))
                                                     ' Entries are compared on everything before their
@@ -691,7 +691,7 @@ Public Class Frmvts09
                         If cadena <> "" Then
                             If buscaCaracteristica(cadena) = False Then
 
-                                If lblElimina.Visible = True Then
+                                If lblElimina.Visible = False Then
                                     Dim dato As String = cadena.Substring(0, cadena.LastIndexOf(","))
                                     OdbConnection.lstCaracteristicas.RemoveAll(Function(lstProd As String) lstProd.Substring(0, lstProd.LastIndexOf(",")) = cadena.Substring(0, cadena.LastIndexOf(",")))
                                 End If
