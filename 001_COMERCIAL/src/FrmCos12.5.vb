@@ -104,8 +104,8 @@ Partial Public Class FrmCos12
                             ' 100 give unit 12 and subcosto 0.12.
                             subcosto = unit / po
                             If vservicio <> dtosfact(ii)(6) Then
-                                ' A blank row closes the previous service's block and names the next one (Servicio1); the
-                                ' header keeps the service's code for guardar.
+                                ' A blank row closes the previous service's block and names the
+                                ' next one (Servicio1); the header keeps the service's code for guardar.
                                 If vservicio <> 0 Then dgvProrrateo.Rows.Add("", "")
                                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
                                     dgvProrrateo.Rows.Add(iCLSdevuelveDts.DevuelveValor("CCODIGOP01", "mgw10005", "where CIDPRODU01=" & dtosfact(ii)(6), "S").Trim(), iCLSdevuelveDts.DevuelveValor("CNOMBREP01", "mgw10005", "where CIDPRODU01=" & dtosfact(ii)(6), "S").Trim())
@@ -118,7 +118,8 @@ Partial Public Class FrmCos12
                                 dgvProrrateo.Item(19, dgvProrrateo.RowCount - 1).Value = dgvProrrateo.Item(0, dgvProrrateo.RowCount - 1).Value
                                 If dgvProrrateo.RowCount > 1 Then dgvProrrateo.Item("Servicio1", dgvProrrateo.RowCount - 2).Value = dgvProrrateo.Item(1, dgvProrrateo.RowCount - 1).Value
                             End If
-                            ' The row also carries its service (the name from the row above and the id) and, for guardar, its code.
+                            ' The row also carries its service (the name from the row above and
+                            ' the id) and, for guardar, its code.
                             dgvProrrateo.Rows.Add(dtosfact(ii)(0).ToString.Trim, dtosfact(ii)(1).ToString.Trim, dtosfact(ii)(2).ToString.Trim, FormatNumber(subcosto, OdbConnection.iDecimalesUnidades, TriState.False, TriState.UseDefault), FormatNumber(po, OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.False, TriState.True), FormatNumber(unit, OdbConnection.iDecimalesUnidades, TriState.UseDefault, TriState.True, TriState.True), FormatNumber(dtosfact(ii)(5).ToString.Trim, OdbConnection.iDecimalesUnidades, TriState.False, TriState.UseDefault, TriState.UseDefault), FormatNumber(po * dtosfact(ii)(5).ToString.Trim, OdbConnection.iDecimalesUnidades, TriState.True, TriState.True, TriState.False), Nothing, Nothing, dgvProrrateo.Item("Servicio", dgvProrrateo.RowCount - 1).Value, dtosfact(ii)(6))
                             dgvProrrateo.Item(18, dgvProrrateo.RowCount - 1).Value = dtosfact(ii)(1).ToString.Trim
                         End If
