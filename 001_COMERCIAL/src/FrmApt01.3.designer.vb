@@ -151,7 +151,7 @@ Partial Class FrmApt01
         Me.ToolStrip2.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton3})
         Me.ToolStrip2.Location = New System.Drawing.Point(730, -5)
         Me.ToolStrip2.Name = "ToolStrip2"
-        Me.ToolStrip2.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
+        Me.ToolStrip2.RenderMode = System.Windows.Forms.ToolStripRenderMode.Professional
         Me.ToolStrip2.Size = New System.Drawing.Size(88, 55)
         Me.ToolStrip2.TabIndex = 16
         Me.ToolStrip2.Text = "ToolStrip2"
@@ -241,7 +241,7 @@ Partial Class FrmApt01
         Me.ToolStrip3.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsbAceptarCalidad})
         Me.ToolStrip3.Location = New System.Drawing.Point(0, 7)
         Me.ToolStrip3.Name = "ToolStrip3"
-        Me.ToolStrip3.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
+        Me.ToolStrip3.RenderMode = System.Windows.Forms.ToolStripRenderMode.Professional
         Me.ToolStrip3.Size = New System.Drawing.Size(83, 45)
         Me.ToolStrip3.TabIndex = 16
         Me.ToolStrip3.Text = "ToolStrip3"
@@ -384,7 +384,7 @@ Partial Class FrmApt01
         Me.ToolStrip4.ImageScalingSize = New System.Drawing.Size(32, 32)
         Me.ToolStrip4.Location = New System.Drawing.Point(0, -1)
         Me.ToolStrip4.Name = "ToolStrip4"
-        Me.ToolStrip4.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
+        Me.ToolStrip4.RenderMode = System.Windows.Forms.ToolStripRenderMode.Professional
         Me.ToolStrip4.Size = New System.Drawing.Size(917, 22)
         Me.ToolStrip4.TabIndex = 16
         Me.ToolStrip4.Text = "ToolStrip4"
@@ -432,7 +432,7 @@ Partial Class FrmApt01
         Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton6, Me.ToolStripButton8, Me.ToolStripButton7, Me.ToolStripButton10})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 60)
         Me.ToolStrip1.Name = "ToolStrip1"
-        Me.ToolStrip1.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
+        Me.ToolStrip1.RenderMode = System.Windows.Forms.ToolStripRenderMode.Professional
         Me.ToolStrip1.Size = New System.Drawing.Size(948, 55)
         Me.ToolStrip1.TabIndex = 8
         Me.ToolStrip1.Text = "ToolStrip1"
@@ -534,7 +534,7 @@ Partial Class FrmApt01
         Me.ToolStrip7.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton9, Me.ToolStripButton11})
         Me.ToolStrip7.Location = New System.Drawing.Point(0, -4)
         Me.ToolStrip7.Name = "ToolStrip7"
-        Me.ToolStrip7.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
+        Me.ToolStrip7.RenderMode = System.Windows.Forms.ToolStripRenderMode.Professional
         Me.ToolStrip7.Size = New System.Drawing.Size(585, 60)
         Me.ToolStrip7.TabIndex = 17
         Me.ToolStrip7.Text = "ToolStrip7"
@@ -726,7 +726,7 @@ Partial Class FrmApt01
         Me.ToolStrip8.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton12, Me.ToolStripButton15})
         Me.ToolStrip8.Location = New System.Drawing.Point(0, -1)
         Me.ToolStrip8.Name = "ToolStrip8"
-        Me.ToolStrip8.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
+        Me.ToolStrip8.RenderMode = System.Windows.Forms.ToolStripRenderMode.Professional
         Me.ToolStrip8.Size = New System.Drawing.Size(836, 52)
         Me.ToolStrip8.TabIndex = 15
         Me.ToolStrip8.Text = "ToolStrip8"

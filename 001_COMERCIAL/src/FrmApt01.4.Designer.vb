@@ -285,7 +285,7 @@ Partial Class FrmApt01
         Me.ToolStrip9.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsbAceptarDev, Me.tsbCancelarDev, Me.ToolStripSeparator6, Me.ToolStripButton17})
         Me.ToolStrip9.Location = New System.Drawing.Point(0, -1)
         Me.ToolStrip9.Name = "ToolStrip9"
-        Me.ToolStrip9.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
+        Me.ToolStrip9.RenderMode = System.Windows.Forms.ToolStripRenderMode.Professional
         Me.ToolStrip9.Size = New System.Drawing.Size(406, 57)
         Me.ToolStrip9.TabIndex = 19
         Me.ToolStrip9.Text = "ToolStrip9"

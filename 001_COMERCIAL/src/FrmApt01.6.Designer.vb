@@ -414,7 +414,7 @@ Partial Class FrmApt01
         Me.ToolStrip12.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton18, Me.ToolStripButton20})
         Me.ToolStrip12.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip12.Name = "ToolStrip12"
-        Me.ToolStrip12.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
+        Me.ToolStrip12.RenderMode = System.Windows.Forms.ToolStripRenderMode.Professional
         Me.ToolStrip12.Size = New System.Drawing.Size(30, 39)
         Me.ToolStrip12.TabIndex = 147
         Me.ToolStrip12.Text = "ToolStrip12"

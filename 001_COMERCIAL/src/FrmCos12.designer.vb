@@ -533,7 +533,7 @@ Partial Class FrmCos12
         Me.ToolStrip10.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsbAceptarSerieDev, Me.tsbCancelarSerieDev, Me.tsbAgregarSerie, Me.ToolStripSeparator7})
         Me.ToolStrip10.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip10.Name = "ToolStrip10"
-        Me.ToolStrip10.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
+        Me.ToolStrip10.RenderMode = System.Windows.Forms.ToolStripRenderMode.Professional
         Me.ToolStrip10.Size = New System.Drawing.Size(180, 55)
         Me.ToolStrip10.TabIndex = 0
         Me.ToolStrip10.Text = "ToolStrip10"
@@ -1019,7 +1019,7 @@ Partial Class FrmCos12
         Me.ToolStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripButton2, Me.ToolStripButton5, Me.ToolStripButton4, Me.ToolStripButton3, Me.ToolStripSeparator1})
         Me.ToolStrip1.Location = New System.Drawing.Point(0, 0)
         Me.ToolStrip1.Name = "ToolStrip1"
-        Me.ToolStrip1.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
+        Me.ToolStrip1.RenderMode = System.Windows.Forms.ToolStripRenderMode.Professional
         Me.ToolStrip1.Size = New System.Drawing.Size(280, 55)
         Me.ToolStrip1.TabIndex = 0
         Me.ToolStrip1.Text = "ToolStrip1"

@@ -721,7 +721,7 @@ Partial Class FrmUti02
         Me.ToolStrip5.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.tsbAceptarObserv, Me.tsbCancelarObserv})
         Me.ToolStrip5.Location = New System.Drawing.Point(-6, 0)
         Me.ToolStrip5.Name = "ToolStrip5"
-        Me.ToolStrip5.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
+        Me.ToolStrip5.RenderMode = System.Windows.Forms.ToolStripRenderMode.Professional
         Me.ToolStrip5.Size = New System.Drawing.Size(1113, 46)
         Me.ToolStrip5.TabIndex = 20
         Me.ToolStrip5.Text = "ToolStrip5"

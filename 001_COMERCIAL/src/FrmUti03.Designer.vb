@@ -540,7 +540,7 @@ Partial Class FrmUti03
         Me.ToolStrip3.Location = New System.Drawing.Point(971, -1)
         Me.ToolStrip3.Name = "ToolStrip3"
         Me.ToolStrip3.Padding = New System.Windows.Forms.Padding(3, 0, 0, 0)
-        Me.ToolStrip3.RenderMode = System.Windows.Forms.ToolStripRenderMode.System
+        Me.ToolStrip3.RenderMode = System.Windows.Forms.ToolStripRenderMode.Professional
         Me.ToolStrip3.Size = New System.Drawing.Size(165, 25)
         Me.ToolStrip3.TabIndex = 10
         Me.ToolStrip3.Text = "ToolStrip3"
