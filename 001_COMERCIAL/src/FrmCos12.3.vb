@@ -156,7 +156,7 @@ Partial Public Class FrmCos12
                                 ' Products already stored in tblcostoclasif for this
                                 ' classification value are excluded, which leaves only products
                                 ' that still need capture.
-                                dtmpPresentaciones = iCLSdevuelveDts.DevuelveDTS("cidprodu01,ccodigop01,cnombrep01", "MGW10005", "where CSTATUSP01=1 and CTIPOPRO01=1 and " & sCampo & "=" & dgvValorClasif.Item(5, i).Value & "and M05.CIDPRODU01 not in (select idprodu01 from tblcostoclasif where idvalorcla=" & dgvValorClasif.Item(5, i).Value & ")", 0).Tables(0)
+                                dtmpPresentaciones = iCLSdevuelveDts.DevuelveDTS("cidprodu01,ccodigop01,cnombrep01", "MGW10005 M05", "where CSTATUSP01=1 and CTIPOPRO01=1 and " & sCampo & "=" & dgvValorClasif.Item(5, i).Value & "and M05.CIDPRODU01 not in (select idprodu01 from tblcostoclasif where idvalorcla=" & dgvValorClasif.Item(5, i).Value & ")", 0).Tables(0)
                             Else
                                 dtmpPresentaciones = iCLSdevuelveDts.DevuelveDTS("CIDPRODUCTO,CCODIGOPRODUCTO,CNOMBREPRODUCTO", "admProductos M05", "where CSTATUSPRODUCTO=1 and CTIPOPRODUCTO=1 and " & sCampo & "=" & dgvValorClasif.Item(5, i).Value & "and M05.CIDPRODUCTO not in (select idproducto from tblcostoclasif where idvalorcla=" & dgvValorClasif.Item(5, i).Value & ")", 0).Tables(0)
                             End If
