@@ -114,11 +114,10 @@ Partial Public Class FrmGen29
                 For i As Integer = 0 To dt.Rows.Count - 1
 
                     Dim Serie As New Series
-                    ' Each product becomes its own series, named after its summed quantity. Chart
-                    ' series names must be unique, so two products with the same sum raise an
-                    ' exception that the Catch reports, and only the series added before it stay
-                    ' on the chart.
-                    Serie = ChartEstadisticas.Series.Add(dt(i)(0))
+                    ' Each product becomes its own series, named after its row position so names
+                    ' stay unique, and its legend shows the summed quantity.
+                    Serie = ChartEstadisticas.Series.Add(CStr(i))
+                    Serie.LegendText = dt(i)(0).ToString
 
                     ' The label reads unit then product, for example "KG" followed by the product
                     ' name.
