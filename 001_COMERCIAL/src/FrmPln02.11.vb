@@ -272,12 +272,12 @@ Partial Public Class FrmPln02
                                   Where a.a.OrdenProd("LOTE").ToString.Trim = VarOrden And
                                         a.a.OrdenProd("SERIE").ToString.Trim = VarSerieDoc And
                                         a.a.OrdenProd("TIPO").ToString.Trim = I16Str
-                                  Order By "IDENT"
-                                  Select New With {.STR1In = a.a.Productos("CCODIGOP01").ToString,
-                                                   .STR2In = a.a.Productos("CNOMBREP01").ToString,
-                                                   .STR1 = a.a.OrdenProd("CANTIDAD"),
-                                                   .STR2 = a.UMEDIDA("CNOMBREU01"),
-                                                   .STR3 = a.a.OrdenProd("SECCION").ToString}).Distinct().ToArray
+                                  Order By a.a.OrdenProd("IDENT")
+                                  Select New With {Key .STR1In = a.a.Productos("CCODIGOP01").ToString,
+                                                   Key .STR2In = a.a.Productos("CNOMBREP01").ToString,
+                                                   Key .STR1 = a.a.OrdenProd("CANTIDAD"),
+                                                   Key .STR2 = a.UMEDIDA("CNOMBREU01"),
+                                                   Key .STR3 = a.a.OrdenProd("SECCION").ToString}).Distinct().ToArray
 
             End If
 
