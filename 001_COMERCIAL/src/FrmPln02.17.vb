@@ -71,13 +71,13 @@ Partial Public Class FrmPln02
             hoja.Cells.Item(7, 2) = "Serie"
             hoja.Cells.Item(7, 3) = sCadDatos(2)
             'INFORMACION DEL PROCESO------------------------------------------------------------------------------------
-            hoja.Cells.Item(8, 1) = "INFORMACIÓN DEL PEDIDO"
-            hoja.Cells.Item(8, 7) = "INFORMACIÓN DEL PROCESO"
+            hoja.Cells.Item(7, 1) = "INFORMACIÓN DEL PEDIDO"
+            hoja.Cells.Item(7, 7) = "INFORMACIÓN DEL PROCESO"
             With hoja.Range("A7:j7")
                 .Font.ColorIndex = 2
                 .Interior.Color = RGB(10, 50, 90)
             End With
-            hoja.Cells.Item(9, 1) = "Clave"
+            hoja.Cells.Item(8, 1) = "Clave"
             hoja.Range("A8:A8").BorderAround2(, Microsoft.Office.Interop.Excel.XlBorderWeight.xlThin, Microsoft.Office.Interop.Excel.XlColorIndex.xlColorIndexAutomatic)
             hoja.Cells.Item(8, 2) = sCadDatos(3)
             hoja.Range("B8:D8").BorderAround2(, Microsoft.Office.Interop.Excel.XlBorderWeight.xlThin, Microsoft.Office.Interop.Excel.XlColorIndex.xlColorIndexAutomatic)
@@ -90,7 +90,7 @@ Partial Public Class FrmPln02
             hoja.Cells.Item(9, 1) = "Cliente"
             hoja.Range("A9:A9").BorderAround2(, Microsoft.Office.Interop.Excel.XlBorderWeight.xlThin, (36))
             hoja.Cells.Item(9, 2) = sCadDatos(6)
-            hoja.Range("B8:D8").BorderAround2(, Microsoft.Office.Interop.Excel.XlBorderWeight.xlThin, Microsoft.Office.Interop.Excel.XlColorIndex.xlColorIndexAutomatic)
+            hoja.Range("B9:D9").BorderAround2(, Microsoft.Office.Interop.Excel.XlBorderWeight.xlThin, Microsoft.Office.Interop.Excel.XlColorIndex.xlColorIndexAutomatic)
             hoja.Cells.Item(9, 5) = "Empaque"
             hoja.Range("E9:E9").BorderAround2(, Microsoft.Office.Interop.Excel.XlBorderWeight.xlThin, Microsoft.Office.Interop.Excel.XlColorIndex.xlColorIndexAutomatic)
             hoja.Cells.Item(9, 6) = sCadDatos(7)
@@ -195,7 +195,7 @@ Partial Public Class FrmPln02
             hoja.Cells.Item(17, 8) = "Planeación"
             hoja.Cells.Item(17, 10) = "Supervisor"
             'ESTRUCTURA---------------------------------------------------------------------------------------------------
-            hoja.Cells.Item(22, 2) = "ESTRUCTURA"
+            hoja.Cells.Item(21, 2) = "ESTRUCTURA"
             With hoja.Range("A21:j21")
                 .Font.ColorIndex = 2
                 .Interior.Color = RGB(0, 45, 10)
@@ -209,12 +209,12 @@ Partial Public Class FrmPln02
             ' Every grid row is copied. With no rows the loop does not run and only the headers are
             ' printed.
             For r As Integer = 0 To (dgvRpt.Rows.Count - 1) Step 1
-                ' Grid columns 3, 4, 5 and 6 are written to sheet columns B, D, F and H, one sheet
+                ' Grid columns 3, 4, 5 and 6 are written to sheet columns A, B, C and D, one sheet
                 ' row per grid row, starting at row 23.
-                hoja.Cells.Item(iRenglon, 2) = dgvRpt.Item(3, r).Value
-                hoja.Cells.Item(iRenglon, 4) = dgvRpt.Item(4, r).Value
-                hoja.Cells.Item(iRenglon, 6) = dgvRpt.Item(5, r).Value
-                hoja.Cells.Item(iRenglon, 8) = dgvRpt.Item(6, r).Value
+                hoja.Cells.Item(iRenglon, 1) = dgvRpt.Item(3, r).Value
+                hoja.Cells.Item(iRenglon, 2) = dgvRpt.Item(4, r).Value
+                hoja.Cells.Item(iRenglon, 3) = dgvRpt.Item(5, r).Value
+                hoja.Cells.Item(iRenglon, 4) = dgvRpt.Item(6, r).Value
                 iRenglon += 1
             Next
             ' iRenglon is one past the last row written, so the box takes in one blank row. For
@@ -234,17 +234,22 @@ Partial Public Class FrmPln02
             Dim sNombre As String = "PlaneacionPorProducto" & Now.Day & "-" & Now.Month & "-" & Now.Year
             ' The folder is fixed and is not created here. If it does not exist, SaveAs throws and
             ' the error is only shown in the message box.
+            x.DisplayAlerts = False
             libro.SaveAs("C:\ReportesProduccion\" & sNombre & ".xlsx")
             ' The arguments are positional: standard quality, document properties included, print
             ' areas respected, no page range, and the last True opens the PDF once it is exported.
             libro.ExportAsFixedFormat(Microsoft.Office.Interop.Excel.XlFixedFormatType.xlTypePDF, "C:\ReportesProduccion\" & sNombre & ".pdf", Microsoft.Office.Interop.Excel.XlFixedFormatQuality.xlQualityStandard, True, False, , , True)
             x.Application.Visible = False
+            libro.Close(False)
+            x.Quit()
             hoja = Nothing
             libro = Nothing
             x = Nothing
         Catch ex As Exception
 
             x.Application.Visible = False
+            libro.Close(False)
+            x.Quit()
             hoja = Nothing
             libro = Nothing
             x = Nothing

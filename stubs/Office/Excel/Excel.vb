@@ -48,6 +48,14 @@ Public Class Application
         End Get
     End Property
 
+    ' The stand-in asks nothing, so the setting is only kept.
+    Public Property DisplayAlerts As Boolean = True
+
+    Public Sub Quit()
+        libros.Clear()
+        Cambio()
+    End Sub
+
     Public Property Visible As Boolean
         Get
             Return _visible
@@ -132,6 +140,11 @@ Public Class Workbook
                                   Optional From As Object = Nothing, Optional [To] As Object = Nothing,
                                   Optional OpenAfterPublish As Object = Nothing, Optional FixedFormatExtClassPtr As Object = Nothing)
         Guardar(CStr(Filename))
+    End Sub
+
+    Public Sub Close(Optional SaveChanges As Object = Nothing)
+        app.libros.Remove(Me)
+        app.Cambio()
     End Sub
 
     Private Sub Guardar(ruta As String)
