@@ -11,7 +11,7 @@ Partial Public Class FrmPln02
     Private Sub rptAgrupadoPorMP(sCadena As String)
         Dim xlApp As Excel.Application = New Excel.Application()
         Dim xlWorkBook As Excel.Workbook = xlApp.Workbooks.Add()
-        Dim xlWorkSheet As Excel.Worksheet = New Excel.Worksheet
+        Dim xlWorkSheet As Excel.Worksheet = Nothing
         Try
             Dim sFormato As String = Nothing
             Select Case iDecimalesUnidades
@@ -112,27 +112,27 @@ Partial Public Class FrmPln02
 
             xlWorkSheet.Range("F11:J15").BorderAround2(, Excel.XlBorderWeight.xlThin)
 
-            xlWorkSheet.Cells(12, 1) = "Lote Producto"
+            xlWorkSheet.Cells(16, 1) = "Lote Producto"
             xlWorkSheet.Range("A16:A16").BorderAround2(, Excel.XlBorderWeight.xlThin)
 
             xlWorkSheet.Range("B16:C16").BorderAround2(, Excel.XlBorderWeight.xlThin)
 
-            xlWorkSheet.Cells(12, 4) = "Caducidad"
+            xlWorkSheet.Cells(16, 4) = "Caducidad"
             xlWorkSheet.Range("D16:D16").BorderAround2(, Excel.XlBorderWeight.xlThin)
 
             xlWorkSheet.Range("E16:F16").BorderAround2(, Excel.XlBorderWeight.xlThin)
 
-            xlWorkSheet.Cells(12, 7) = "Preparador"
+            xlWorkSheet.Cells(16, 7) = "Preparador"
             xlWorkSheet.Range("G16:G16").BorderAround2(, Excel.XlBorderWeight.xlThin)
 
             xlWorkSheet.Range("H16:J16").BorderAround2(, Excel.XlBorderWeight.xlThin)
 
-            xlWorkSheet.Cells(13, 1) = "Liberación Agua"
+            xlWorkSheet.Cells(17, 1) = "Liberación Agua"
             xlWorkSheet.Range("A17:A17").BorderAround2(, Excel.XlBorderWeight.xlThin)
 
             xlWorkSheet.Range("B17:C17").BorderAround2(, Excel.XlBorderWeight.xlThin)
 
-            xlWorkSheet.Cells(13, 4) = "Liberación Final"
+            xlWorkSheet.Cells(17, 4) = "Liberación Final"
             xlWorkSheet.Range("D17:D17").BorderAround2(, Excel.XlBorderWeight.xlThin)
 
             xlWorkSheet.Range("E17:J17").BorderAround2(, Excel.XlBorderWeight.xlThin)
@@ -176,7 +176,9 @@ Partial Public Class FrmPln02
             ' The name has no time and no zero padding, so every run on the same day targets the
             ' same file names. The folder must already exist.
             Dim sNombreHoja As String = "PlaneacionPorMP" & Now.Day & "-" & Now.Month & "-" & Now.Year
+            xlApp.DisplayAlerts = False
             xlWorkBook.SaveAs("C:\ReportesProduccion\" & sNombreHoja & ".xlsx")
+            xlApp.DisplayAlerts = True
 
             ' The True in the eighth position opens the PDF once it is published.
             xlWorkBook.ExportAsFixedFormat(Microsoft.Office.Interop.Excel.XlFixedFormatType.xlTypePDF, "C:\ReportesProduccion\" & sNombreHoja & ".pdf", Excel.XlFixedFormatQuality.xlQualityStandard, True, False, Type.Missing, Type.Missing, True, Type.Missing)
