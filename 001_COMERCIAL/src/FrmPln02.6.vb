@@ -36,9 +36,9 @@ Partial Public Class FrmPln02
                 End If
 
                 If OdbConnection.sTipoSistema = "AdminPAQ" Then
-                    Reservados = ICLSDevuelveDts.DevuelveValor("SUM(PRODUCIR)", "planea_produccion", "WHERE IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)))='" & cboOrdenP.Text.Trim & "'" & " AND IDPRODU01=" & IdProdu01 & " AND CANCEL_VIR =" & Cancelado & " AND proceso='" & Proceso & "'", "S")
+                    Reservados = ICLSDevuelveDts.DevuelveValor("SUM(PRODUCIR)", "planea_produccion", "WHERE IIF(seriedoc='',RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)),RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)))='" & cboOrdenP.Text.Trim.Replace("'", "''") & "'" & " AND IDPRODU01=" & IdProdu01 & " AND CANCEL_VIR =" & Cancelado & " AND proceso='" & Proceso & "'", "S")
                 Else
-                    Reservados = ICLSDevuelveDts.DevuelveValor("SUM(PRODUCIR)", "planea_produccion", "where CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END ='" & cboOrdenP.Text.Trim & "'" & " AND IDPRODU01=" & IdProdu01 & " AND CANCEL_VIR =" & Cancelado & " AND proceso='" & Proceso & "'", "S")
+                    Reservados = ICLSDevuelveDts.DevuelveValor("SUM(PRODUCIR)", "planea_produccion", "where CASE WHEN (seriedoc='' or seriedoc IS NULL) THEN RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc)) ELSE RTRIM(LTRIM(STR(orden)+folio))+'->'+RTRIM(LTRIM(tipodoc))+'_'+RTRIM(LTRIM(seriedoc)) END ='" & cboOrdenP.Text.Trim.Replace("'", "''") & "'" & " AND IDPRODU01=" & IdProdu01 & " AND CANCEL_VIR =" & Cancelado & " AND proceso='" & Proceso & "'", "S")
                 End If
                 If Reservados = "" Or Reservados = "NULL" Then
                     Reservados = 0
@@ -251,7 +251,7 @@ Partial Public Class FrmPln02
                     pnlproduccion.Enabled = True
                 End If
 
-                Dim IdMolde As String = ICLSDevuelveDts.DevuelveValor("id_molde", "moldes", "WHERE codigo_m='" & cboMolde.Text.Trim & "'", "S")
+                Dim IdMolde As String = ICLSDevuelveDts.DevuelveValor("id_molde", "moldes", "WHERE codigo_m='" & cboMolde.Text.Trim.Replace("'", "''") & "'", "S")
                 Dim IdMaquina As String = cboMaquina.Text.Trim
                 Dim StrNominaTrab As String = ICLSDevuelveDts.DevuelveValor("ftrabajo", "moldes_maquina", "WHERE idprodu01=" & IdProdu01 & " AND cve_molde=" & IdMolde & " AND cve_maq='" & IdMaquina & "'", "S").Trim
 
