@@ -40,7 +40,7 @@ Partial Public Class FrmPln02
             If sTipoSistema = "AdminPAQ" Then
                 dttMaquinasNomb = ICLSDevuelveDts.DevuelveDTS("DISTINC MA.CLAVE AS CLAVE_MAQ,ALLTRIM(MA.NOMBRE) AS NOMBRE_MAQ, MQ.L_ENSAMBLE, MQ.CICLO, MQ.FTRABAJO",
                                                               "MAQUINAS MA INNER JOIN MOLDES_MAQUINA MQ ON MQ.CVE_MAQ=MA.CLAVE",
-                                                              " WHERE  MQ.ACTIVA = .T. AND MQ.CVE_MOLDE=" & vlintmolde & " AND IDPRODU01=" & IDPRODU01 & "ORDER BY CLAVE ASC",
+                                                              " WHERE  MQ.ACTIVA = .T. AND MQ.CVE_MOLDE=" & vlintmolde & " AND IDPRODU01=" & IDPRODU01 & " ORDER BY CLAVE ASC",
                                                               1).Tables(0)
             Else
                 dttMaquinasNomb = ICLSDevuelveDts.DevuelveDTS("distinct MA.CLAVE AS CLAVE_MAQ,MA.NOMBRE AS NOMBRE_MAQ, MQ.L_ENSAMBLE, MQ.CICLO, MQ.FTRABAJO",
@@ -111,6 +111,8 @@ Partial Public Class FrmPln02
             ' Producto/Molde/Maquina row. The quantity box is enabled only when a rate is found.
             If VL_P_hora_Ciclos = "" Or VL_P_hora_Ciclos = "NULL" Then
                 Call ICLSLlenaControl.Mensaje(Mensajes, Mensaje, "No se ha creado la relación Producto/Molde/Maquina ...", 2)
+                txtpxHora.Text = "0"
+                txtCantidadP.Enabled = False
                 Exit Sub
             Else
                 txtpxHora.Text = CDbl(VL_P_hora_Ciclos)
