@@ -284,26 +284,29 @@ Partial Public Class FrmUti02
         ODBConnectionAdm = OdbConnection.CreaConnection(sServidor, "AdminPAQ")
         Dim dtDatos As DataTable = New DataTable()
         ODBConnectionAdm.Open()
-        ' alltrim trims the padding from the name and folder columns. The filter cidempresa>1
-        ' leaves company ids 0 and 1 out of the list.
-        Dim sQuery As String = "SELECT cidempresa as Codigo, alltrim(Cnombree01) as Descripcion,alltrim(Crutadatos) as Identificador From MGW00001 WHERE cidempresa>1"
-        Dim SQLAdmon As New OleDbDataAdapter(sQuery, ODBConnectionAdm)
-        SQLAdmon.Fill(dtDatos)
-        ' The shared search fields are cleared before the dialog opens.
-        OdbConnection.GCampo1 = ""
-        OdbConnection.GCampo2 = ""
-        OdbConnection.GCampo3 = ""
-        ICLSConfiguraControl.BuscaF3(txtCodigoP, CInt(EnumsF3.Productos), EnumTipoCaptura.Normal, dtDatos)
-        ' An empty GCodigo means nothing was picked, and both text boxes then keep their previous
-        ' contents.
-        If FrmGen002_Busquedas.GCodigo <> "" Then
-            ' txtCodigoP receives the company description, not its code.
-            txtCodigoP.Text = FrmGen002_Busquedas.GDescripcion
-            ' The data folder comes from Crutadatos through the Identificador column, trimmed once
-            ' more here.
-            txtRuta.Text = FrmGen002_Busquedas.Gidentificador.Trim
-        End If
-        ODBConnectionAdm.Close()
+        Try
+            ' alltrim trims the padding from the name and folder columns. The filter cidempresa>1
+            ' leaves company ids 0 and 1 out of the list.
+            Dim sQuery As String = "SELECT cidempresa as Codigo, alltrim(Cnombree01) as Descripcion,alltrim(Crutadatos) as Identificador From MGW00001 WHERE cidempresa>1"
+            Dim SQLAdmon As New OleDbDataAdapter(sQuery, ODBConnectionAdm)
+            SQLAdmon.Fill(dtDatos)
+            ' The shared search fields are cleared before the dialog opens.
+            OdbConnection.GCampo1 = ""
+            OdbConnection.GCampo2 = ""
+            OdbConnection.GCampo3 = ""
+            ICLSConfiguraControl.BuscaF3(txtCodigoP, CInt(EnumsF3.Productos), EnumTipoCaptura.Normal, dtDatos)
+            ' An empty GCodigo means nothing was picked, and both text boxes then keep their previous
+            ' contents.
+            If FrmGen002_Busquedas.GCodigo <> "" Then
+                ' txtCodigoP receives the company description, not its code.
+                txtCodigoP.Text = FrmGen002_Busquedas.GDescripcion
+                ' The data folder comes from Crutadatos through the Identificador column, trimmed once
+                ' more here.
+                txtRuta.Text = FrmGen002_Busquedas.Gidentificador.Trim
+            End If
+        Finally
+            ODBConnectionAdm.Close()
+        End Try
     End Sub
 
 End Class
