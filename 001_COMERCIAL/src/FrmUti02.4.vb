@@ -62,6 +62,7 @@ Partial Public Class FrmUti02
                     ' below. Overall progress still counts skipped tables.
                     Dim dataTablas As New OleDbDataAdapter(sSql, ODBConnectionAdm)
                     dataTablas.Fill(dtTablas)
+                    ODBConnectionAdm.Close()
                     pgbTablas.Maximum = 100
                     pgbTablas.Minimum = 0
                     ' The label shows the target table name while its rows are processed.
@@ -308,6 +309,7 @@ Partial Public Class FrmUti02
         Catch ex As Exception
             ' i is declared outside the Try so the message can name the source table at the index
             ' being processed when the error occurred. Nothing here undoes rows already inserted.
+            If ODBConnectionAdm IsNot Nothing Then ODBConnectionAdm.Close()
             MessageBox.Show(ex.Message & sTablas(i, 0))
         End Try
     End Sub
