@@ -17,7 +17,11 @@ Partial Public Class FrmUti02
         DA.Fill(DATA)
         If DATA.Rows.Count > 0 Then
             DR = DATA.Rows(0)
-            Regreso = DR.Item("REGRESO")
+            If IsDBNull(DR.Item("REGRESO")) Then
+                Regreso = "0"
+            Else
+                Regreso = DR.Item("REGRESO")
+            End If
         Else
             Regreso = "0"
         End If
