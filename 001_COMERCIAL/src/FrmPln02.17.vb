@@ -13,7 +13,7 @@ Partial Public Class FrmPln02
         '----------------------------------------
         Dim x As Microsoft.Office.Interop.Excel.Application = New Microsoft.Office.Interop.Excel.Application
         Dim libro As Microsoft.Office.Interop.Excel.Workbook = x.Workbooks.Add()
-        Dim hoja As Microsoft.Office.Interop.Excel.Worksheet = New Microsoft.Office.Interop.Excel.Worksheet
+        Dim hoja As Microsoft.Office.Interop.Excel.Worksheet = Nothing
         Try
             Dim FormatNumber As String = Nothing
             Dim sCadDatos() As String

@@ -22,7 +22,7 @@ Partial Public Class FrmPln02
         ' to the caller rather than the message box.
         Dim xlApp As New Excel.Application
         Dim xlWorkBook As Excel.Workbook = xlApp.Workbooks.Add
-        Dim xlWorkSheet As New Excel.Worksheet
+        Dim xlWorkSheet As Excel.Worksheet = Nothing
         Dim sFormato As String = Nothing
 
         Try
@@ -149,7 +149,7 @@ Partial Public Class FrmPln02
         ' caller.
         Dim xlApp As New Excel.Application
         Dim xlWorkBook As Excel.Workbook = xlApp.Workbooks.Add
-        Dim xlWorkSheet As New Excel.Worksheet
+        Dim xlWorkSheet As Excel.Worksheet = Nothing
         Dim sFormato As String = Nothing
 
         Try
