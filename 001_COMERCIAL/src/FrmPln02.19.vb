@@ -111,7 +111,9 @@ Partial Public Class FrmPln02
 
             ' The folder must already exist. SaveAs does not create it, and the failure ends in
             ' the message box.
+            xlApp.DisplayAlerts = False
             xlWorkBook.SaveAs("C:\ReportesProduccion\" & Nombre & ".xlsx")
+            xlApp.DisplayAlerts = True
 
             ' OpenAfterPublish opens the PDF in the default viewer once it is written.
             xlWorkBook.ExportAsFixedFormat(Type:=Excel.XlFixedFormatType.xlTypePDF,
@@ -230,7 +232,9 @@ Partial Public Class FrmPln02
                                                  Now.Month & "-",
                                                  CStr(Now.Year))
 
+            xlApp.DisplayAlerts = False
             xlWorkBook.SaveAs("C:\ReportesProduccion\" & Nombre & ".xlsx")
+            xlApp.DisplayAlerts = True
 
             xlWorkBook.ExportAsFixedFormat(Type:=Excel.XlFixedFormatType.xlTypePDF,
                                                    Filename:="C:\ReportesProduccion\" & Nombre & ".pdf",
