@@ -196,7 +196,7 @@ Partial Public Class FrmCos12
     ''' This runs on tsbGenerar clicks. It opens the distribution panel and locks the toolbar while
     ''' factors are reviewed.
     ''' </summary>
-    Private Sub tsbCerrar_Click(sender As Object, e As EventArgs) Handles tsbGenerar.Click
+    Private Sub tsbGenerar_Click(sender As Object, e As EventArgs) Handles tsbGenerar.Click
 
         pnlDistri.Location = New System.Drawing.Point(241, 116)
         pnlDistri.Visible = True

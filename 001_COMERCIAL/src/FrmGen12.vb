@@ -1,7 +1,7 @@
 Public Class FrmGen12
     Dim ICLSConfiguraControl As New CLSConfiguraControl
     Dim iRegistroAdminPaq As New RegistroAdminPaq
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Aceptar.Click
+    Private Sub Aceptar_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Aceptar.Click
         Me.Close()
     End Sub
 

@@ -11,7 +11,7 @@ Partial Public Class FrmGen29
     ''' Builds the production-order status chart for the year in nudAnio, with one point per series
     ''' for each month that has data. Any error is shown in a message box.
     ''' </summary>
-    Private Sub rdoFEmbarques_Click(sender As Object, e As EventArgs) Handles rdoEstatus.Click
+    Private Sub rdoEstatus_Click(sender As Object, e As EventArgs) Handles rdoEstatus.Click
 
 
         Try
@@ -168,11 +168,11 @@ Partial Public Class FrmGen29
         End Try
 
     End Sub
-    Private Sub RadioButton1_CheckedChanged(sender As Object, e As EventArgs) Handles rdoConsumos.CheckedChanged
+    Private Sub rdoConsumos_CheckedChanged(sender As Object, e As EventArgs) Handles rdoConsumos.CheckedChanged
 
     End Sub
 
-    Private Sub RadioButton2_CheckedChanged(sender As Object, e As EventArgs) Handles rdoEntregas.CheckedChanged
+    Private Sub rdoEntregas_CheckedChanged(sender As Object, e As EventArgs) Handles rdoEntregas.CheckedChanged
     End Sub
     ''' <summary>
     ''' Hides the filter panel and puts the options back to the consumption choice, re-enabling the

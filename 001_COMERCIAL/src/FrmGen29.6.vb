@@ -63,7 +63,7 @@ Partial Public Class FrmGen29
         GC.WaitForPendingFinalizers()
     End Sub
 
-    Private Sub btnInicio_Click(sender As Object, e As EventArgs) Handles btnOrdIni.Click
+    Private Sub btnOrdIni_Click(sender As Object, e As EventArgs) Handles btnOrdIni.Click
         Call limpiaMemoria()
         catOrden("inicio")
     End Sub
@@ -77,7 +77,7 @@ Partial Public Class FrmGen29
         Call limpiaMemoria()
     End Sub
 
-    Private Sub RadioButton2_Click(sender As Object, e As EventArgs) Handles rdbOrdProd.Click
+    Private Sub rdbOrdProd_Click(sender As Object, e As EventArgs) Handles rdbOrdProd.Click
         Call limpiaMemoria()
         ' vbTrue (-1) and vbFalse (0) convert to True and False when assigned to Boolean
         ' properties.

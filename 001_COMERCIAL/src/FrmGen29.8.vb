@@ -65,11 +65,11 @@ Partial Public Class FrmGen29
 
     End Sub
 
-    Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles btnProdIni.Click
+    Private Sub btnProdIni_Click(sender As System.Object, e As System.EventArgs) Handles btnProdIni.Click
         catProd("inicio")
     End Sub
 
-    Private Sub Button2_Click_1(sender As System.Object, e As System.EventArgs) Handles btnProdFin.Click
+    Private Sub btnProdFin_Click(sender As System.Object, e As System.EventArgs) Handles btnProdFin.Click
         catProd("fin")
     End Sub
 
