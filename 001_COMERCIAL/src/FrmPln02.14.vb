@@ -200,7 +200,7 @@ Partial Public Class FrmPln02
             End If
             '
             Dim iIdProduc As Integer = grdPartidas.CurrentRow.Cells("IDPRODU01").Value
-            Dim dCambioMolde As String = ICLSDevuelveDts.DevuelveValor("id_molde", "moldes", "WHERE codigo_m='" & cboMolde.Text.Trim & "'", "S")
+            Dim dCambioMolde As String = ICLSDevuelveDts.DevuelveValor("id_molde", "moldes", "WHERE codigo_m='" & cboMolde.Text.Trim.Replace("'", "''") & "'", "S")
             Dim txtMaquinaT As String = cboMaquina.Text.Trim
             Dim sCambiaFtrabajo As String = ICLSDevuelveDts.DevuelveValor("ftrabajo", "moldes_maquina", "WHERE idprodu01=" & iIdProduc & " AND cve_molde=" & dCambioMolde & " AND cve_maq='" & txtMaquinaT & "'", "S").Trim()
             If sCambiaFtrabajo <> "3" Then
