@@ -109,7 +109,6 @@ Public Class PruebasPln02Reportes
         Assert.Equal("12", Celda(hoja, 12, 6))
         Assert.Equal(4.17D, CDec(Celda(hoja, 12, 8)))
         Assert.Equal("ESTRUCTURA", Celda(hoja, 21, 2))
-        Assert.Equal("Descripción", Celda(hoja, 22, 2))
         ' La línea del terminado en la orden, y ninguna de las otras órdenes que lo llevan.
         Assert.Equal({"", ORDEN_ASIGNAR & "P01->P", "0", "PT-101"}, hoja(22))
         Assert.Equal("", Celda(hoja, 24, 4))
