@@ -64,7 +64,7 @@ Partial Public Class FrmPln02
                     IClsManttoTablas.operacion("INSERT INTO planeaseries (Identpp, idprodu01, Seccion, Unidad, Cantidad, Cantidad_u, TotalProd, Padre, Codigo, " &
                                                "Producto, FINICIAL, FFINAL, TINICIAL, TFINAL, Mrp, Salida_act, Bautor, Idprodu01b, Movdestino,ent_prod) VALUES " &
                                                "(" & iManual & "," & a & "," & b & "," & c & "," &
-                                               d & "," & e & "," & f & ",'" & g & "','" & i & "','" & k & "','" & dtFecha_Inicial.ToString("yyyy/MM/dd") & "','" & dtFechaFinal.ToString("yyyy/MM/dd") & "'," & iTurnoInicial & "," & iTurnoFinal & "," & m & "," & n &
+                                               d & "," & e & "," & f & ",'" & g.Replace("'", "''") & "','" & i.Replace("'", "''") & "','" & k.Replace("'", "''") & "','" & dtFecha_Inicial.ToString("yyyy/MM/dd") & "','" & dtFechaFinal.ToString("yyyy/MM/dd") & "'," & iTurnoInicial & "," & iTurnoFinal & "," & m & "," & n &
                                                "," & o & "," & p & "," & r & ",0)")
                 End If
                 If b = 7 Then
@@ -74,7 +74,7 @@ Partial Public Class FrmPln02
                     For iFila As Integer = 0 To dtV.Rows.Count - 1
                         dtD.ImportRow(dtV.Rows(iFila))
                     Next
-                    iLuargoS = dtD.Rows.Count - 2
+                    iLuargoS = dtD.Rows.Count
                 End If
                 iLuargoR += 1
             Loop While iLuargoR < iLuargoS
@@ -101,7 +101,7 @@ Partial Public Class FrmPln02
             Dim DblHorasT As Double
 
             Dim iEnteroTotalHTot As Integer
-            Dim dBTiempoCambioM As Integer
+            Dim dBTiempoCambioM As Double
             Dim idBase As Integer
             Dim dTmoldeC As Integer
             Dim iIdFtrabajo As String

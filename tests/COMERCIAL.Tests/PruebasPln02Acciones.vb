@@ -109,6 +109,34 @@ Public Class PruebasPln02Acciones
     End Sub
 
     <Fact>
+    Public Sub PlanearParteDeUnaPartidaPasaASeriesLoQueCuelgaDeSuSubensamble()
+        Sql("UPDATE planea_produccion SET cantidad=2400 WHERE orden=@p0 AND codigo='CMP-1'", ORDEN_ASIGNAR)
+        ' Bajo CMP-1, dos materiales y el subensamble SUB-1 (sección 7), que lleva otros dos; los nombres llevan apóstrofo.
+        For Each r In {({"MP-1", "CMP-1", 3}), ({"MP-2", "CMP-1", 3}), ({"SUB-1", "CMP-1", 7}), ({"MP-3", "SUB-1", 3}), ({"MP-4", "SUB-1", 3})}
+            PartidaPln02(ORDEN_ASIGNAR * 10 + 1, ORDEN_ASIGNAR, Today.AddDays(20), 3, 201, r(0) & " 1/2'", r(2), r(1), r(0), 1)
+        Next
+        ConPartida(ORDEN_ASIGNAR, "CMP-1", DialogResult.Yes, Sub(forma)
+                                                                 forma.txtCantidadP.Text = "1200"
+                                                                 Disparar(forma.txtCantidadP, "OnLostFocus", EventArgs.Empty)
+                                                                 Planea(forma, lunes, 1)
+                                                             End Sub)
+        Assert.Equal({"MP-3 1/2'", "MP-4 1/2'", "SUB-1 1/2'"}, Lee("SELECT producto FROM planeaseries ORDER BY codigo").Rows.Cast(Of DataRow).Select(Function(f) f(0).ToString.Trim))
+    End Sub
+
+    <Fact>
+    Public Sub ElCambioDeMoldeSumaSusMinutosALasHoras()
+        Dim horas As String = Nothing
+        ConPartida(ORDEN_ASIGNAR, "CMP-1", DialogResult.Yes, Sub(forma)
+                                                                 forma.chkTCambioM.Checked = True
+                                                                 forma.txtCantidadP.Text = "1000"
+                                                                 Disparar(forma.txtCantidadP, "OnLostFocus", EventArgs.Empty)
+                                                                 horas = forma.txtHTotales.Text
+                                                             End Sub)
+        ' 1,000 piezas a 240 por hora: 4 h 10 min (4.10); el molde M-07 cambia en 30 min (0.3).
+        Assert.Equal("4.40", horas)
+    End Sub
+
+    <Fact>
     Public Sub PlanearElTerminadoPasaLaPartidaAPlaneada()
         Planeado(ORDEN_ASIGNAR, "CMP-1", "INY-02", lunes, 1, lunes, 1, 4.1D)
         Dim mensaje As String = Nothing
