@@ -1052,29 +1052,30 @@ Partial Public Class ClsAutomatizacionOffice
             ' SMTP settings are read from the user's row in the directory database, and the
             ' connection is restored before sending.
             OdbConnection.CreaConnection(rutaDirectorioDatos, OdbConnection.sTipoSistema)
+            Try
+                Dim clave As String
+                Dim servidorSMTP As String
+                Dim Puerto As String
+                Dim Seguridad As String
 
-            Dim clave As String
-            Dim servidorSMTP As String
-            Dim Puerto As String
-            Dim Seguridad As String
+                clave = Trim(ICLSDevuelveDts.DevuelveValor("Clavec", "tbl00001tk", "WHERE iduser = " & idUsuario, "S"))
 
-            clave = Trim(ICLSDevuelveDts.DevuelveValor("Clavec", "tbl00001tk", "WHERE iduser = " & idUsuario, "S"))
-
-            ' With a blank Clavec, no credentials, host, port or SSL are set, and SmtpClient keeps
-            ' its defaults from the application configuration.
-            If clave <> "" Then
-                servidorSMTP = Trim(ICLSDevuelveDts.DevuelveValor("Servsmtp", "tbl00001tk", "WHERE iduser = " & idUsuario, "S"))
-                Puerto = Trim(ICLSDevuelveDts.DevuelveValor("Puerto", "tbl00001tk", "WHERE iduser = " & idUsuario, "S"))
-                Seguridad = Trim(ICLSDevuelveDts.DevuelveValor("Seguridad", "tbl00001tk", "WHERE iduser = " & idUsuario, "S"))
-                objEmailDeje.Credentials = New System.Net.NetworkCredential(remitente, clave)
-                ' Puerto must convert to an integer and Seguridad to a Boolean; otherwise the
-                ' conversion throws and False is returned.
-                objEmailDeje.Port = Puerto
-                objEmailDeje.Host = servidorSMTP
-                objEmailDeje.EnableSsl = Seguridad
-            End If
-
-            OdbConnection.CreaConnection(datosPrincipal, OdbConnection.sTipoSistema)
+                ' With a blank Clavec, no credentials, host, port or SSL are set, and SmtpClient keeps
+                ' its defaults from the application configuration.
+                If clave <> "" Then
+                    servidorSMTP = Trim(ICLSDevuelveDts.DevuelveValor("Servsmtp", "tbl00001tk", "WHERE iduser = " & idUsuario, "S"))
+                    Puerto = Trim(ICLSDevuelveDts.DevuelveValor("Puerto", "tbl00001tk", "WHERE iduser = " & idUsuario, "S"))
+                    Seguridad = Trim(ICLSDevuelveDts.DevuelveValor("Seguridad", "tbl00001tk", "WHERE iduser = " & idUsuario, "S"))
+                    objEmailDeje.Credentials = New System.Net.NetworkCredential(remitente, clave)
+                    ' Puerto must convert to an integer and Seguridad to a Boolean; otherwise the
+                    ' conversion throws and False is returned.
+                    objEmailDeje.Port = Puerto
+                    objEmailDeje.Host = servidorSMTP
+                    objEmailDeje.EnableSsl = Seguridad
+                End If
+            Finally
+                OdbConnection.CreaConnection(datosPrincipal, OdbConnection.sTipoSistema)
+            End Try
 
             objEmailDeje.Send(objMessageDeje)
 

@@ -82,6 +82,16 @@ Public Class PruebasCorreo
     End Sub
 
     <Fact>
+    Public Sub UnPuertoVacioFallaYDejaLaConexionEnLaEmpresa()
+        OdbConnection.CreaConnection("CompacWAdmin", OdbConnection.sTipoSistema)
+        mantto.operacion("UPDATE tbl00001tk SET puerto=NULL WHERE iduser=1")
+        OdbConnection.CreaConnection(COMERCIAL.My.MySettings.Default.RutaEmpresa, OdbConnection.sTipoSistema)
+
+        Assert.Equal(-2S, New ClsAutomatizacionOffice().EnvioCorreoElectronico(7))
+        Assert.Equal(COMERCIAL.My.MySettings.Default.RutaEmpresa, OdbConnection.sBaseDatos)
+    End Sub
+
+    <Fact>
     Public Sub SinDestinatarioDevuelveMenosCuatro()
         Assert.Equal(-4S, New ClsAutomatizacionOffice().EnvioCorreoElectronico(8))
     End Sub
