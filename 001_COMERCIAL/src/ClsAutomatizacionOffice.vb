@@ -403,7 +403,7 @@ Partial Public Class ClsAutomatizacionOffice
         aux = 0
         For i = 0 To columnas - 1
             If dataGrid.Columns(i).Visible = True Then
-                If InStr(1, columnasPrincipales, dataGrid.Columns(i).HeaderText) = 0 Then
+                If Not arr.Cast(Of String).Any(Function(p) Trim(p) = dataGrid.Columns(i).HeaderText) Then
                     hoja.Cells(8, i + 1 + flag - aux) = dataGrid.Columns(i).HeaderText
                     hoja.Range(hoja.Cells(8, i + 1 + flag - aux), hoja.Cells(8, i + 1 + flag - aux)).Interior.Color = ColorTranslator.ToOle(Color.FromArgb(194, 239, 235))
                     hoja.Range(hoja.Cells(8, i + 1 + flag - aux), hoja.Cells(8, i + 1 + flag - aux)).BorderAround(Missing.Value, Excel.XlBorderWeight.xlThin,
@@ -470,7 +470,7 @@ Partial Public Class ClsAutomatizacionOffice
                 If dataGrid.Columns(j).Visible = True Then '24/09/2022 para sacar las columnas ocultas       
                     ' Main and hidden columns are left out of the pasted text. Nulls become two
                     ' spaces, so each row keeps one cell per included column.
-                    If InStr(1, columnasPrincipales, dataGrid.Columns(j).HeaderText) = 0 Then
+                    If Not arr.Cast(Of String).Any(Function(p) Trim(p) = dataGrid.Columns(j).HeaderText) Then
                         If dataGrid.Rows(i).Cells(j).Value Is DBNull.Value Then
                             sClipBoard &= "  " & vbTab
                         Else
@@ -515,12 +515,12 @@ Partial Public Class ClsAutomatizacionOffice
         'VALIDAR EL FORMATO PARA UNIDADES DE 5 DECIMALES
         Dim letrasColumnas As String() = {"A", "B", "C", "D", "E", "F", "G", "H", "I", "J", "K", "L", "M", "N", "O", "P", "Q", "R", "S", "T", "U", "V", "W", "X", "Y", "Z", "AA", "AB", "AC", "AD", "AE", "AF", "AG", "AH", "AI", "AJ", "AK", "AL", "AM", "AN"}
         Dim contCol As Integer = 0
-        ' Row 0 alone decides each column's format, so the grid needs at least one row. j runs
-        ' over grid columns 0 to cols - 1.
+        ' Row 0 alone decides each column's format; a grid with no rows leaves the formats as
+        ' they are. j runs over grid columns 0 to cols - 1.
         For j = 0 To cols - 1
             If dataGrid.Columns(j).Visible = True Then '24/09/2022 para sacar las columnas ocultas    
                 Dim cadena As String
-                If dataGrid.Rows(0).Cells(j).Value Is DBNull.Value Then
+                If filas = 0 OrElse dataGrid.Rows(0).Cells(j).Value Is DBNull.Value Then
                     cadena = ""
                 Else
                     ' The String conversion follows the current culture, like the '.' test below.

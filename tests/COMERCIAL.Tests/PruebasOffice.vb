@@ -33,6 +33,23 @@ Public Class PruebasOffice
         Assert.Equal({"P02", "Tuerca", "3"}, renglones(9).Take(3))
     End Sub
 
+    <Fact>
+    Public Sub ExportarGridAExcelConservaLaColumnaCuyoNombreCabeEnElDeUnaPrincipalYUnGridVacio()
+        Dim dgv As New DataGridView With {.AllowUserToAddRows = False}
+        dgv.Columns.Add("cBarras", "Codigo Barras")
+        dgv.Columns.Add("cNombre", "Nombre")
+        dgv.Columns.Add("cCodigo", "Codigo")
+        Assert.Equal(1S, New ClsAutomatizacionOffice().ExportarGridAExcel(dgv, "Existencias", "Codigo Barras"))
+
+        dgv.Rows.Add("750100", "Tornillo", "P01")
+        Dim antes = Directory.GetFiles(AppDomain.CurrentDomain.BaseDirectory, "excel_*.txt")
+        Assert.Equal(1S, New ClsAutomatizacionOffice().ExportarGridAExcel(dgv, "Existencias", "Codigo Barras"))
+
+        Dim renglones = UltimoLibro(antes).Skip(1).Select(Function(r) r.Split(ControlChars.Tab)).ToArray()
+        Assert.Equal({"Codigo Barras", "Nombre", "Codigo"}, renglones(7).Take(3))
+        Assert.Equal({"750100", "Tornillo", "P01"}, renglones(8).Take(3))
+    End Sub
+
 End Class
 
 Public Class PruebasCorreo
