@@ -612,6 +612,8 @@ Public Class Frmvts09
         ' The grid reuses its editing control between cells. Removing the handler before adding it
         ' keeps Valid attached once, so each key press is checked a single time.
         AddHandler e.Control.KeyPress, AddressOf Valid
+        ' Each cell's typing is tracked from empty.
+        textGrid = ""
 
     End Sub
 
@@ -718,9 +720,9 @@ Public Class Frmvts09
                 ' differ.
                 If dCantReq = total = False Then
                     MsgBox("La suma total en la cantidad de características es diferente a lo requerido en la lista de materiales")
-                    ' Matching uses Contains, so every entry whose text includes sCodProd anywhere
-                    ' is removed, and the dialog stays open.
-                    OdbConnection.lstCaracteristicas.RemoveAll(Function(lstProd As String) lstProd.Contains(sCodProd))
+                    ' Every entry of this product (its code before the first comma) is removed, and
+                    ' the dialog stays open.
+                    OdbConnection.lstCaracteristicas.RemoveAll(Function(lstProd As String) lstProd.StartsWith(sCodProd & ","))
                     Exit Sub
                 End If
             End If
@@ -844,9 +846,9 @@ Public Class Frmvts09
                         Dim partes As Array = textGrid.Split(".")
                         Dim largoDec As Integer = partes(1).ToString.Length
                         ' The integer part may reach 12 digits and the decimals may reach
-                        ' iDecimalesUnidades. With 2 decimals, a key is accepted while the text is
-                        ' at most 14 characters long and has fewer than 2 decimals.
-                        If partes(1).ToString.Length < iTamano And textGrid.Length <= numUnid + iTamano + 1 - 1 Then
+                        ' iDecimalesUnidades. With 2 decimals, a digit is accepted while the text is
+                        ' at most 14 characters long and has fewer than 2 decimals; a second point is not.
+                        If isTextBoxNumeric <> "." And partes(1).ToString.Length < iTamano And textGrid.Length <= numUnid + iTamano + 1 - 1 Then
                             textGrid += isTextBoxNumeric
                             e.Handled = False
                         Else
