@@ -33,6 +33,7 @@ Partial Public Class FrmPln02
             ' Selected is a Boolean, so True is stored as -1 and False as 0. The check below
             ' relies on 0 meaning "not selected".
             RowSelect = grdPartidas.CurrentRow.Selected
+            cboOrdenP.ValueMember = "LOTE"
             carp = Trim(cboOrdenP.SelectedValue)
             ' Keeps only the text after the last ">". With no ">", LastIndexOf returns -1 and the
             ' whole value is kept. "OP" switches the lookups to the transaction table.

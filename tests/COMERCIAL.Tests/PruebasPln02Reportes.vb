@@ -167,4 +167,15 @@ Public Class PruebasPln02Reportes
         Assert.Equal("Tapa 38mm", Celda(hoja, 13, 1))
     End Sub
 
+    <Fact>
+    Public Sub EtiquetaDeUnaOrdenOPLeeSuTransaccionYNoElPedidoDelMismoFolio()
+        Sql("UPDATE planea_produccion SET tipodoc='OP' WHERE orden=@p0", ORDEN_ASIGNAR)
+        Sql("UPDATE seguimiento SET tipodoc='OP' WHERE cfolio=@p0", ORDEN_ASIGNAR)
+        Sql("INSERT INTO transacciodocto (iddocto, folio, concep, serie, fecha, codcteprov) VALUES (1, @p0, 'OP', '', @p1, 'C001')", ORDEN_ASIGNAR, Today)
+        Dim hoja = Reporte("etiquetaProducto2", Function(f) f.TsmEtiqueta)
+        Assert.Equal(ORDEN_ASIGNAR & "P01->OP", Celda(hoja, 4, 2))
+        ' The OP transaction carries no extra texts; those of the sales order 5001 are not its own.
+        Assert.Equal({"", "", ""}, {Celda(hoja, 2, 5), Celda(hoja, 6, 2), Celda(hoja, 7, 2)})
+    End Sub
+
 End Class
