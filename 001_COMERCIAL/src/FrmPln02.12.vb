@@ -169,7 +169,7 @@ Partial Public Class FrmPln02
                     ContPart = ICLSDevuelveDts.DevuelveDTS("CRAZONSO01, CTEXTOEX01, CIDCLIEN01",
                                                       "MGW10008", "WHERE CFOLIO=" & Linea & " AND CIDCONCE01=2", 9).Tables(0)
                 End If
-            Else
+            ElseIf OdbConnection.sTipoSistema = "LORLEREL I COMERCIAL" Then
                 If Carp = "OP" Then
                     ContPart = ICLSDevuelveDts.DevuelveDTS("CRAZONSOCIAL as CRAZONSO01,'' as CTEXTOEX01,CIDCLIENTEPROVEEDOR as CIDCLIEN01",
                                                            "transacciodocto inner join admClientes on transacciodocto.codcteprov=admClientes.CCODIGOCLIENTE",
@@ -178,6 +178,11 @@ Partial Public Class FrmPln02
                     ContPart = ICLSDevuelveDts.DevuelveDTS("CRAZONSOCIAL as CRAZONSO01,CTEXTOEXTRA1 as CTEXTOEX01,CIDCLIENTEPROVEEDOR as CIDCLIEN01",
                                                           "admDocumentos", "WHERE CFOLIO=" & Linea & " AND CIDCONCEPTODOCUMENTO=2", 6).Tables(0)
                 End If
+            Else
+                ' The other system's document, as imprimeEtiquetas reads it.
+                ContPart = ICLSDevuelveDts.DevuelveDTS("OfficialName as CRAZONSO01,'' CTEXTOEX01,orgBusinessEntity.BusinessEntityID as CIDCLIEN01",
+                                                      "docDocument M8 inner join orgBusinessEntity on M8.BusinessEntityID=orgBusinessEntity.BusinessEntityID",
+                                                      "where DocumentTypeID=40 and ModuleID=967 and OwnedBusinessEntityID=1 and FOLIO=" & Linea, 6).Tables(0)
             End If
 
 
