@@ -21,10 +21,10 @@ Partial Public Class FrmCos12
         Dim sProducto As String = Nothing
         ' With one row or none, a message is shown and nothing is deleted or saved.
         If dgvProrrateo.RowCount > 1 Then
-            If iCLSdevuelveDts.DevuelveValor("count(folio)", "tblDistribucion", "where fecha='" & dfecha2.ToString("yyyy-MM-dd") & " ' and folio=0" & "and Ordenpro='" & LimpiaTexto(sNivel) & "'", "I") > 0 Then
+            If iCLSdevuelveDts.DevuelveValor("count(folio)", "tblDistribucion", "where fecha=" & If(OdbConnection.sTipoSistema = "AdminPAQ", "{^" & dfecha2.ToString("yyyy/MM/dd") & "}", "'" & dfecha2.ToString("yyyy-MM-dd") & " '") & " and folio=0" & "and Ordenpro='" & LimpiaTexto(sNivel) & "'", "I") > 0 Then
                 ' Old folio 0 rows for this date and order are removed first, so saving again
                 ' replaces the distribution instead of adding to it.
-                iClsManttoTablas.operacion("delete from tblDistribucion where fecha='" & dfecha2.ToString("yyyy-MM-dd") & " ' and folio=0 " & "and Ordenpro='" & LimpiaTexto(sNivel) & "'")
+                iClsManttoTablas.operacion("delete from tblDistribucion where fecha=" & If(OdbConnection.sTipoSistema = "AdminPAQ", "{^" & dfecha2.ToString("yyyy/MM/dd") & "}", "'" & dfecha2.ToString("yyyy-MM-dd") & " '") & " and folio=0 " & "and Ordenpro='" & LimpiaTexto(sNivel) & "'")
             End If
             For x As Integer = 0 To dgvProrrateo.RowCount - 1
                 ' The date literal depends on the backend: AdminPAQ gets the braced {^yyyy/MM/dd}
