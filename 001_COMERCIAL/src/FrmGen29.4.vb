@@ -32,11 +32,11 @@ Partial Public Class FrmGen29
                 ' below; the other back end merges them with a UNION in SQL.
                 Dim DtsMovimientosPr As DataTable = iclsDevuelveDts.DevuelveDTS("clave as nombre ,count(ident) as total ,MONTH( M08.CFECHA) as mes",
                                             "tblconceptostk CO inner join seguimiento SE on CO.ident=SE.estado inner join mgw10008 M08 on (SE.cfolio=M08.CFOLIO and SE.tipodoc='P')",
-                                                "where ctipodoc=10 and YEAR(M08.CFECHA)=" & nudAnio.Value & " group by clave,M08.CFECHA").Tables(0)
+                                                "where ctipodoc=10 and YEAR(M08.CFECHA)=" & nudAnio.Value & " group by clave,mes").Tables(0)
 
                 DtsMovimientoRe = iclsDevuelveDts.DevuelveDTS("clave nombre,count(ident) Total,MONTH(CTOD(TD.FECHA)) Mes",
                                                 "tblconceptostk CO inner join seguimiento SE on CO.ident=SE.estado inner join transacciodocto TD on (SE.cfolio=TD.FOLIO and SE.tipodoc='OP')",
-                                                "where TD.concep='OP' and YEAR(CTOD(TD.fecha))=" & nudAnio.Value & " group by clave,TD.FECHA").Tables(0)
+                                                "where TD.concep='OP' and YEAR(CTOD(TD.fecha))=" & nudAnio.Value & " group by clave,Mes").Tables(0)
 
 
                 For i = 0 To DtsMovimientosPr.Rows.Count - 1
