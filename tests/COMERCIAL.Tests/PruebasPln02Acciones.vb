@@ -110,7 +110,7 @@ Public Class PruebasPln02Acciones
 
     <Fact>
     Public Sub PlanearParteDeUnaPartidaPasaASeriesLoQueCuelgaDeSuSubensamble()
-        Sql("UPDATE planea_produccion SET cantidad=2400 WHERE orden=@p0 AND codigo='CMP-1'", ORDEN_ASIGNAR)
+        Sql("UPDATE planea_produccion SET cantidad=2400, producto=@p1 WHERE orden=@p0 AND codigo='CMP-1'", ORDEN_ASIGNAR, "Liner 1/2'")
         ' Bajo CMP-1, dos materiales y el subensamble SUB-1 (sección 7), que lleva otros dos; los nombres llevan apóstrofo.
         For Each r In {({"MP-1", "CMP-1", 3}), ({"MP-2", "CMP-1", 3}), ({"SUB-1", "CMP-1", 7}), ({"MP-3", "SUB-1", 3}), ({"MP-4", "SUB-1", 3})}
             PartidaPln02(ORDEN_ASIGNAR * 10 + 1, ORDEN_ASIGNAR, Today.AddDays(20), 3, 201, r(0) & " 1/2'", r(2), r(1), r(0), 1)
@@ -121,6 +121,7 @@ Public Class PruebasPln02Acciones
                                                                  Planea(forma, lunes, 1)
                                                              End Sub)
         Assert.Equal({"MP-3 1/2'", "MP-4 1/2'", "SUB-1 1/2'"}, Lee("SELECT producto FROM planeaseries ORDER BY codigo").Rows.Cast(Of DataRow).Select(Function(f) f(0).ToString.Trim))
+        Assert.Equal(1200D, CDec(Renglon(ORDEN_ASIGNAR, "CMP-1")("producir")))
     End Sub
 
     <Fact>
@@ -255,6 +256,7 @@ Public Class PruebasPln02Acciones
     Public Sub UnaSerieParcialPlaneaLoPendienteEnUnRenglonNuevo()
         Planeado(ORDEN_ASIGNAR, "CMP-1", "INY-01", lunes, 1, lunes, 1, 2.3D)
         Sql("UPDATE planea_produccion SET producir=600, subgrupo=0, bactiva=1, bestatus=0, idalmacen=1")
+        Sql("UPDATE planea_produccion SET producto=@p0 WHERE codigo='CMP-1'", "Liner 1/2'")
         Dim boton As String = Nothing, mensaje As String = Nothing, serie As String = Nothing, cantidad As String = Nothing
         Dim dialogos = ConPartida(ORDEN_ASIGNAR, "CMP-1", DialogResult.Yes, Sub(forma)
                                                                                  forma.tstSerie.PerformClick()
